@@ -1,0 +1,199 @@
+Imports System.IO.Ports
+Imports System.Threading.Thread
+Imports System.Math
+Imports System.Drawing.Drawing2D
+
+Imports System.Net.Sockets
+Imports System.Management
+
+Imports GR_muidbinterface
+
+Imports System.Web
+Imports ZedGraph
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Public Class Main
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Shared, so one value serves every Main instance in the application domain. It stays Nothing
+    ''' until code assigns it.
+    ''' </summary>
+    Public Shared softwareVer As String
+
+
+    ''' <summary>
+    ''' Public Const values are copied into every assembly that references them when that assembly
+    ''' is compiled, so a changed bound here takes effect elsewhere only after those assemblies are
+    ''' rebuilt.
+    ''' </summary>
+    Public Const MIN_FWver As Integer = 210
+    ''' <summary>
+    ''' Both bounds are whole numbers on one integer scale. With 210 and 220, an inclusive check
+    ''' between them accepts 11 values and an exclusive one accepts 9.
+    ''' </summary>
+    Public Const MAX_FWver As Integer = 220
+
+
+    ''' <summary>
+    ''' Both references start as Nothing. These declarations do not create instances of the imported
+    ''' types.
+    ''' </summary>
+    Public ass_tag As Assegnatore_TAG_GR
+    Public int_trad As Interfaccia_dbTraduzioni
+    Public language As Integer
+    Public ShowTags As Boolean
+
+    Public GBMDTSetupRTC_Visible As Boolean
+
+
+    ''' <summary>
+    ''' All of these flags start as False when the form is created.
+    ''' </summary>
+    Dim Alt As Boolean
+    Dim Ctr As Boolean
+    Dim O As Boolean
+    Dim P As Boolean
+    Dim B As Boolean
+
+    Dim A As Boolean
+    Dim T As Boolean
+    Dim EV As Boolean
+    Dim U As Boolean
+    Dim L As Boolean
+
+
+    Dim selectedRTSPN_src As Integer
+
+
+    Dim Disconnessione As Integer
+
+    Dim Dispositivo As String
+    ''' <summary>
+    ''' Stays Nothing until a task is assigned. Reading Result blocks the calling thread until the
+    ''' task ends and rethrows any failure wrapped in AggregateException. Doing that on the UI
+    ''' thread stalls the timers and the message loop.
+    ''' </summary>
+    Dim tcon As System.Threading.Tasks.Task(Of String)
+
+    Public trx As Integer
+    Public ttx As Integer
+    Public RichiestaLettura As Boolean
+    Public StringaLetta As String
+    Public ModemInizializzato As Boolean
+    ''' <summary>
+    ''' Declared with no As clause, so the field is Object and starts as Nothing. Every use of it is
+    ''' late-bound, which compiles only with Option Strict Off.
+    ''' </summary>
+    Public StopLoad
+
+    ''' <summary>
+    ''' Starts as Nothing, not as an empty string. String.IsNullOrEmpty covers both cases before the
+    ''' value is used.
+    ''' </summary>
+    Private SerialNumber As String
+
+    Protected m_vertices() As Point3D
+    Protected m_faces(,) As Integer
+    Protected m_colors() As System.Drawing.Color
+    ''' <summary>
+    ''' Each Brush holds a GDI+ handle and is IDisposable. Whoever replaces or clears this array
+    ''' must dispose the old brushes; the Color entries need no such cleanup.
+    ''' </summary>
+    Protected m_brushes() As System.Drawing.Brush
+    Protected m_x As Integer
+    Protected m_y As Integer
+    Protected m_z As Integer
+
+    Protected RollOld As Integer
+    Protected PitchOld As Integer
+
+    Public ModalitaMDC As Boolean
+    Public ONLYMDC As Boolean
+
+    Dim Minuti As Integer
+    Dim Secondi As Integer
+    Dim Ore As Integer
+    Dim MSO As String
+
+    Dim sfondoCounter As Integer
+
+    ''' <summary>
+    ''' Stays Nothing until a list is created, so Add or Count before that throws
+    ''' NullReferenceException. List(Of T) has no internal locking, so readers and writers on
+    ''' different threads need their own synchronisation.
+    ''' </summary>
+    Public currentRealtimeSPN As System.Collections.Generic.List(Of RealtimeSPN)
+
+    Dim trspncb As CheckBox
+    ''' <summary>
+    ''' Stopwatch measures elapsed time from a monotonic counter, so timestamps taken from it are
+    ''' unaffected by changes to the system clock. The field is Nothing until created, and the
+    ''' stopwatch reads zero until Start is called.
+    ''' </summary>
+    Dim spnChartTimer As Stopwatch
+    Dim colorNumb As Integer
+
+    ''' <summary>
+    ''' This is the designer container for non-control components. Disposing the form must dispose
+    ''' this container, which in turn disposes every component added to it.
+    ''' </summary>
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents TBStatoSim As System.Windows.Forms.TextBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents TBSockStato As System.Windows.Forms.TextBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents CBGPRSACT As System.Windows.Forms.CheckBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    ''' <summary>
+    ''' The same range rule applies here: a Value above Maximum or below Minimum throws instead of
+    ''' being clipped.
+    ''' </summary>
+    Friend WithEvents PBGPRS As System.Windows.Forms.ProgressBar
+    Friend WithEvents CBSIM As System.Windows.Forms.CheckBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents TBIP As System.Windows.Forms.TextBox
+    Friend WithEvents TBStatoModem As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TBStatoReteGSM As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents TBStatoReteGPRS As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBoxHealthStatus As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelHealthStatusUnsupported As System.Windows.Forms.Label
+    Friend WithEvents LabelHealthStatusGood As System.Windows.Forms.Label
+    Friend WithEvents LabelHealthStatusRepeatedWarning As System.Windows.Forms.Label
+    Friend WithEvents LabelHealthStatusWarning As System.Windows.Forms.Label
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents LabelHealthStatusRepeatedAlarm As System.Windows.Forms.Label
+    Friend WithEvents LabelHealthStatusAlarm As System.Windows.Forms.Label
+    Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBoxGyroPresente As System.Windows.Forms.CheckBox
+    Friend WithEvents DGWSOCKMDT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGWSOCKASSET As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGWSOCKCODMEZZO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGWSockDESC As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGWSOCKCDC As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGWSOCKIP As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGWSOCKTEL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TabPageMEA As System.Windows.Forms.TabPage
+    Friend WithEvents CheckBoxMeaPresente As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox15 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents TBMeaCurrentPulse As System.Windows.Forms.TextBox
+    Friend WithEvents TBMEACurrentSpeed As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonSettingMEA As System.Windows.Forms.Button
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents TBMeaIOErr As System.Windows.Forms.TextBox
+    Friend WithEvents TBMeaDataErrro As System.Windows.Forms.TextBox
+    Friend WithEvents TBMeaKmhSpeed As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBoxHMIPresente As System.Windows.Forms.CheckBox
+    Friend WithEvents TBSENSCOR As System.Windows.Forms.TextBox
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+
+End Class
