@@ -196,4 +196,42 @@ Partial Public Class Main
     Friend WithEvents TBSENSCOR As System.Windows.Forms.TextBox
     Friend WithEvents Label76 As System.Windows.Forms.Label
 
+#Region "Avvio"
+    Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            int_trad = New Interfaccia_dbTraduzioni
+            language = 0
+            ShowTags = False
+            int_trad.Load_Traduzioni(Me, language, ShowTags)
+            LoadLang()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+
+        softwareVer = My.Application.Info.Version.ToString
+        currentRealtimeSPN = New System.Collections.Generic.List(Of RealtimeSPN)
+        spnChartTimer = New Stopwatch
+
+        ' The cube in PperPos: eight corners, six faces of four corners each, one colour a face.
+        m_vertices = New Point3D() {New Point3D(-1, 1, -1), New Point3D(1, 1, -1), New Point3D(1, -1, -1), New Point3D(-1, -1, -1),
+                                    New Point3D(-1, 1, 1), New Point3D(1, 1, 1), New Point3D(1, -1, 1), New Point3D(-1, -1, 1)}
+        m_faces = New Integer(,) {{0, 1, 2, 3}, {1, 5, 6, 2}, {5, 4, 7, 6}, {4, 0, 3, 7}, {0, 4, 5, 1}, {3, 2, 6, 7}}
+        m_colors = New Color() {Color.SteelBlue, Color.LightSteelBlue, Color.SteelBlue, Color.LightSteelBlue, Color.DarkOrange, Color.Gray}
+        ReDim m_brushes(m_colors.Length - 1)
+        For i As Integer = 0 To m_colors.Length - 1
+            m_brushes(i) = New SolidBrush(m_colors(i))
+        Next
+
+        PicTX.BackgroundImage = My.Resources.pallina_nera
+        PicRX.BackgroundImage = My.Resources.pallina_nera
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Timer.Stop()
+        TimerCollegamento.Stop()
+        TCicloSistema.Stop()
+        Me.Close()
+    End Sub
+#End Region
+
 End Class
