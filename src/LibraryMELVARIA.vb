@@ -53,4 +53,89 @@ Module LibraryMELVARIA
     End Sub
 #End Region
 
+#Region "Collegamento"
+    ''' <summary>
+    ''' The TCP link of a remote connection to TBIPSocket:TBPortSocket, Nothing when closed.
+    ''' </summary>
+    Public SocketUnita As Net.Sockets.TcpClient
+
+    ''' <summary>
+    ''' Sends "Comando Indirizzo Valore" (empty parts left out) ended by CR over the open link and
+    ''' gives the reply line without its CR, or "" when none comes. With Terminatore the reply is
+    ''' read up to that marker, which is dropped; Flag4 (firmware blocks) waits longer; with Flag5
+    ''' numbers travel with "." and come back with the local separator. In export mode the line is
+    ''' appended to filexponame and Valore comes back.
+    ''' </summary>
+    Public Function RDW_Command(ByVal Comando As String, Optional ByVal Indirizzo As Object = "", Optional ByVal Valore As Object = "", Optional ByVal Flag4 As Boolean = False, Optional ByVal Flag5 As Boolean = False, Optional ByVal Terminatore As String = "") As String
+        Try
+            Dim testoValore As String = CStr(Valore)
+            If Flag5 Then testoValore = testoValore.Replace(GetSeparator(), ".")
+            Dim riga As String = Comando
+            If CStr(Indirizzo) <> "" Then riga &= " " & CStr(Indirizzo)
+            If testoValore <> "" Then riga &= " " & testoValore
+
+            If SaveOnExpFile Then
+                IO.File.AppendAllText(filexponame, riga & vbCrLf)
+                Return CStr(Valore)
+            End If
+
+            Dim flusso As IO.Stream = FlussoAperto()
+            If flusso Is Nothing Then Return ""
+
+            ' What a late reply left behind would be taken for this command's reply.
+            If Main.SerialPortUart.IsOpen Then Main.SerialPortUart.DiscardInBuffer()
+            If SocketUnita IsNot Nothing Then
+                While SocketUnita.Available > 0
+                    flusso.ReadByte()
+                End While
+            End If
+
+            Dim dati() As Byte = Text.Encoding.GetEncoding(28591).GetBytes(riga & vbCr)
+            flusso.Write(dati, 0, dati.Length)
+            Main.ttx = 20
+
+            Dim risposta As String = LeggiFino(flusso, If(Terminatore = "", vbCr, Terminatore), If(Flag4 Or Terminatore <> "", 10000, 1500))
+            If risposta <> "" Then Main.trx = 20
+            If Flag5 Then risposta = risposta.Replace(".", GetSeparator())
+            Return risposta
+        Catch ex As Exception
+            AggiornaLog(ex)
+            Return ""
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' The stream of the open link: the cable, the TCP socket or the modem of a data call.
+    ''' </summary>
+    Private Function FlussoAperto() As IO.Stream
+        If Main.SerialPortUart.IsOpen Then Return Main.SerialPortUart.BaseStream
+        If SocketUnita IsNot Nothing AndAlso SocketUnita.Connected Then Return SocketUnita.GetStream()
+        If LavoraChiamataDati And Main.SerialPortModem.IsOpen Then Return Main.SerialPortModem.BaseStream
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Reads from flusso up to the marker fine, which is dropped, or gives "" when it has not come
+    ''' within attesa milliseconds.
+    ''' </summary>
+    Public Function LeggiFino(ByVal flusso As IO.Stream, ByVal fine As String, ByVal attesa As Integer) As String
+        Dim risposta As New Text.StringBuilder
+        Dim orologio As Stopwatch = Stopwatch.StartNew()
+        Try
+            Do While orologio.ElapsedMilliseconds < attesa
+                flusso.ReadTimeout = Math.Max(1, attesa - CInt(orologio.ElapsedMilliseconds))
+                Dim b As Integer = flusso.ReadByte()
+                If b < 0 Then Exit Do
+                risposta.Append(ChrW(b))
+                If risposta.Length >= fine.Length AndAlso risposta.ToString(risposta.Length - fine.Length, fine.Length) = fine Then
+                    Return risposta.ToString(0, risposta.Length - fine.Length)
+                End If
+            Loop
+        Catch ex As Exception
+            ' No reply within the time.
+        End Try
+        Return ""
+    End Function
+#End Region
+
 End Module

@@ -230,7 +230,169 @@ Partial Public Class Main
         Timer.Stop()
         TimerCollegamento.Stop()
         TCicloSistema.Stop()
+        ChiudiCollegamento()
         Me.Close()
+    End Sub
+#End Region
+
+#Region "Collegamento"
+    Private Sub BStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BStart.Click
+        BStart.Enabled = False
+        Try
+            If CBConnSock.Checked Then
+                SocketUnita = New Net.Sockets.TcpClient
+                SocketUnita.Connect(TBIPSocket.Text, CInt(TBPortSocket.Text))
+            Else
+                ' The search runs beside the window, which keeps answering meanwhile.
+                tcon = System.Threading.Tasks.Task.Run(Function() CercaUnita())
+                While Not tcon.IsCompleted
+                    Application.DoEvents()
+                    Sleep(10)
+                End While
+                If tcon.Result = "" Then
+                    MsgBox(int_trad.Get_String_From_Tag("ST300", "Nessun dispositivo trovato"))
+                    BStart.Enabled = True
+                    Exit Sub
+                End If
+                SerialPortUart.PortName = tcon.Result
+                SerialPortUart.ReadTimeout = 1500
+                SerialPortUart.Open()
+            End If
+            AvviaSessione()
+        Catch ex As Exception
+            AggiornaLog(ex)
+            MsgBox(ex.Message)
+            ChiudiCollegamento()
+            BStart.Enabled = True
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The first serial port where something answers R00 within a short time, or "".
+    ''' </summary>
+    Private Function CercaUnita() As String
+        For Each porta As String In SerialPort.GetPortNames()
+            Try
+                Using prova As New SerialPort(porta, SerialPortUart.BaudRate)
+                    prova.Open()
+                    prova.DiscardInBuffer()
+                    prova.Write("R00" & vbCr)
+                    If LeggiFino(prova.BaseStream, vbCr, 500) <> "" Then Return porta
+                End Using
+            Catch ex As Exception
+                ' Not this port.
+            End Try
+        Next
+        Return ""
+    End Function
+
+    ''' <summary>
+    ''' With the link open: reads what answered (R00, R99), sets the session and shows it.
+    ''' </summary>
+    Private Sub AvviaSessione()
+        Dispositivo = RDW_Command("R00")
+        If Dispositivo = "" Then Throw New Exception(int_trad.Get_String_From_Tag("ST301", "Il dispositivo non risponde"))
+        Dim campi() As String = Split(Dispositivo, "|")
+        Dim versione As String = If(campi.Length > 1, campi(1), "")
+        VERSIONECONNESSA = Val(System.Text.RegularExpressions.Regex.Replace(versione, "[^\d]", ""))
+        VERSIONECONNESSACHAR = System.Text.RegularExpressions.Regex.Replace(versione, "[^A-Za-z]", "")
+        SerialNumber = If(campi.Length > 2, campi(2), "")
+        Dim bootloader As Boolean = campi(0).Contains("BT")
+
+        ONLYMDC = campi(0).Contains("MDC")
+        ModalitaMDC = ONLYMDC
+        ONLYMEA = campi(0).Contains("MEA")
+        ModalitaMEA = ONLYMEA
+        ModalitaETS = campi(0).Contains("ETS")
+        Dim unita As Boolean = Not (ONLYMDC Or ONLYMEA Or ModalitaETS)
+
+        Me.Text = "MELVARIA - " & Replace(Dispositivo, "|", " ") & " BL " & Replace(RDW_Command("R99"), "|", " ")
+
+        Dim supportata As Boolean = Not unita OrElse (VERSIONECONNESSA >= MIN_FWver And VERSIONECONNESSA <= MAX_FWver)
+        If Not bootloader And Not supportata Then
+            MsgBox(int_trad.Get_String_From_Tag("ST302", "Versione firmware non supportata:") & " " & versione)
+        End If
+        Dim finestre As Boolean = Not bootloader And supportata
+        BMDTSetting.Enabled = finestre And unita
+        BSPN.Enabled = finestre And (unita Or ONLYMDC)
+        BGestioneUtenti.Enabled = finestre And unita
+        BGestioneRegistri.Enabled = finestre And unita
+        BSettingMDC.Enabled = finestre And (unita Or ONLYMDC)
+        ButtonSettingMEA.Enabled = finestre And (unita Or ONLYMEA)
+        BGestioneFirmware.Enabled = True
+
+        Ore = 0
+        Minuti = 0
+        Secondi = 0
+        LTempoTrascorso.Text = "00:00:00"
+        Lportacomchiusa.Visible = False
+        GBConnessioneSock.Visible = False
+        GBLavoraOffline.Visible = False
+        GBSelStato.Visible = True
+        BStart.Visible = False
+        BStop.Visible = True
+        BStop.Enabled = True
+        If finestre Then Timer.Start()
+    End Sub
+
+    Private Sub BStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BStop.Click
+        Timer.Stop()
+        ChiudiCollegamento()
+        GBSelStato.Visible = False
+        GBConnessioneSock.Visible = CBConnSock.Checked
+        BStop.Visible = False
+        BStart.Visible = True
+        BStart.Enabled = True
+        For Each finestra As Button In {BMDTSetting, BSPN, BGestioneUtenti, BGestioneRegistri, BSettingMDC, ButtonSettingMEA, BGestioneFirmware}
+            finestra.Enabled = False
+        Next
+        Me.Text = "MELVARIA"
+    End Sub
+
+    Private Sub CBConnSock_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBConnSock.CheckedChanged
+        GBConnessioneSock.Visible = CBConnSock.Checked
+        If CBConnSock.Checked Then
+            GBSelStato.Visible = False
+            GBLavoraOffline.Visible = False
+        End If
+    End Sub
+
+    Private Sub ChiudiCollegamento()
+        Try
+            If SerialPortUart.IsOpen Then SerialPortUart.Close()
+            If SocketUnita IsNot Nothing Then SocketUnita.Close()
+            SocketUnita = Nothing
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    Private Sub TimerCollegamento_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerCollegamento.Tick
+        If Not BStop.Visible Then Exit Sub
+        Secondi += 1
+        If Secondi = 60 Then
+            Secondi = 0
+            Minuti += 1
+        End If
+        If Minuti = 60 Then
+            Minuti = 0
+            Ore += 1
+        End If
+        LTempoTrascorso.Text = Formatta00(Ore) & ":" & Formatta00(Minuti) & ":" & Formatta00(Secondi)
+        Lportacomchiusa.Visible = Not (SerialPortUart.IsOpen Or SocketUnita IsNot Nothing AndAlso SocketUnita.Connected Or LavoraChiamataDati And SerialPortModem.IsOpen)
+    End Sub
+
+    ''' <summary>
+    ''' RDW_Command sets ttx and trx when a line goes out and a reply comes in: the lights stay
+    ''' green for that many ticks, then go back to black.
+    ''' </summary>
+    Private Sub TCicloSistema_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TCicloSistema.Tick
+        If ttx = 20 Then PicTX.BackgroundImage = My.Resources.pallina_verde
+        If ttx = 1 Then PicTX.BackgroundImage = My.Resources.pallina_nera
+        If ttx > 0 Then ttx -= 1
+        If trx = 20 Then PicRX.BackgroundImage = My.Resources.pallina_verde
+        If trx = 1 Then PicRX.BackgroundImage = My.Resources.pallina_nera
+        If trx > 0 Then trx -= 1
     End Sub
 #End Region
 

@@ -1,0 +1,16 @@
+' Starts the unit stand-in: Device <port> [--model M] [--version V] [--serial S] [--memory file]
+Module Program
+    Sub Main(args As String())
+        Dim opzioni As New Dictionary(Of String, String)
+        For i As Integer = 1 To args.Length - 2 Step 2
+            opzioni(args(i)) = args(i + 1)
+        Next
+        Dim unita As New Unita(CInt(args(0)), If(opzioni.ContainsKey("--memory"), opzioni("--memory"), "memoria.txt"))
+        If opzioni.ContainsKey("--model") Then unita.Modelli(0) = opzioni("--model")
+        If opzioni.ContainsKey("--version") Then unita.Versione = opzioni("--version")
+        If opzioni.ContainsKey("--serial") Then unita.Seriale = opzioni("--serial")
+        unita.Avvia()
+        Console.WriteLine("Unit stand-in on 127.0.0.1:" & args(0))
+        Threading.Thread.Sleep(Threading.Timeout.Infinite)
+    End Sub
+End Module
