@@ -5,7 +5,7 @@ Imports System.Net
 Imports System.Net.Sockets
 Imports System.Threading
 
-Public Class Unita
+Partial Public Class Unita
     ''' <summary>Model of each node: 0 is the unit the program talks to, the others its CAN nodes.</summary>
     Public ReadOnly Modelli As New Dictionary(Of Integer, String) From {{0, "MELVARIA"}, {2, "MDC"}, {3, "MEA"}, {4, "ETSUP"}, {5, "ETSDN"}}
     Public Versione As String = "219A"
