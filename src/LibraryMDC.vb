@@ -384,7 +384,7 @@ Module LibraryMDC
                 d0 = CLng(T(0)) And 255L
                 d1 = (CLng(T(0)) \ 256L) And 255L
                 d2 = (CLng(T(0)) \ 65536L) And 65535L
-                MDCRTCData = FormattaGiorno(d0, d1, d2)
+                MDCRTCData = nortaren_FormattaGiorno(d0, d1, d2)
 
                 ' The time word packs the hour in bits 16-23, the minute in bits 8-15 and the
                 ' second in bits 0-7. For example, 853257 decodes as 13, 5, 9.
@@ -406,7 +406,7 @@ Module LibraryMDC
                 d0 = CLng(T(0)) And 255L
                 d1 = (CLng(T(0)) \ 256L) And 255L
                 d2 = (CLng(T(0)) \ 65536L) And 65535L
-                MDCRTCData = FormattaGiorno(d0, d1, d2)
+                MDCRTCData = nortaren_FormattaGiorno(d0, d1, d2)
 
                 d2 = (CLng(T(1)) \ 65536L) And 255L
                 d1 = (CLng(T(1)) \ 256L) And 255L

@@ -53,6 +53,15 @@ Module LibraryMELVARIA
     End Sub
 #End Region
 
+#Region "Formati"
+    ''' <summary>
+    ''' "hh:mm:ss" from the three parts of a packed time, each padded to two digits.
+    ''' </summary>
+    Public Function FormattaOra(ByVal ora As String, ByVal minuti As String, ByVal secondi As String) As String
+        Return Formatta00(ora) & ":" & Formatta00(minuti) & ":" & Formatta00(secondi)
+    End Function
+#End Region
+
 #Region "Collegamento"
     ''' <summary>
     ''' The TCP link of a remote connection to TBIPSocket:TBPortSocket, Nothing when closed.
