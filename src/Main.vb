@@ -396,4 +396,14 @@ Partial Public Class Main
     End Sub
 #End Region
 
+#Region "Finestre MEA"
+    Private Sub ButtonSettingMEA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSettingMEA.Click
+        Try
+            SettingMEA.Show()
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+#End Region
+
 End Class
