@@ -87,6 +87,7 @@ Module LibraryMELVARIA
                 IO.File.AppendAllText(filexponame, riga & vbCrLf)
                 Return CStr(Valore)
             End If
+            If LavoraOffline Then Return RispostaOffline(Comando, CStr(Indirizzo), riga, Flag5)
 
             Dim flusso As IO.Stream = FlussoAperto()
             If flusso Is Nothing Then Return ""
@@ -144,6 +145,37 @@ Module LibraryMELVARIA
             ' No reply within the time.
         End Try
         Return ""
+    End Function
+#End Region
+
+#Region "Offline"
+    ''' <summary>
+    ''' The .cnf file that stands for the unit while LavoraOffline is set: a header line, a blank
+    ''' line, then one request line per write, as RDW_Command writes them in export mode.
+    ''' </summary>
+    Public FileOffline As String = ""
+
+    ''' <summary>
+    ''' RDW_Command's answer from FileOffline. A read (Rxx, or "R0R n$Rxx" for node n) gives the
+    ''' value of the last write line of the same address, "" when there is none; a write replaces
+    ''' that line, or adds one, and gives its value back; any other command gives "".
+    ''' </summary>
+    Private Function RispostaOffline(ByVal Comando As String, ByVal Indirizzo As String, ByVal riga As String, ByVal Flag5 As Boolean) As String
+        Dim parti As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(Comando, "^(R0R \d+\$)?([RW])(\w\w)$")
+        If Not parti.Success Then Return ""
+        Dim chiave As String = parti.Groups(1).Value & "W" & parti.Groups(3).Value & If(Indirizzo <> "", " " & Indirizzo, "")
+        Dim righe As New List(Of String)(IO.File.ReadAllLines(FileOffline))
+        Dim ultima As Integer = righe.FindLastIndex(Function(r) r = chiave OrElse r.StartsWith(chiave & " "))
+        If parti.Groups(2).Value = "W" Then
+            If ultima < 0 Then
+                ultima = righe.Count
+                righe.Add(riga)
+            End If
+            righe(ultima) = riga
+            IO.File.WriteAllText(FileOffline, String.Join(vbCrLf, righe) & vbCrLf)
+        End If
+        Dim risposta As String = If(ultima < 0, "", Mid(righe(ultima), chiave.Length + 2))
+        Return If(Flag5, risposta.Replace(".", GetSeparator()), risposta)
     End Function
 #End Region
 

@@ -396,4 +396,113 @@ Partial Public Class Main
     End Sub
 #End Region
 
+#Region "Lavora offline"
+    Private Sub CBLavoraOffline_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBLavoraOffline.CheckedChanged
+        LavoraOffline = CBLavoraOffline.Checked
+        ' As Stop: what was open closes and the windows wait, here for a file that stands for the unit.
+        BStop_Click(sender, e)
+        BStart.Enabled = Not LavoraOffline
+        GBLavoraOffline.Visible = LavoraOffline
+        If LavoraOffline Then
+            GBConnessioneSock.Visible = False
+            CBLastConfig_CheckedChanged(sender, e)
+        End If
+    End Sub
+
+    Private Sub CBLastConfig_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBLastConfig.CheckedChanged
+        BCaricaFileImporta.Enabled = Not CBLastConfig.Checked
+        BGeneraNuovoCNF.Enabled = Not CBLastConfig.Checked
+        If Not (CBLastConfig.Checked And LavoraOffline) Then Exit Sub
+        Try
+            If IO.File.Exists(My.Settings.UltimoFileOffline) Then
+                ApriFileOffline(My.Settings.UltimoFileOffline)
+            Else
+                ' No file used yet: the buttons choose one.
+                CBLastConfig.Checked = False
+            End If
+        Catch ex As Exception
+            AggiornaLog(ex)
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub BCaricaFileImporta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BCaricaFileImporta.Click
+        Try
+            OFDImporta.InitialDirectory = Application.StartupPath
+            OFDImporta.SupportMultiDottedExtensions = False
+            OFDImporta.Filter = "cnf (*.cnf)|*.cnf"
+            If OFDImporta.ShowDialog = Windows.Forms.DialogResult.OK Then ApriFileOffline(OFDImporta.FileName)
+        Catch ex As Exception
+            AggiornaLog(ex)
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub BGeneraNuovoCNF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BGeneraNuovoCNF.Click
+        Try
+            SFDEsporta.InitialDirectory = Application.StartupPath
+            SFDEsporta.Filter = "cnf (*.cnf)|*.cnf"
+            SFDEsporta.DefaultExt = "cnf"
+            If SFDEsporta.ShowDialog = Windows.Forms.DialogResult.OK Then NuovoFileOffline(SFDEsporta.FileName)
+        Catch ex As Exception
+            AggiornaLog(ex)
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes at percorso a .cnf with the export's header line, for the newest firmware this
+    ''' program supports and no serial or bootloader, and no commands; then works on it.
+    ''' </summary>
+    Friend Sub NuovoFileOffline(ByVal percorso As String)
+        Dim intestazione As String = int_trad.Get_String_From_Tag("ST230", "Versione Software") & ": " & softwareVer & " build " & Me.GetType().Assembly.GetName().Version.Revision.ToString & " " & int_trad.Get_String_From_Tag("ST231", "Versione Firmware") & ":MELVARIA " & MAX_FWver & "  " & int_trad.Get_String_From_Tag("ST232", "Versione Bootloader") & ": " & vbCrLf & vbCrLf
+        IO.File.WriteAllText(percorso, intestazione, System.Text.Encoding.ASCII)
+        ApriFileOffline(percorso)
+    End Sub
+
+    ''' <summary>
+    ''' Makes the .cnf at percorso stand for the unit: firmware version and model from its header
+    ''' (the newest supported version when it has none), the warning when the header is missing or
+    ''' a line is no command, then the windows that work offline.
+    ''' </summary>
+    Friend Sub ApriFileOffline(ByVal percorso As String)
+        Dim righe() As String = IO.File.ReadAllLines(percorso)
+        Dim etichetta As String = int_trad.Get_String_From_Tag("ST231", "Versione Firmware") & ":"
+        Dim intestata As Boolean = righe.Length > 0 AndAlso righe(0).Contains(etichetta)
+        ' After the label comes R00 with spaces for "|": model, version, serial.
+        Dim firmware() As String = If(intestata, Split(righe(0).Substring(righe(0).IndexOf(etichetta) + etichetta.Length), " "), {""})
+        Dim versione As String = If(firmware.Length > 1, firmware(1), CStr(MAX_FWver))
+        VERSIONECONNESSA = Val(System.Text.RegularExpressions.Regex.Replace(versione, "[^\d]", ""))
+        VERSIONECONNESSACHAR = System.Text.RegularExpressions.Regex.Replace(versione, "[^A-Za-z]", "")
+        Dim comandi As Boolean = righe.Skip(If(intestata, 1, 0)).All(Function(r) r = "" OrElse System.Text.RegularExpressions.Regex.IsMatch(r, "^(R0R \d+\$)?[A-Z][0-9A-Z]{2}( |$)"))
+        LW1.Visible = Not (intestata And comandi)
+        LW2.Visible = LW1.Visible
+
+        ' The model says, as at Start, whether the file's lines go to a node through R0R.
+        ONLYMDC = firmware(0).Contains("MDC")
+        ModalitaMDC = ONLYMDC
+        ONLYMEA = firmware(0).Contains("MEA")
+        ModalitaMEA = ONLYMEA
+        ModalitaETS = firmware(0).Contains("ETS")
+        Dim unita As Boolean = Not (ONLYMDC Or ONLYMEA Or ModalitaETS)
+        BMDTSetting.Enabled = unita
+        BSPN.Enabled = unita Or ONLYMDC
+        BGestioneUtenti.Enabled = unita
+        BSettingMDC.Enabled = unita Or ONLYMDC
+        ButtonSettingMEA.Enabled = unita Or ONLYMEA
+
+        FileOffline = percorso
+        My.Settings.UltimoFileOffline = percorso
+        TBFileImportato.Text = percorso
+    End Sub
+
+    ''' <summary>
+    ''' Offline there is no unit to poll: the windows start Main's Timer again after their work,
+    ''' and it stops at its next tick.
+    ''' </summary>
+    Private Sub TimerOffline_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer.Tick
+        If LavoraOffline Then Timer.Stop()
+    End Sub
+#End Region
+
 End Class

@@ -73,6 +73,18 @@ Namespace My
                 Me("skpw") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property UltimoFileOffline() As String
+            Get
+                Return CType(Me("UltimoFileOffline"),String)
+            End Get
+            Set
+                Me("UltimoFileOffline") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
