@@ -100,6 +100,8 @@ Partial Public Class Unita
                     Return Modelli(nodo) & "|" & Versione & "|" & Seriale & vbCr
                 Case "R99"
                     Return VersioneBootloader & vbCr
+                Case "R01"
+                    Return Stato(nodo, indirizzo) & vbCr
                 Case "L02"
                     Salva()
                     Return "OK" & vbCr
