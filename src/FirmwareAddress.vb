@@ -76,6 +76,23 @@ Public Class FirmwareAddress
 
 
         End If
+        ' The peripherals' live state, read by Main's poll: consecutive registers from each key,
+        ' bytes (R07) a step of 1, numbers (R08, R09) of 4, texts (R0S) of 20.
+        ' MDC: digital inputs 1-8, relays 1-4, J1939, fiscal, work, remote, key (bytes).
+        addressList.Add("MDC_IO", 300)
+        ' MDC: analog inputs 1-8, external voltage (decimals); engine RPM (number).
+        addressList.Add("MDC_AI", 320)
+        addressList.Add("MDC_RPM", 360)
+        ' ETS (the MDCL and the NFC reader): inputs pos. 1-2, neg. 1-2, relays 1-3 (bytes); inputs
+        ' 0-5V and 0-10V (decimals); UID read (text).
+        addressList.Add("ETS_IO", 300)
+        addressList.Add("ETS_AI", 320)
+        addressList.Add("ETS_UID", 330)
+        ' MEA: speed, pulses, km/h limit, settings corrupted, I/O error (numbers).
+        addressList.Add("MEA_STATO", 300)
+        ' MTWifi, in the unit: modem, network, DHCP, IP, subnet, gateway, MAC, SSID, up time,
+        ' networks found, networks analysed (texts).
+        addressList.Add("MTW_STATO", 56000)
     End Sub
 
     ''' <summary>

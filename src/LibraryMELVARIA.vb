@@ -34,6 +34,22 @@ Module LibraryMELVARIA
     Public StopLookingforSD As Boolean
 #End Region
 
+#Region "Stato"
+    ''' <summary>
+    ''' The names of the states that the unit's status and log records carry as codes: each code
+    ''' is the index of its name.
+    ''' </summary>
+    Public STATI_GSM() As String = {"Non registrato", "Registrato", "Ricerca", "Registrazione fallita", "Non definito", "Roaming"}
+    Public STATI_GPRS() As String = {"Non registrato", "Registrato", "Ricerca", "Registrazione negata", "Non definito", "Roaming"}
+    Public STATI_CARICA() As String = {"Interrotta", "Terminata", "In carica", "Non in carica"}
+    Public STATI_SIM() As String = {"No Sim", "No Pin", "Pin inserito", "Pin non inserito", "Pin errato"}
+    Public STATI_MODEM() As String = {"Non inizializzato", "Libero", "HTTP", "Chiamata dati", "FTP", "Error", "Non Usato", "Non Usato", "Non Usato", "Non Usato", "Socket"}
+    ''' <summary>
+    ''' The alarm level of an SPN in a record's "code;level;value" list.
+    ''' </summary>
+    Public LIVELLI_ALLARME() As String = {"Non in allarme", "Warning", "Warning ripetuto", "Allarme", "Allarme ripetuto"}
+#End Region
+
 #Region "Log e lingua"
     ''' <summary>
     ''' Appends time, message and stack of ex to the log file in the program's folder. It never

@@ -396,4 +396,287 @@ Partial Public Class Main
     End Sub
 #End Region
 
+#Region "Stato"
+    ''' <summary>
+    ''' The poll, while a link is open and not offline: the unit's status record (R01) and sensors,
+    ''' then the registers of the peripheral whose tab is shown. The timer waits meanwhile.
+    ''' </summary>
+    Private Sub Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer.Tick
+        If LavoraOffline Or Not Collegato() Then Exit Sub
+        Timer.Stop()
+        Try
+            If ONLYMDC Or ONLYMEA Or ModalitaETS Then
+                MostraSalute(-1)
+            Else
+                LeggiStato()
+            End If
+            LeggiPeriferica()
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+        If BStop.Visible Then Timer.Start()
+    End Sub
+
+    Private Function Collegato() As Boolean
+        Return SerialPortUart.IsOpen Or SocketUnita IsNot Nothing AndAlso SocketUnita.Connected Or LavoraChiamataDati And SerialPortModem.IsOpen
+    End Function
+
+    ''' <summary>
+    ''' R01 gives one record in the unit's log layout (GestioneRegistri.MNG_LOG): user|code|
+    ''' password|time ddMMyyHHmmss|latitude|longitude|GPS power,fix|profile|logged UID-name-read
+    ''' UID|signal|ADL|IP|netcode,BSC,LAC|GPRS|GSM|GPRS service|direction|MDC|SD|charge|SIM|
+    ''' accelerometer|modem|code;level;value|... Its address is the SPN source of the Realtime SPN
+    ''' tab, whose SPN the list holds.
+    ''' </summary>
+    Private Sub LeggiStato()
+        Dim orologio As Stopwatch = Stopwatch.StartNew()
+        Dim campo() As String = Split(RDW_Command("R01", selectedRTSPN_src), "|", 24)
+        LPing.Text = orologio.ElapsedMilliseconds & " ms"
+        If campo.Length < 24 Then
+            MostraSalute(-1)
+            Exit Sub
+        End If
+        LLastTrace.Text = System.Text.RegularExpressions.Regex.Replace(campo(3), "^(\d\d)(\d\d)(\d\d)(\d\d)(\d\d)(\d\d).*", "$1/$2/$3 $4:$5:$6")
+        TBLat.Text = Coordinata(campo(4))
+        TBLon.Text = Coordinata(campo(5))
+        Dim gps() As String = Split(campo(6) & ",", ",")
+        CBGPSPWR.Checked = Val(gps(0)) <> 0
+        CBGPSFIX.Checked = Val(gps(1)) <> 0
+        TBProfilo.Text = campo(7)
+        Dim utente() As String = Split(campo(8) & "--", "-")
+        TBNomeUID.Text = utente(1)
+        TBUIDCONNESSO.Text = utente(2)
+        PBGPRS.Value = Max(PBGPRS.Minimum, Min(PBGPRS.Maximum, CInt(Val(campo(9)))))
+        TBIP.Text = campo(11)
+        Dim cella() As String = Split(campo(12) & ",,", ",")
+        TBNetCode.Text = cella(0)
+        TBBSC.Text = cella(1)
+        TBLAC.Text = cella(2)
+        CBGPRSACT.Checked = Val(campo(13)) <> 0
+        TBStatoReteGSM.Text = NomeStato(STATI_GSM, campo(14))
+        TBStatoReteGPRS.Text = NomeStato(STATI_GPRS, campo(15))
+        TBDirezione.Text = campo(16)
+        CBMDC.Checked = Val(campo(17)) <> 0
+        TBStatoSD.Text = If(Val(campo(18)) <> 0, "OK", "KO")
+        TBStatoInCarica.Text = NomeStato(STATI_CARICA, campo(19))
+        TBStatoSim.Text = NomeStato(STATI_SIM, campo(20))
+        CBSIM.Checked = Val(campo(20)) <> 0
+        CBACC.Checked = Val(campo(21)) <> 0
+        TBStatoModem.Text = NomeStato(STATI_MODEM, campo(22))
+        AggiornaRealtimeSPN(campo(23))
+
+        Dim sensori As New Dictionary(Of String, TextBox) From {{"G_VBint", TBTensioneInterna}, {"G_VBext", TBTensioneEsterna}, {"G_VAux", TBAI05vMELVARIA}, {"G[X]", TBAIX}, {"G[Y]", TBAIY}, {"G[Z]", TBAIZ}}
+        For Each sensore In sensori
+            LeggiCaselle(0, "09", sensore.Key, 0, sensore.Value)
+        Next
+        Dim gx As Double = Val(TBAIX.Text.Replace(GetSeparator(), "."))
+        Dim gy As Double = Val(TBAIY.Text.Replace(GetSeparator(), "."))
+        Dim gz As Double = Val(TBAIZ.Text.Replace(GetSeparator(), "."))
+        Dim roll As Integer = CInt(Atan2(gy, gz) * 180 / PI)
+        Dim pitch As Integer = CInt(Atan2(-gx, Sqrt(gy * gy + gz * gz)) * 180 / PI)
+        TBRoll.Text = roll
+        TBPitch.Text = pitch
+        If roll <> RollOld Or pitch <> PitchOld Then
+            RollOld = roll
+            PitchOld = pitch
+            m_x = roll
+            m_y = pitch
+            PperPos.Invalidate()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The name at the code's place in a list of states, or the code itself where the list has none.
+    ''' </summary>
+    Private Function NomeStato(ByVal nomi() As String, ByVal codice As String) As String
+        Return If(IsNumeric(codice) AndAlso Val(codice) >= 0 AndAlso Val(codice) < nomi.Length, nomi(CInt(Val(codice))), codice)
+    End Function
+
+    ''' <summary>
+    ''' A record's "ddmm.mmmm,H" in decimal degrees with "." (negative unless H is N or E); a field
+    ''' too short to hold one gives 0.
+    ''' </summary>
+    Private Function Coordinata(ByVal testo As String) As String
+        If testo.Length < 10 Then Return "0"
+        Dim gradi As Double = Val(testo.Substring(0, testo.Length - 9)) + Val(testo.Substring(testo.Length - 9, 7)) / 60
+        If Not (testo.Contains("N") Or testo.Contains("E")) Then gradi = -gradi
+        Return Round(gradi, 6).ToString(System.Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    ''' <summary>
+    ''' One of the six health labels: Good to Allarme ripetuto by the highest alarm level 0 to 4,
+    ''' Unsupported for any other (-1 where there is no status record).
+    ''' </summary>
+    Private Sub MostraSalute(ByVal livello As Integer)
+        Dim etichette() As System.Windows.Forms.Label = {LabelHealthStatusGood, LabelHealthStatusWarning, LabelHealthStatusRepeatedWarning, LabelHealthStatusAlarm, LabelHealthStatusRepeatedAlarm}
+        For i As Integer = 0 To etichette.Length - 1
+            etichette(i).Visible = (i = livello)
+        Next
+        LabelHealthStatusUnsupported.Visible = livello < 0 Or livello >= etichette.Length
+    End Sub
+
+    ''' <summary>
+    ''' The boxes of the peripheral tab shown, from that node's registers named in FirmwareAddress.
+    ''' </summary>
+    Private Sub LeggiPeriferica()
+        Select Case TPControlMain.SelectedTab.Name
+            Case TabPageMDCIO.Name
+                LeggiCaselle(NODEMDC, "07", "MDC_IO", 1, CBDI1, CBDI2, CBDI3, CBDI4, CBDI5, CBDI6, CBDI7, CBDI8, RL1MDC, RL2MDC, RL3MDC, RL4MDC, CBJ1939, CBFSC, CheckBox1, CBRM, CBCH)
+                LeggiCaselle(NODEMDC, "09", "MDC_AI", 4, CBAI1, CBAI2, CBAI3, CBAI4, CBAI5, CBAI6, CBAI7, CBAI8, TBVin)
+                LeggiCaselle(NODEMDC, "08", "MDC_RPM", 4, TBRpmMDC)
+            Case TabPageMDCLIO.Name
+                LeggiCaselle(NODEETSDN, "07", "ETS_IO", 1, CBETSIP1, CBETSIP2, CBETSIN1, CBETSIN2, CBETSRL1, CBETSRL2, CBETSRL3)
+                LeggiCaselle(NODEETSDN, "09", "ETS_AI", 4, TBETSVin, TBETSIP3)
+            Case TabPageLettoreNFC.Name
+                LeggiCaselle(NODEETSUP, "0S", "ETS_UID", 20, TBUID)
+            Case TabPageMEA.Name
+                LeggiCaselle(NODEMEA, "08", "MEA_STATO", 4, TBMEACurrentSpeed, TBMeaCurrentPulse, TBMeaKmhSpeed, TBMeaDataErrro, TBMeaIOErr)
+            Case TabPageMTWStato.Name
+                LeggiCaselle(0, "0S", "MTW_STATO", 20, TBWifiStatoModem, TBWifiStatoRete, TBDHCP, TBIndirizzoIP, TBSubnetmask, TBGateway, TBMacAddress, LSSIDRete, LUptime, TBTotalNetworkFound, TBTotalNetworkAnalyzed)
+                CBSomeNetworkFound.Checked = Val(TBTotalNetworkFound.Text) > 0
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Fills each box from node nodo's registers of one area (07 bytes, 08 numbers, 09 decimals,
+    ''' 0S texts), the first at chiave's address and each next one passo further on: a CheckBox is
+    ''' ticked by a value other than 0, another box shows the value. The unit and the node
+    ''' connected are asked directly, the others through "R0R".
+    ''' </summary>
+    Private Sub LeggiCaselle(ByVal nodo As Integer, ByVal area As String, ByVal chiave As String, ByVal passo As Integer, ByVal ParamArray caselle() As Control)
+        Dim diretto As Boolean = nodo = 0 Or (nodo = NODEMDC And ONLYMDC) Or (nodo = NODEMEA And ONLYMEA) Or ((nodo = NODEETSUP Or nodo = NODEETSDN) And ModalitaETS)
+        Dim indirizzo As Integer = New FirmwareAddress(VERSIONECONNESSA).getAddressOf(chiave)
+        For i As Integer = 0 To caselle.Length - 1
+            Dim valore As String = RDW_Command(If(diretto, "", "R0R " & nodo & "$") & "R" & area, indirizzo + passo * i, "", False, area = "09")
+            If TypeOf caselle(i) Is CheckBox Then
+                CType(caselle(i), CheckBox).Checked = Val(valore) <> 0
+            Else
+                caselle(i).Text = valore
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The cube turned by roll (m_x) and pitch (m_y), its faces drawn from the farthest.
+    ''' </summary>
+    Private Sub PperPos_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles PperPos.Paint
+        If m_vertices Is Nothing Then Exit Sub
+        Dim punti(m_vertices.Length - 1) As Point3D
+        For i As Integer = 0 To m_vertices.Length - 1
+            punti(i) = m_vertices(i).RotateX(m_x).RotateY(m_y).RotateZ(m_z).Project(PperPos.Width, PperPos.Height, 128, 4)
+        Next
+        e.Graphics.SmoothingMode = SmoothingMode.AntiAlias
+        For Each faccia As Integer In Enumerable.Range(0, m_faces.GetLength(0)).OrderByDescending(Function(f) Enumerable.Range(0, 4).Sum(Function(k) punti(m_faces(f, k)).Z))
+            Dim angoli() As PointF = Enumerable.Range(0, 4).Select(Function(k) New PointF(punti(m_faces(faccia, k)).X, punti(m_faces(faccia, k)).Y)).ToArray()
+            e.Graphics.FillPolygon(m_brushes(faccia), angoli)
+            e.Graphics.DrawPolygon(Pens.Black, angoli)
+        Next
+    End Sub
+#End Region
+
+#Region "Realtime SPN"
+    ''' <summary>
+    ''' The chart's background colours (sfondoCounter), and one colour a new curve in turn
+    ''' (colorNumb).
+    ''' </summary>
+    Private ReadOnly coloriSfondo() As Color = {Color.White, Color.Black, Color.LightYellow, Color.LightCyan, Color.Gainsboro}
+    Private ReadOnly coloriCurve() As Color = {Color.Red, Color.Blue, Color.Green, Color.Orange, Color.Magenta, Color.Brown, Color.DarkCyan}
+    Private spessoreLinea As Single = 1
+
+    ''' <summary>
+    ''' The poll reads the tab shown (LeggiPeriferica); entering the Realtime SPN tab prepares the
+    ''' chart.
+    ''' </summary>
+    Private Sub TPControlMain_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TPControlMain.SelectedIndexChanged
+        If TPControlMain.SelectedTab IsNot TPRealSPN Then Exit Sub
+        Dim pannello As GraphPane = ZedGraphRTSPN.GraphPane
+        pannello.Title.Text = TPRealSPN.Text
+        pannello.XAxis.Title.Text = "s"
+        pannello.YAxis.Title.Text = Column3.HeaderText
+        pannello.Chart.Fill = New Fill(coloriSfondo(sfondoCounter))
+        If ComboBoxRealtimeSPNType.SelectedIndex < 0 Then ComboBoxRealtimeSPNType.SelectedIndex = selectedRTSPN_src
+        spnChartTimer.Start()
+        ZedGraphRTSPN.AxisChange()
+        ZedGraphRTSPN.Invalidate()
+    End Sub
+
+    Private Sub ComboBoxRealtimeSPNType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxRealtimeSPNType.SelectedIndexChanged
+        selectedRTSPN_src = ComboBoxRealtimeSPNType.SelectedIndex
+        currentRealtimeSPN.Clear()
+        DataGridViewRealtimeSPN.Rows.Clear()
+        ButtonResetZedGraph_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Each "code;level;value" of the record updates its SPN in currentRealtimeSPN and its grid row
+    ''' (added the first time), and adds a point to the curve of each row ticked in "Genera
+    ''' grafico", keeping at most NUD_RTSPN_maxPoints. The highest level picks the health label.
+    ''' </summary>
+    Private Sub AggiornaRealtimeSPN(ByVal elenco As String)
+        Dim massimo As Integer = 0
+        For Each voce As String In Split(elenco, "|")
+            Dim parti() As String = Split(voce, ";")
+            If parti.Length < 3 Then Continue For
+            Dim spn As New RealtimeSPN With {.code = parti(0), .alarmSt = CInt(Val(parti(1))), .value = parti(2)}
+            massimo = Max(massimo, spn.alarmSt)
+            Dim riga As Integer = currentRealtimeSPN.FindIndex(Function(s) s.code = spn.code)
+            If riga < 0 Then
+                currentRealtimeSPN.Add(spn)
+                riga = DataGridViewRealtimeSPN.Rows.Add(spn.code)
+            Else
+                currentRealtimeSPN(riga) = spn
+            End If
+            DataGridViewRealtimeSPN.Rows(riga).Cells(1).Value = NomeStato(LIVELLI_ALLARME, parti(1))
+            DataGridViewRealtimeSPN.Rows(riga).Cells(2).Value = spn.value
+        Next
+        MostraSalute(massimo)
+
+        For i As Integer = 0 To currentRealtimeSPN.Count - 1
+            If Not CBool(DataGridViewRealtimeSPN.Rows(i).Cells(3).EditedFormattedValue) Then Continue For
+            Dim curva As LineItem = ZedGraphRTSPN.GraphPane.CurveList(currentRealtimeSPN(i).code)
+            If curva Is Nothing Then
+                curva = ZedGraphRTSPN.GraphPane.AddCurve(currentRealtimeSPN(i).code, New PointPairList, coloriCurve(colorNumb Mod coloriCurve.Length), SymbolType.Circle)
+                colorNumb += 1
+                curva.Line.Width = spessoreLinea
+                curva.Symbol.IsVisible = CheckBoxPallino.Checked
+            End If
+            curva.AddPoint(spnChartTimer.Elapsed.TotalSeconds, Val(currentRealtimeSPN(i).value))
+            While curva.Points.Count > NUD_RTSPN_maxPoints.Value
+                CType(curva.Points, IPointListEdit).RemoveAt(0)
+            End While
+        Next
+        ZedGraphRTSPN.AxisChange()
+        ZedGraphRTSPN.Invalidate()
+    End Sub
+
+    Private Sub ButtonResetZedGraph_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonResetZedGraph.Click
+        ZedGraphRTSPN.GraphPane.CurveList.Clear()
+        colorNumb = 0
+        spnChartTimer.Restart()
+        ZedGraphRTSPN.AxisChange()
+        ZedGraphRTSPN.Invalidate()
+    End Sub
+
+    Private Sub ButtonSfondo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPrevSfondo.Click, ButtonNextSfondo.Click
+        sfondoCounter = (sfondoCounter + If(sender Is ButtonNextSfondo, 1, coloriSfondo.Length - 1)) Mod coloriSfondo.Length
+        ZedGraphRTSPN.GraphPane.Chart.Fill = New Fill(coloriSfondo(sfondoCounter))
+        ZedGraphRTSPN.Invalidate()
+    End Sub
+
+    Private Sub ButtonSpessore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSmilza.Click, ButtonIngrossa.Click
+        spessoreLinea = Max(1, spessoreLinea + If(sender Is ButtonIngrossa, 1, -1))
+        For Each curva As LineItem In ZedGraphRTSPN.GraphPane.CurveList
+            curva.Line.Width = spessoreLinea
+        Next
+        ZedGraphRTSPN.Invalidate()
+    End Sub
+
+    Private Sub CheckBoxPallino_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxPallino.CheckedChanged
+        For Each curva As LineItem In ZedGraphRTSPN.GraphPane.CurveList
+            curva.Symbol.IsVisible = CheckBoxPallino.Checked
+        Next
+        ZedGraphRTSPN.Invalidate()
+    End Sub
+#End Region
+
 End Class
