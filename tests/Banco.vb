@@ -15,6 +15,15 @@ Module Banco
         LibraryMELVARIA.SocketUnita = New Net.Sockets.TcpClient("127.0.0.1", unita.Porta)
     End Sub
 
+    ''' <summary>Shows the main window and starts it on unita over TCP, as a user does.</summary>
+    Sub Avvia(finestra As Main, unita As Unita)
+        finestra.Show()
+        finestra.CBConnSock.Checked = True
+        finestra.TBIPSocket.Text = "127.0.0.1"
+        finestra.TBPortSocket.Text = CStr(unita.Porta)
+        finestra.BStart.PerformClick()
+    End Sub
+
     Sub Scollega(unita As Unita)
         If LibraryMELVARIA.SocketUnita IsNot Nothing Then LibraryMELVARIA.SocketUnita.Close()
         LibraryMELVARIA.SocketUnita = Nothing

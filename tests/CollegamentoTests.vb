@@ -64,11 +64,7 @@ Public Class CollegamentoTests
     Public Sub StartSiCollegaInTcpEMostraLaVersione()
         Dim unita As Unita = NuovaUnita()
         Using finestra As Main = MELVARIA.My.MyProject.Forms.Main
-            finestra.Show()
-            finestra.CBConnSock.Checked = True
-            finestra.TBIPSocket.Text = "127.0.0.1"
-            finestra.TBPortSocket.Text = CStr(unita.Porta)
-            finestra.BStart.PerformClick()
+            Avvia(finestra, unita)
             Try
                 Assert.True(finestra.BStop.Visible)
                 Assert.Contains("219A", finestra.Text)
