@@ -396,4 +396,16 @@ Partial Public Class Main
     End Sub
 #End Region
 
+#Region "Finestre Firmware"
+    ''' <summary>
+    ''' Opens the firmware update. After R98 the unit answers nothing else, so the poll stays stopped
+    ''' while the window is open, and starts again when it closes if it was running.
+    ''' </summary>
+    Private Sub BGestioneFirmware_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BGestioneFirmware.Click
+        If Timer.Enabled Then AddHandler FirmwareUpdater.FormClosed, Sub() Timer.Start()
+        Timer.Stop()
+        FirmwareUpdater.Show()
+    End Sub
+#End Region
+
 End Class

@@ -203,7 +203,7 @@ Module UpdateFirmware
         If TestoRitorno = "?" Or TestoRitorno = "KO" Then
           If err < 5 Then
             i = i - 1
-            If i <> 0 Then FirmwareUpdater.PBFU.Value -= 1
+            If i <> -1 Then FirmwareUpdater.PBFU.Value -= 1
             err = err + 1
             Continue For
           End If
@@ -217,7 +217,7 @@ Module UpdateFirmware
                 Return "KO"
               Case MsgBoxResult.Retry
                 i = i - 1
-                If i <> 0 Then FirmwareUpdater.PBFU.Value -= 1
+                If i <> -1 Then FirmwareUpdater.PBFU.Value -= 1
                 Continue For
             End Select
           End If

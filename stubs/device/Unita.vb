@@ -95,9 +95,15 @@ Partial Public Class Unita
         Dim indirizzo As String = If(parti.Length > 1, parti(1), "")
         Dim valore As String = If(parti.Length > 2, parti(2), "")
         SyncLock blocco
+            ' In the bootloader a node answers only the update's commands.
+            If NelBootloader.Contains(nodo) AndAlso Not {"R00", "R99", "R98", "F91", "F92"}.Contains(comando) Then Return Nothing
             Select Case comando
                 Case "R00"
-                    Return Modelli(nodo) & "|" & Versione & "|" & Seriale & vbCr
+                    Return Modelli(nodo) & If(NelBootloader.Contains(nodo), " BT", "") & "|" & Versione & "|" & Seriale & vbCr
+                Case "R98"
+                    Return EntraNelBootloader(nodo)
+                Case "F91", "F92"
+                    Return RiceviBlocco(nodo, comando, indirizzo, valore)
                 Case "R99"
                     Return VersioneBootloader & vbCr
                 Case "L02"

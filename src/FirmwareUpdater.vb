@@ -1,0 +1,41 @@
+Public Class FirmwareUpdater
+
+    ''' <summary>
+    ''' The target of the update, one for each choice of CBDestinazione: Avvia sets them and
+    ''' UpdateFirmware reads them.
+    ''' </summary>
+    Public AggiornaProgrammaPrincipale, AggiornaBootloader, AggiornaMDC, AggiornaBTMDC, AggiornaETSDN, AggiornaMEA, AggiornaETSUP As Boolean
+
+    Private Sub FirmwareUpdater_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            Main.int_trad.Load_Traduzioni(Me, Main.language, Main.ShowTags)
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+        CBDestinazione.SelectedIndex = 0
+    End Sub
+
+    Private Sub BSfoglia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BSfoglia.Click
+        If OFDFirmware.ShowDialog() = DialogResult.OK Then TBFile.Text = OFDFirmware.FileName
+    End Sub
+
+    Private Sub BAvvia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAvvia.Click
+        AggiornaProgrammaPrincipale = CBDestinazione.SelectedIndex = 0
+        AggiornaBootloader = CBDestinazione.SelectedIndex = 1
+        AggiornaMDC = CBDestinazione.SelectedIndex = 2
+        AggiornaBTMDC = CBDestinazione.SelectedIndex = 3
+        AggiornaETSDN = CBDestinazione.SelectedIndex = 4
+        AggiornaMEA = CBDestinazione.SelectedIndex = 5
+        AggiornaETSUP = CBDestinazione.SelectedIndex = 6
+        LeggiFirmware(TBFile.Text)
+        CaricaFirmware()
+    End Sub
+
+    ''' <summary>
+    ''' CaricaFirmware runs on the window's own thread: the window is drawn again at each block, so
+    ''' that the counters and the bar show the progress while the blocks go out.
+    ''' </summary>
+    Private Sub TBBInviati_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBBInviati.TextChanged
+        Refresh()
+    End Sub
+End Class
