@@ -32,10 +32,10 @@ Public Class FirmwareUpdater
     End Sub
 
     ''' <summary>
-    ''' CaricaFirmware runs on the window's own thread: the window is drawn again at each block, so
-    ''' that the counters and the bar show the progress while the blocks go out.
+    ''' CaricaFirmware runs on the window's own thread: each counter is drawn again as soon as it
+    ''' changes, so that the window shows the progress while the blocks go out.
     ''' </summary>
-    Private Sub TBBInviati_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBBInviati.TextChanged
-        Refresh()
+    Private Sub TBBInviati_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBBInviati.TextChanged, TBBTotali.TextChanged
+        CType(sender, Control).Refresh()
     End Sub
 End Class

@@ -1,8 +1,8 @@
 ' The firmware update of the unit stand-in (see Unita.vb). R98 puts a node in its bootloader, where
-' it answers only R00 (with "BT" in the model), R99 and the blocks: "F91 hex index" for the program,
-' "F92 hex index" for the bootloader, 256 bytes a block. Each block is acknowledged with "OK" and
-' kept in the order it comes; block 0, which comes last, ends the update and the node leaves the
-' bootloader. A block outside the bootloader, or the one chosen to be refused, gets "?".
+' it answers only R00 (with "BT" in the model), R98, R99 and the blocks: "F91 hex index" for the
+' program, "F92 hex index" for the bootloader, 256 bytes a block. Each block is acknowledged with
+' "OK" and kept in the order it comes; block 0, which comes last, ends the update and the node
+' leaves the bootloader. A block outside the bootloader, or the one chosen to be refused, gets "?".
 
 Partial Public Class Unita
     ''' <summary>The nodes that are in their bootloader.</summary>
