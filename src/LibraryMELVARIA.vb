@@ -147,4 +147,19 @@ Module LibraryMELVARIA
     End Function
 #End Region
 
+#Region "Utenti"
+    ''' <summary>
+    ''' Names of the unit's outputs, one row each in the profile grid of Utenti: all 12 from
+    ''' firmware 217J, the first 10 before.
+    ''' </summary>
+    Public OUT_NAME() As String = {"OUT1", "OUT2", "OUT3", "OUT4", "OUT5", "OUT6", "OUT7", "OUT8", "OUT9", "OUT10", "OUT11", "OUT12"}
+
+    ''' <summary>
+    ''' True when bit number bit (0 is the lowest) of value is set.
+    ''' </summary>
+    Public Function Intobit(ByVal value As Long, ByVal bit As Integer) As Boolean
+        Return (value >> bit And 1) = 1
+    End Function
+#End Region
+
 End Module

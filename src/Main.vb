@@ -396,4 +396,11 @@ Partial Public Class Main
     End Sub
 #End Region
 
+#Region "Finestre Utenti"
+    Private Sub BGestioneUtenti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BGestioneUtenti.Click
+        Utenti.Show()
+        Utenti.BringToFront()
+    End Sub
+#End Region
+
 End Class
