@@ -103,6 +103,13 @@ Partial Public Class Unita
                 Case "L02"
                     Salva()
                     Return "OK" & vbCr
+                Case "R71"
+                    Return CodiceLettore(nodo, indirizzo) & vbCr
+                Case "R73"
+                    Return LeggiProfilo(nodo, indirizzo) & vbCr
+                Case "W73"
+                    ScriviProfilo(nodo, indirizzo, valore)
+                    Return valore & vbCr
             End Select
             If comando.Length = 3 AndAlso comando.StartsWith("R") Then
                 Return Leggi(nodo, comando.Substring(1), indirizzo) & vbCr
