@@ -561,7 +561,7 @@ Public Class Utenti
 
   Private Sub BEliminaUtente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BEliminaUtente.Click
     Try
-      If MsgBox(Main.int_trad.Get_String_From_Tag("ST104", "Sicuri di voler eleminiare l'utente selezionato?") & " " & vbCr & Main.int_trad.Get_String_From_Tag("ST105", "Nome Utente:") & " " & DGWGestioneUtenti.CurrentRow.Cells(1).Value, vbYesNo) = vbNo Then
+      If MsgBox(Main.int_trad.Get_String_From_Tag("ST104", "Sicuri di voler eleminiare l'utente selezionato?") & " " & vbCr & Main.int_trad.Get_String_From_Tag("ST105", "Nome Utente:") & " " & DGWGestioneUtenti.CurrentRow.Cells(2).Value, vbYesNo) = vbNo Then
         Exit Sub
       End If
       DisableAll()
@@ -727,15 +727,7 @@ Public Class Utenti
                       , val >> 8 And &H1 _
                       , val >> 9 And &H1 _
                       , val >> 10 And &H1 _
-                      , val >> 11 And &H1 _
-                      , val >> 12 And &H1 _
-                      , val >> 13 And &H1 _
-                      , val >> 14 And &H1 _
-                      , val >> 15 And &H1 _
-                      , val >> 16 And &H1 _
-                      , val >> 17 And &H1 _
-                      , val >> 18 And &H1 _
-                      , val >> 19 And &H1)
+                      , val >> 11 And &H1)
     Next
   End Sub
 
