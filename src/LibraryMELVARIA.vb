@@ -62,6 +62,54 @@ Module LibraryMELVARIA
     End Function
 #End Region
 
+#Region "MDC"
+    ''' <summary>
+    ''' The MDC's counters (T total, F fiscal): revolutions, thousands and millions of them,
+    ''' minutes and hours. GiriT keeps R05's reply as it came until it is rounded.
+    ''' </summary>
+    Public GiriT As String = ""
+    Public KgiriT As Long
+    Public MgiriT As Long
+    Public GiriF As Long
+    Public KgiriF As Long
+    Public MgiriF As Long
+    Public MinutiT As Long
+    Public OreT As Long
+    Public MinutiF As Long
+    Public OreF As Long
+
+    ''' <summary>
+    ''' The MDC's I/O settings: engine start threshold, source of the revolutions (CBMDCSorgenteGiri
+    ''' index), dividers of inputs 7 and 8, and the input that starts the fiscal counters (+10 when
+    ''' it counts on the negative level).
+    ''' </summary>
+    Public StartGiriMotore As Integer
+    Public SorgenteGiri As Integer
+    Public DivI7 As Integer
+    Public DivI8 As Integer
+    Public StartContatoriFiscali As Integer
+
+    ''' <summary>The nine channel gains of the MDC.</summary>
+    Public Gain(8) As Double
+
+    ''' <summary>
+    ''' The ten CAN messages the MDC generates: ID (hex), source, start bit, length, multiplier,
+    ''' offset and interval.
+    ''' </summary>
+    Public CanGen(9, 6) As String
+
+    ''' <summary>
+    ''' The MDC's clock as read ("dd/mm/yyyy", "hh:mm:ss") or as packed for W30, and 1 when it
+    ''' takes the time from the unit.
+    ''' </summary>
+    Public MDCRTCData As String = ""
+    Public MDCRTCOra As String = ""
+    Public MDCRTCOraDaMELVARIA As Integer
+
+    ''' <summary>Firmware version of the MDC: the digits of its R00's version field.</summary>
+    Public VERSIONECONNESSAMDC As Integer
+#End Region
+
 #Region "Collegamento"
     ''' <summary>
     ''' The TCP link of a remote connection to TBIPSocket:TBPortSocket, Nothing when closed.

@@ -396,4 +396,11 @@ Partial Public Class Main
     End Sub
 #End Region
 
+#Region "Finestre MDC"
+    Private Sub BSettingMDC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BSettingMDC.Click
+        SettingMDC.Show()
+        SettingMDC.BringToFront()
+    End Sub
+#End Region
+
 End Class
