@@ -954,6 +954,7 @@ Partial Class SettingMDC
         'CanGenSource
         '
         Me.CanGenSource.HeaderText = "Source"
+        Me.CanGenSource.Items.AddRange(New Object() {"CM01", "CM02", "CM03", "CM04", "CM05", "CM06", "CM07", "CM08", "CM09", "CM10", "CM11", "CM12", "CM13", "CM14", "CM15", "CM16", "CM17", "CM18", "CM19", "CM20", "CM21", "CM22", "CM23", "CM24", "CM25", "CM26", "CM27", "CM28", "CM29", "CM30", "CM31", "CM32", "CM33", "CM34", "CM35", "CM36", "CM37", "CM38", "CM39", "CM40", "CM41", "CM42", "CM43", "CM44", "CM45", "CM46", "CM47", "CM48", "CM49", "CM50", "Non Usato"})
         Me.CanGenSource.Name = "CanGenSource"
         Me.CanGenSource.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
         Me.CanGenSource.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic

@@ -270,6 +270,8 @@ Public Class SettingMDC
             Call MDCRRTC()
             GBPB.Visible = False
             GBMDCSetupRTC.Visible = True
+            TBRTCData.Text = MDCRTCData
+            TBRTCOra.Text = MDCRTCOra
 
             Main.Timer.Start()
             EnableAll()
@@ -352,6 +354,8 @@ Public Class SettingMDC
             DisableAll()
             Main.Timer.Stop()
             Call MDCRRTC()
+            TBRTCData.Text = MDCRTCData
+            TBRTCOra.Text = MDCRTCOra
             Main.Timer.Start()
             EnableAll()
 

@@ -103,6 +103,10 @@ Partial Public Class Unita
                 Case "L02"
                     Salva()
                     Return "OK" & vbCr
+                Case "R30"
+                    Return LeggiOrologio(nodo) & vbCr
+                Case "W30"
+                    Return ImpostaOrologio(nodo, If(valore = "", indirizzo, valore)) & vbCr
             End Select
             If comando.Length = 3 AndAlso comando.StartsWith("R") Then
                 Return Leggi(nodo, comando.Substring(1), indirizzo) & vbCr
