@@ -118,6 +118,11 @@ Partial Public Class Unita
                 Case "W73"
                     ScriviProfilo(nodo, indirizzo, valore)
                     Return valore & vbCr
+
+                Case "R30"
+                    Return LeggiOrologio(nodo) & vbCr
+                Case "W30"
+                    Return ImpostaOrologio(nodo, If(valore = "", indirizzo, valore)) & vbCr
             End Select
             If comando.Length = 3 AndAlso comando.StartsWith("R") Then
                 Return Leggi(nodo, comando.Substring(1), indirizzo) & vbCr
