@@ -362,6 +362,19 @@ Partial Public Class Main
             If SerialPortUart.IsOpen Then SerialPortUart.Close()
             If SocketUnita IsNot Nothing Then SocketUnita.Close()
             SocketUnita = Nothing
+            If SerialPortModem.IsOpen Then
+                If LavoraChiamataDati Then
+                    ' Back to command mode (one second of silence each side of "+++"), then hang up.
+                    Sleep(1100)
+                    SerialPortModem.Write("+++")
+                    Sleep(1100)
+                    ComandoModem("ATH", 2000)
+                    LStatoChiamata.Text = ""
+                End If
+                SerialPortModem.Close()
+            End If
+            LavoraChiamataDati = False
+            ModemInizializzato = False
         Catch ex As Exception
             AggiornaLog(ex)
         End Try
@@ -394,6 +407,110 @@ Partial Public Class Main
         If trx = 1 Then PicRX.BackgroundImage = My.Resources.pallina_nera
         If trx > 0 Then trx -= 1
     End Sub
+#End Region
+
+#Region "Connessione remota"
+    ''' <summary>
+    ''' Fills DGWSocket from the list of remote units at My.Settings.IndirizzoListaUnita: plain text,
+    ''' one unit a line, the fields in the grid's column order separated by tabs.
+    ''' </summary>
+    Private Sub BLeggiFromServer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BLeggiFromServer.Click
+        Try
+            Dim lista As String
+            Using client As New Net.WebClient With {.Encoding = System.Text.Encoding.UTF8}
+                lista = client.DownloadString(My.Settings.IndirizzoListaUnita)
+            End Using
+            DGWSocket.Rows.Clear()
+            For Each riga As String In lista.Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+                DGWSocket.Rows.Add(riga.TrimEnd(ControlChars.Cr).Split(ControlChars.Tab))
+            Next
+        Catch ex As Exception
+            AggiornaLog(ex)
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub BSocketSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BSocketSetting.Click
+        Dim indirizzo As String = InputBox(int_trad.Get_String_From_Tag("ST510", "Indirizzo web della lista delle unità remote"), BSocketSetting.Text, My.Settings.IndirizzoListaUnita)
+        If indirizzo = "" Then Exit Sub
+        My.Settings.IndirizzoListaUnita = indirizzo
+        My.Settings.Save()
+    End Sub
+
+    Private Sub DGWSocket_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DGWSocket.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
+        TBIPSocket.Text = CStr(DGWSocket.Rows(e.RowIndex).Cells(DGWSOCKIP.Index).Value)
+        TBNumero.Text = CStr(DGWSocket.Rows(e.RowIndex).Cells(DGWSOCKTEL.Index).Value)
+    End Sub
+
+    Private Sub CBCom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBCom.Click
+        Dim scelta As String = CBCom.Text
+        CBCom.Items.Clear()
+        CBCom.Items.AddRange(SerialPort.GetPortNames())
+        CBCom.Text = scelta
+    End Sub
+
+    ''' <summary>
+    ''' The data call: opens SerialPortModem on CBCom, initialises the modem, dials TBNumero and, once
+    ''' connected, works through the modem as after Start. LStatoChiamata tells how it goes.
+    ''' </summary>
+    Private Sub BChiamaMDXVolante_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BChiamaMDXVolante.Click
+        Dim numero As String = TBNumero.Text.Trim()
+        If numero = "" Then
+            LStatoChiamata.Text = int_trad.Get_String_From_Tag("ST511", "Inserire il numero da chiamare")
+            Exit Sub
+        End If
+        BChiamaMDXVolante.Enabled = False
+        Try
+            If Not SerialPortModem.IsOpen Then
+                SerialPortModem.PortName = CBCom.Text
+                SerialPortModem.Open()
+            End If
+            If Not ModemInizializzato Then
+                StatoChiamata(int_trad.Get_String_From_Tag("ST512", "Inizializzazione modem..."))
+                ModemInizializzato = ComandoModem("ATE0V1", 2000) = "OK"
+                If Not ModemInizializzato Then Throw New Exception(int_trad.Get_String_From_Tag("ST513", "Il modem non risponde"))
+            End If
+            StatoChiamata(int_trad.Get_String_From_Tag("ST514", "Chiamata in corso...") & " " & numero)
+            ' The dial runs beside the window, which keeps answering meanwhile.
+            Dim chiamata As Task(Of String) = Task.Run(Function() ComandoModem("ATD" & numero, 60000))
+            While Not chiamata.IsCompleted
+                Application.DoEvents()
+                Sleep(10)
+            End While
+            If Not chiamata.Result.StartsWith("CONNECT") Then
+                Throw New Exception(int_trad.Get_String_From_Tag("ST515", "Chiamata non riuscita:") & " " & chiamata.Result)
+            End If
+            StatoChiamata(chiamata.Result)
+            LavoraChiamataDati = True
+            AvviaSessione()
+        Catch ex As Exception
+            AggiornaLog(ex)
+            ChiudiCollegamento()
+            LStatoChiamata.Text = ex.Message
+        End Try
+        BChiamaMDXVolante.Enabled = True
+    End Sub
+
+    Private Sub StatoChiamata(ByVal testo As String)
+        LStatoChiamata.Text = testo
+        LStatoChiamata.Refresh()
+    End Sub
+
+    ''' <summary>
+    ''' Sends an AT command to the modem and gives its result line (OK, ERROR, CONNECT..., NO
+    ''' CARRIER...), skipping the echo of the command, or "" when none comes within attesa ms.
+    ''' </summary>
+    Private Function ComandoModem(ByVal comando As String, ByVal attesa As Integer) As String
+        SerialPortModem.DiscardInBuffer()
+        SerialPortModem.Write(comando & vbCr)
+        Dim orologio As Stopwatch = Stopwatch.StartNew()
+        Do While orologio.ElapsedMilliseconds < attesa
+            Dim riga As String = LeggiFino(SerialPortModem.BaseStream, vbCrLf, attesa - CInt(orologio.ElapsedMilliseconds)).Trim()
+            If riga <> "" And riga <> comando Then Return riga
+        Loop
+        Return ""
+    End Function
 #End Region
 
 End Class

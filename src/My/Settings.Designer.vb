@@ -73,6 +73,18 @@ Namespace My
                 Me("skpw") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:301/")>  _
+        Public Property IndirizzoListaUnita() As String
+            Get
+                Return CType(Me("IndirizzoListaUnita"),String)
+            End Get
+            Set
+                Me("IndirizzoListaUnita") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

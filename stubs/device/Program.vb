@@ -1,4 +1,5 @@
 ' Starts the unit stand-in: Device <port> [--model M] [--version V] [--serial S] [--memory file]
+' [--phone N]; the list of remote units is served on HTTP port+1, the modem listens on port+2.
 Module Program
     Sub Main(args As String())
         Dim opzioni As New Dictionary(Of String, String)
@@ -9,8 +10,11 @@ Module Program
         If opzioni.ContainsKey("--model") Then unita.Modelli(0) = opzioni("--model")
         If opzioni.ContainsKey("--version") Then unita.Versione = opzioni("--version")
         If opzioni.ContainsKey("--serial") Then unita.Seriale = opzioni("--serial")
+        If opzioni.ContainsKey("--phone") Then unita.Telefono = opzioni("--phone")
+        unita.PortaWeb = CInt(args(0)) + 1
+        unita.PortaModem = CInt(args(0)) + 2
         unita.Avvia()
-        Console.WriteLine("Unit stand-in on 127.0.0.1:" & args(0))
+        Console.WriteLine("Unit stand-in on 127.0.0.1:" & args(0) & ", list on http://127.0.0.1:" & unita.PortaWeb & "/, modem on port " & unita.PortaModem)
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
     End Sub
 End Module

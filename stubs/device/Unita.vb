@@ -32,22 +32,32 @@ Partial Public Class Unita
     End Sub
 
     Public Sub Avvia()
-        ascoltatore = New TcpListener(IPAddress.Loopback, Porta)
-        ascoltatore.Start()
-        Porta = CType(ascoltatore.LocalEndpoint, IPEndPoint).Port
-        Dim t As New Thread(AddressOf Accetta) With {.IsBackground = True}
-        t.Start()
+        ascoltatore = Ascolta(Porta, Sub(cliente) Servi(cliente))
+        ascoltatoreModem = Ascolta(PortaModem, Sub(cliente) Servi(cliente, True))
+        ascoltatoreWeb = Ascolta(PortaWeb, AddressOf ServiLista)
     End Sub
 
     Public Sub Ferma()
         ascoltatore.Stop()
+        ascoltatoreModem.Stop()
+        ascoltatoreWeb.Stop()
     End Sub
 
-    Private Sub Accetta()
+    ''' <summary>Listens on 127.0.0.1:porta (0 takes a free one, set here); servi answers each client.</summary>
+    Private Function Ascolta(ByRef porta As Integer, servi As Action(Of TcpClient)) As TcpListener
+        Dim l As New TcpListener(IPAddress.Loopback, porta)
+        l.Start()
+        porta = CType(l.LocalEndpoint, IPEndPoint).Port
+        Dim t As New Thread(Sub() Accetta(l, servi)) With {.IsBackground = True}
+        t.Start()
+        Return l
+    End Function
+
+    Private Sub Accetta(ascoltatore As TcpListener, servi As Action(Of TcpClient))
         Try
             Do
                 Dim cliente As TcpClient = ascoltatore.AcceptTcpClient()
-                Dim t As New Thread(Sub() Servi(cliente)) With {.IsBackground = True}
+                Dim t As New Thread(Sub() servi(cliente)) With {.IsBackground = True}
                 t.Start()
             Loop
         Catch ex As SocketException
@@ -55,11 +65,15 @@ Partial Public Class Unita
         End Try
     End Sub
 
-    ''' <summary>One request line ended by CR (LF is ignored), one reply ended by CR.</summary>
-    Private Sub Servi(cliente As TcpClient)
+    ''' <summary>
+    ''' One request line ended by CR (LF is ignored), one reply ended by CR. Through the modem the
+    ''' AT commands come first (RispondiModem).
+    ''' </summary>
+    Private Sub Servi(cliente As TcpClient, Optional modem As Boolean = False)
         Using cliente
             Dim flusso As NetworkStream = cliente.GetStream()
             Dim riga As New Text.StringBuilder
+            Dim comandi As Boolean = modem
             Try
                 Do
                     Dim b As Integer = flusso.ReadByte()
@@ -69,7 +83,7 @@ Partial Public Class Unita
                         riga.Append(ChrW(b))
                         Continue Do
                     End If
-                    Dim risposta As String = Rispondi(riga.ToString())
+                    Dim risposta As String = If(modem, RispondiModem(riga.ToString(), comandi), Rispondi(riga.ToString()))
                     riga.Clear()
                     If risposta Is Nothing Then Continue Do
                     Dim dati() As Byte = Text.Encoding.GetEncoding(28591).GetBytes(risposta)
