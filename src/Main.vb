@@ -471,7 +471,7 @@ Partial Public Class Main
                 ModemInizializzato = ComandoModem("ATE0V1", 2000) = "OK"
                 If Not ModemInizializzato Then Throw New Exception(int_trad.Get_String_From_Tag("ST513", "Il modem non risponde"))
             End If
-            StatoChiamata(int_trad.Get_String_From_Tag("ST514", "Chiamata in corso...") & " " & numero)
+            StatoChiamata(int_trad.Get_String_From_Tag("ST514", "Chiamata") & " " & numero & "...")
             ' The dial runs beside the window, which keeps answering meanwhile.
             Dim chiamata As Task(Of String) = Task.Run(Function() ComandoModem("ATD" & numero, 60000))
             While Not chiamata.IsCompleted
@@ -479,7 +479,7 @@ Partial Public Class Main
                 Sleep(10)
             End While
             If Not chiamata.Result.StartsWith("CONNECT") Then
-                Throw New Exception(int_trad.Get_String_From_Tag("ST515", "Chiamata non riuscita:") & " " & chiamata.Result)
+                Throw New Exception(If(chiamata.Result = "", int_trad.Get_String_From_Tag("ST515", "Nessuna risposta"), chiamata.Result))
             End If
             StatoChiamata(chiamata.Result)
             LavoraChiamataDati = True

@@ -61,7 +61,7 @@ Public Class RemotoTests
                 ' Hung up: the modem takes AT commands again, and another number does not answer.
                 finestra.TBNumero.Text = "999"
                 finestra.BChiamaMDXVolante.PerformClick()
-                Assert.Equal("Chiamata non riuscita: NO CARRIER", finestra.LStatoChiamata.Text)
+                Assert.Equal("NO CARRIER", finestra.LStatoChiamata.Text)
                 Assert.False(finestra.SerialPortModem.IsOpen)
             Finally
                 socat.Kill()
