@@ -1,5 +1,7 @@
 ' Starts the unit stand-in: Device <port> [--model M] [--version V] [--serial S] [--memory file]
 '                      [--refuse block] [--refusals n]
+
+' [--phone N]; the list of remote units is served on HTTP port+1, the modem listens on port+2.
 Module Program
     Sub Main(args As String())
         Dim opzioni As New Dictionary(Of String, String)
@@ -12,8 +14,12 @@ Module Program
         If opzioni.ContainsKey("--serial") Then unita.Seriale = opzioni("--serial")
         If opzioni.ContainsKey("--refuse") Then unita.BloccoRifiutato = CInt(opzioni("--refuse"))
         If opzioni.ContainsKey("--refusals") Then unita.Rifiuti = CInt(opzioni("--refusals"))
+
+        If opzioni.ContainsKey("--phone") Then unita.Telefono = opzioni("--phone")
+        unita.PortaWeb = CInt(args(0)) + 1
+        unita.PortaModem = CInt(args(0)) + 2
         unita.Avvia()
-        Console.WriteLine("Unit stand-in on 127.0.0.1:" & args(0))
+        Console.WriteLine("Unit stand-in on 127.0.0.1:" & args(0) & ", list on http://127.0.0.1:" & unita.PortaWeb & "/, modem on port " & unita.PortaModem)
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
     End Sub
 End Module
