@@ -76,6 +76,41 @@ Public Class FirmwareAddress
 
 
         End If
+
+        ' Addresses the sources do not give, the same for every version. Each value is read and
+        ' written through its name: a string takes 50 bytes (R0S/W0S), a number 1, 2 or 4 bytes
+        ' (R07, R08, R04) and a decimal 4 (R09).
+        AggiungiBlocco(56000, "Host:50", "Dir:50", "User:50", "Code:50", "Psw:50", "Port:2", "PortaSocket:2",
+                       "MaxPostSize:4", "maxoldday:2", "CHIP:1", "HREN:1", "ShTrLo:1", "RChProf:1", "MOD_INVIO:1",
+                       "MAX_ATTEMP_FILE_DELETE:1", "OLD_FILE_ACTION:1", "DUMMYACT:1", "HTTPS:1",
+                       "TRAFFIC_CONTROL_ENABLED:1", "TRAFFIC_CONTROL_VALUE:4")
+        AggiungiBlocco(56300, "GAccel:1", "YAccel:1", "RMDelay:2", "RMSensibilita:2")
+        AggiungiBlocco(56400, "Check2DFix:1", "Check3DFix:1", "CheckNSat:1", "CheckOnly3DFix:1", "CheckNSatConf:1",
+                       "AnalisiVarGPS:1", "GPSMinimumSpeed:1", "LVSRPreventOffline:1", "LVSREnable:1",
+                       "LVSROverspeedOffset:1", "Check2DPDOP:4", "Check2DVDOP:4", "Check2DHDOP:4", "Check3DPDOP:4",
+                       "Check3DVDOP:4", "Check3DHDOP:4", "GenLogLimit:2", "DeltaAcc:2", "LVSRValueTimeout:2",
+                       "LVSROverspeedDelay:2")
+        AggiungiBlocco(56500, "MDTWKE:1", "MDTQON:1", "MDTLOGOUT:1", "SourceComparatore:1", "SourceSPNComparatore:1",
+                       "PolComparat:1", "QONSourceComparatore:1", "QONSourceSPNComparatore:1", "QONPolComparat:1",
+                       "LOGOUTSourceComparatore:1", "LOGOUTSourceSPNComparatore:1", "LOGOUTPolComparat:1",
+                       "compSPNEnaWRK:1", "compSPNEnaQON:1", "compSPNEnaLogout:1", "compSPNTypeWRK:1",
+                       "compSPNTypeQON:1", "compSPNTypeLogout:1", "compSPNSourceWRK:1", "compSPNSourceQON:1",
+                       "compSPNSourceLogout:1", "iWrkOpzMode:1", "iQonOpzMode:1", "iLogoutOpzMode:1", "WRK_ABS_SEL:1",
+                       "QON_ABS_SEL:1", "LOGOUT_ABS_SEL:1", "CONTATORE_AUX_SEL:1", "MELVARIASourceOreGiri:1",
+                       "SourceSogliaWKE:4", "SourceSogliaQON:4", "SourceSogliaLOGOUT:4", "TIMER_WRK_ON:2",
+                       "TIMER_WRK_OFF:2", "TIMER_QON_ON:2", "TIMER_QON_OFF:2", "TIMER_LOGOUT_OFF:2",
+                       "LOAD_TIMER_CONT_COMP_ON:2", "LOAD_TIMER_CONT_COMP_OFF:2")
+    End Sub
+
+    ''' <summary>
+    ''' Gives the fields "name:bytes" consecutive addresses from inizio, in the order given.
+    ''' </summary>
+    Private Sub AggiungiBlocco(inizio As Integer, ParamArray campi() As String)
+        For Each campo As String In campi
+            Dim parti() As String = campo.Split(":"c)
+            addressList.Add(parti(0), inizio)
+            inizio += CInt(parti(1))
+        Next
     End Sub
 
     ''' <summary>

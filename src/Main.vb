@@ -396,4 +396,11 @@ Partial Public Class Main
     End Sub
 #End Region
 
+#Region "Finestre Setting"
+    Private Sub BMDTSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BMDTSetting.Click
+        Setting.Show()
+        Setting.Focus()
+    End Sub
+#End Region
+
 End Class

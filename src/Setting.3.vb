@@ -86,4 +86,35 @@ Partial Public Class Setting
 
     End Sub
 
+    Private components As System.ComponentModel.IContainer
+
+    Private Sub Setting_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            Main.int_trad.Load_Traduzioni(Me, Main.language, Main.ShowTags)
+            LoadLang()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+        ' The SMS gateway's credentials that saveSkebbyPreferences kept.
+        TextBoxSkebbyUsername.Text = My.Settings.skun
+        TextBoxSkebbyPassword.Text = My.Settings.skpw
+        HideAll()
+    End Sub
+
+    Private Sub Setting_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Main.Focus()
+    End Sub
+
+    Private Sub BGotoMain_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BGotoMain.Click
+        Me.Close()
+        Main.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Stops a read that loops until StopLookingforSD, as the SD panel's Stop does.
+    ''' </summary>
+    Private Sub BStopPG_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BStopPG.Click
+        StopLookingforSD = True
+    End Sub
+
 End Class

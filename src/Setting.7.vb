@@ -219,6 +219,32 @@ Partial Public Class Setting
         End If
     End Sub
 
+    ''' <summary>
+    ''' Fills numero with the SPN names of the type chosen in tipo, as the logout source does:
+    ''' internal, CAN 2, RS232, the accelerometer's single "B1" (locked), CAN 1, ADL; the first is
+    ''' selected. With no type chosen numero stays empty.
+    ''' </summary>
+    Public Sub adjSpnComboboxTypes(ByVal tipo As ComboBox, ByVal numero As ComboBox)
+        numero.Items.Clear()
+        numero.Enabled = True
+        Select Case tipo.SelectedIndex
+            Case 0
+                numero.Items.AddRange(SPN_MDTMDC)
+            Case 1, 4
+                numero.Items.AddRange(SPN_CAN)
+            Case 2
+                numero.Items.AddRange(SPN_RS232)
+            Case 3
+                numero.Items.Add("B1")
+                numero.Enabled = False
+            Case 5
+                numero.Items.AddRange(SPN_ADL)
+            Case Else
+                Exit Sub
+        End Select
+        numero.SelectedIndex = 0
+    End Sub
+
     Private Sub BLeggiFiltroGPS_Click(sender As System.Object, e As System.EventArgs) Handles BLeggiFiltroGPS.Click, BFiltroGPS.Click
         Try
             HideAll()

@@ -236,6 +236,14 @@ Partial Public Class Setting
     Private Sub ButtonSaveSkebby_Click(sender As Object, e As EventArgs) Handles ButtonSaveSkebby.Click
         saveSkebbyPreferences()
     End Sub
+    ''' <summary>
+    ''' Keeps the gateway's credentials in the user settings; Load puts them back.
+    ''' </summary>
+    Private Sub saveSkebbyPreferences()
+        My.Settings.skun = TextBoxSkebbyUsername.Text
+        My.Settings.skpw = TextBoxSkebbyPassword.Text
+        My.Settings.Save()
+    End Sub
 
     Private Sub CheckBoxSkebbyHMIFormat_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxSkebbyHMIFormat.CheckedChanged
         ' Checking the format also checks reading, and unchecking hides and clears it.

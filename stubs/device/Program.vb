@@ -1,4 +1,4 @@
-' Starts the unit stand-in: Device <port> [--model M] [--version V] [--serial S] [--memory file]
+' Starts the unit stand-in: Device <port> [--model M] [--version V] [--serial S] [--memory file] [--sd folder]
 Module Program
     Sub Main(args As String())
         Dim opzioni As New Dictionary(Of String, String)
@@ -9,6 +9,7 @@ Module Program
         If opzioni.ContainsKey("--model") Then unita.Modelli(0) = opzioni("--model")
         If opzioni.ContainsKey("--version") Then unita.Versione = opzioni("--version")
         If opzioni.ContainsKey("--serial") Then unita.Seriale = opzioni("--serial")
+        If opzioni.ContainsKey("--sd") Then unita.CartellaSD = opzioni("--sd")
         unita.Avvia()
         Console.WriteLine("Unit stand-in on 127.0.0.1:" & args(0))
         Threading.Thread.Sleep(Threading.Timeout.Infinite)

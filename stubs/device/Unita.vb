@@ -103,6 +103,10 @@ Partial Public Class Unita
                 Case "L02"
                     Salva()
                     Return "OK" & vbCr
+                Case "O61"
+                    Return ElencoSD(indirizzo)
+                Case "R61"
+                    Return PezzoSD(indirizzo, valore)
             End Select
             If comando.Length = 3 AndAlso comando.StartsWith("R") Then
                 Return Leggi(nodo, comando.Substring(1), indirizzo) & vbCr
