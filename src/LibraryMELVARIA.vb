@@ -72,10 +72,11 @@ Module LibraryMELVARIA
     Public SPNURTI_NAMES() As String
 
     ''' <summary>
-    ''' The list that the translation table gives for tag, as "~"-separated names, or predefiniti.
+    ''' The list that the translation table gives for tag, as "~"-separated names, or predefiniti
+    ''' (also before Main has loaded the table).
     ''' </summary>
     Private Function NomiSPN(ByVal tag As String, ByVal predefiniti As String) As String()
-        Return Main.int_trad.Get_String_From_Tag(tag, predefiniti).Split("~"c)
+        Return If(Main.int_trad?.Get_String_From_Tag(tag, predefiniti), predefiniti).Split("~"c)
     End Function
 
     ''' <summary>

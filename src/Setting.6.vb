@@ -61,7 +61,7 @@ Partial Public Class Setting
             CBLogOutSPN.SelectedIndex = LOGOUTSourceSPNComparatore
             CBLogOutPolarit.SelectedIndex = LOGOUTPolComparat
             DGWStatiLogOut.Rows.Clear()
-            DGWStatiLogOut.Rows.Add((CLng(MDTLOGOUT) And &H1), (CLng(MDTLOGOUT) >> 1 And &H1), (CLng(MDTLOGOUT) >> 2 And &H1), (CLng(MDTLOGOUT) >> 3 And &H1), (CLng(MDTLOGOUT) >> 4 And &H1), (CLng(MDTLOGOUT) >> 5 And &H1), (CLng(MDTLOGOUT) >> 6 And &H1), (CLng(MDTLOGOUT) >> 7 And &H1))
+            DGWStatiLogOut.Rows.Add((CLng(MDTLOGOUT) And &H1), (CLng(MDTLOGOUT) >> 1 And &H1), (CLng(MDTLOGOUT) >> 2 And &H1), (CLng(MDTLOGOUT) >> 3 And &H1), (CLng(MDTLOGOUT) >> 4 And &H1), (CLng(MDTLOGOUT) >> 5 And &H1))
             TBLogOutRitardoOFF.Text = TIMER_LOGOUT_OFF
 
             ' The comparator options are loaded only from firmware 217J onward. For example, 217K

@@ -143,7 +143,7 @@ Partial Public Class Setting
             CBLogOutPolarit.SelectedIndex = CInt(LOGOUTPolComparat)
 
             DGWStatiLogOut.Rows.Clear()
-            DGWStatiLogOut.Rows.Add({CLng(MDTLOGOUT) And 1, (CLng(MDTLOGOUT) >> 1) And 1, (CLng(MDTLOGOUT) >> 2) And 1, (CLng(MDTLOGOUT) >> 3) And 1, (CLng(MDTLOGOUT) >> 4) And 1, (CLng(MDTLOGOUT) >> 5) And 1, (CLng(MDTLOGOUT) >> 6) And 1, (CLng(MDTLOGOUT) >> 7) And 1})
+            DGWStatiLogOut.Rows.Add({CLng(MDTLOGOUT) And 1, (CLng(MDTLOGOUT) >> 1) And 1, (CLng(MDTLOGOUT) >> 2) And 1, (CLng(MDTLOGOUT) >> 3) And 1, (CLng(MDTLOGOUT) >> 4) And 1, (CLng(MDTLOGOUT) >> 5) And 1})
             TBLogOutRitardoOFF.Text = TIMER_LOGOUT_OFF
 
             TBLogOutSogliaComparatore.Text = SourceSogliaLOGOUT
@@ -152,7 +152,7 @@ Partial Public Class Setting
             CBLogOutPolarit.SelectedIndex = CInt(LOGOUTPolComparat)
 
             DGWStatiLogOut.Rows.Clear()
-            DGWStatiLogOut.Rows.Add({CLng(MDTLOGOUT) And 1, (CLng(MDTLOGOUT) >> 1) And 1, (CLng(MDTLOGOUT) >> 2) And 1, (CLng(MDTLOGOUT) >> 3) And 1, (CLng(MDTLOGOUT) >> 4) And 1, (CLng(MDTLOGOUT) >> 5) And 1, (CLng(MDTLOGOUT) >> 6) And 1, (CLng(MDTLOGOUT) >> 7) And 1})
+            DGWStatiLogOut.Rows.Add({CLng(MDTLOGOUT) And 1, (CLng(MDTLOGOUT) >> 1) And 1, (CLng(MDTLOGOUT) >> 2) And 1, (CLng(MDTLOGOUT) >> 3) And 1, (CLng(MDTLOGOUT) >> 4) And 1, (CLng(MDTLOGOUT) >> 5) And 1})
             TBLogOutRitardoOFF.Text = TIMER_LOGOUT_OFF
 
             ' se l'elemento è superiore al valore della combo di un elemento azzero al 1° valore
