@@ -935,4 +935,11 @@ Partial Public Class Main
     End Function
 #End Region
 
+#Region "Finestre Setting"
+    Private Sub BMDTSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BMDTSetting.Click
+        Setting.Show()
+        Setting.Focus()
+    End Sub
+#End Region
+
 End Class

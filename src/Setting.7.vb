@@ -143,7 +143,7 @@ Partial Public Class Setting
             CBLogOutPolarit.SelectedIndex = CInt(LOGOUTPolComparat)
 
             DGWStatiLogOut.Rows.Clear()
-            DGWStatiLogOut.Rows.Add({CLng(MDTLOGOUT) And 1, (CLng(MDTLOGOUT) >> 1) And 1, (CLng(MDTLOGOUT) >> 2) And 1, (CLng(MDTLOGOUT) >> 3) And 1, (CLng(MDTLOGOUT) >> 4) And 1, (CLng(MDTLOGOUT) >> 5) And 1, (CLng(MDTLOGOUT) >> 6) And 1, (CLng(MDTLOGOUT) >> 7) And 1})
+            DGWStatiLogOut.Rows.Add({CLng(MDTLOGOUT) And 1, (CLng(MDTLOGOUT) >> 1) And 1, (CLng(MDTLOGOUT) >> 2) And 1, (CLng(MDTLOGOUT) >> 3) And 1, (CLng(MDTLOGOUT) >> 4) And 1, (CLng(MDTLOGOUT) >> 5) And 1})
             TBLogOutRitardoOFF.Text = TIMER_LOGOUT_OFF
 
             TBLogOutSogliaComparatore.Text = SourceSogliaLOGOUT
@@ -152,7 +152,7 @@ Partial Public Class Setting
             CBLogOutPolarit.SelectedIndex = CInt(LOGOUTPolComparat)
 
             DGWStatiLogOut.Rows.Clear()
-            DGWStatiLogOut.Rows.Add({CLng(MDTLOGOUT) And 1, (CLng(MDTLOGOUT) >> 1) And 1, (CLng(MDTLOGOUT) >> 2) And 1, (CLng(MDTLOGOUT) >> 3) And 1, (CLng(MDTLOGOUT) >> 4) And 1, (CLng(MDTLOGOUT) >> 5) And 1, (CLng(MDTLOGOUT) >> 6) And 1, (CLng(MDTLOGOUT) >> 7) And 1})
+            DGWStatiLogOut.Rows.Add({CLng(MDTLOGOUT) And 1, (CLng(MDTLOGOUT) >> 1) And 1, (CLng(MDTLOGOUT) >> 2) And 1, (CLng(MDTLOGOUT) >> 3) And 1, (CLng(MDTLOGOUT) >> 4) And 1, (CLng(MDTLOGOUT) >> 5) And 1})
             TBLogOutRitardoOFF.Text = TIMER_LOGOUT_OFF
 
             ' se l'elemento è superiore al valore della combo di un elemento azzero al 1° valore
@@ -217,6 +217,32 @@ Partial Public Class Setting
             Next
             CBLogOutSPN.SelectedIndex = 0
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Fills numero with the SPN names of the type chosen in tipo, as the logout source does:
+    ''' internal, CAN 2, RS232, the accelerometer's single "B1" (locked), CAN 1, ADL; the first is
+    ''' selected. With no type chosen numero stays empty.
+    ''' </summary>
+    Public Sub adjSpnComboboxTypes(ByVal tipo As ComboBox, ByVal numero As ComboBox)
+        numero.Items.Clear()
+        numero.Enabled = True
+        Select Case tipo.SelectedIndex
+            Case 0
+                numero.Items.AddRange(SPN_MDTMDC)
+            Case 1, 4
+                numero.Items.AddRange(SPN_CAN)
+            Case 2
+                numero.Items.AddRange(SPN_RS232)
+            Case 3
+                numero.Items.Add("B1")
+                numero.Enabled = False
+            Case 5
+                numero.Items.AddRange(SPN_ADL)
+            Case Else
+                Exit Sub
+        End Select
+        numero.SelectedIndex = 0
     End Sub
 
     Private Sub BLeggiFiltroGPS_Click(sender As System.Object, e As System.EventArgs) Handles BLeggiFiltroGPS.Click, BFiltroGPS.Click

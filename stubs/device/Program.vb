@@ -1,7 +1,6 @@
 ' Starts the unit stand-in: Device <port> [--model M] [--version V] [--serial S] [--memory file]
-'                      [--refuse block] [--refusals n]
-
-' [--phone N]; the list of remote units is served on HTTP port+1, the modem listens on port+2.
+'     [--refuse block] [--refusals n] [--phone N] [--sd folder]
+' The list of remote units is served on HTTP port+1, the modem listens on port+2.
 Module Program
     Sub Main(args As String())
         Dim opzioni As New Dictionary(Of String, String)
@@ -9,6 +8,7 @@ Module Program
             opzioni(args(i)) = args(i + 1)
         Next
         Dim unita As New Unita(CInt(args(0)), If(opzioni.ContainsKey("--memory"), opzioni("--memory"), "memoria.txt"))
+        If opzioni.ContainsKey("--sd") Then unita.CartellaSD = opzioni("--sd")
         If opzioni.ContainsKey("--model") Then unita.Modelli(0) = opzioni("--model")
         If opzioni.ContainsKey("--version") Then unita.Versione = opzioni("--version")
         If opzioni.ContainsKey("--serial") Then unita.Seriale = opzioni("--serial")

@@ -122,6 +122,10 @@ Partial Public Class Unita
                     Return VersioneBootloader & vbCr
                 Case "R01"
                     Return Stato(nodo, indirizzo) & vbCr
+                Case "O61"
+                    Return ElencoSD(indirizzo)
+                Case "R61"
+                    Return PezzoSD(indirizzo, valore)
                 Case "L02"
                     Salva()
                     Return "OK" & vbCr
