@@ -392,7 +392,7 @@ Partial Public Class Main
             Ore += 1
         End If
         LTempoTrascorso.Text = Formatta00(Ore) & ":" & Formatta00(Minuti) & ":" & Formatta00(Secondi)
-        Lportacomchiusa.Visible = Not (SerialPortUart.IsOpen Or SocketUnita IsNot Nothing AndAlso SocketUnita.Connected Or LavoraChiamataDati And SerialPortModem.IsOpen)
+        Lportacomchiusa.Visible = Not Collegato()
     End Sub
 
     ''' <summary>
