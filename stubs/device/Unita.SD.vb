@@ -1,5 +1,6 @@
 ' The unit's SD card, for the stand-in: a folder (CartellaSD) whose files stand for the card's.
-' O61 lists a folder, R61 reads a file in pieces; a file's lines travel as "#"-separated records.
+' O61 lists a folder, R61 reads a file in pieces (a file's lines travel as "#"-separated
+' records), F61 formats the card.
 Partial Public Class Unita
     ''' <summary>The folder that stands for the SD card.</summary>
     Public CartellaSD As String = "sd"
@@ -36,6 +37,19 @@ Partial Public Class Unita
         Dim testo As String = IO.File.ReadAllText(file).Replace(vbCrLf, "#").Replace(vbLf, "#").Replace(vbCr, "#")
         If inizio + lunghezza >= testo.Length Then Return testo.Substring(Math.Min(inizio, testo.Length)) & "#EndOfFile" & vbCr
         Return testo.Substring(inizio, lunghezza) & vbCr
+    End Function
+
+    ''' <summary>F61 formats the card: every file and folder of CartellaSD goes.</summary>
+    Private Function FormattaSD() As String
+        If IO.Directory.Exists(CartellaSD) Then
+            For Each d As String In IO.Directory.GetDirectories(CartellaSD)
+                IO.Directory.Delete(d, True)
+            Next
+            For Each f As String In IO.Directory.GetFiles(CartellaSD)
+                IO.File.Delete(f)
+            Next
+        End If
+        Return "OK"
     End Function
 
     Private Function PercorsoSD(percorso As String) As String

@@ -126,6 +126,12 @@ Partial Public Class Unita
                     Return ElencoSD(indirizzo)
                 Case "R61"
                     Return PezzoSD(indirizzo, valore)
+                Case "F61"
+                    Return FormattaSD() & vbCr
+                Case "W10"
+                    Return NuovaRegistrazione(nodo, indirizzo) & vbCr
+                Case "W11"
+                    Return InviaRegistrazioni(nodo, indirizzo) & vbCr
                 Case "L02"
                     Salva()
                     Return "OK" & vbCr
@@ -162,7 +168,7 @@ Partial Public Class Unita
         Dim valore As String = Nothing
         If MemoriaDi(nodo).TryGetValue(area & " " & indirizzo, valore) Then Return valore
         Select Case area
-            Case "0S"
+            Case "0S", "10", "62"
                 Return ""
             Case "06"
                 Return New String("0"c, 512)
