@@ -14,7 +14,7 @@ Public Class CrashPanic
     ''' Page addresses: the crash block is at 25000, its log entries at 25500, the panic block at
     ''' 26000, and the panic recipients and text at 26100.
     ''' </summary>
-    Private Const CRASH_START As Integer = 25000
+    Public Const CRASH_START As Integer = 25000
     Private Const CRASH_COMPO_START As Integer = CRASH_START + 500
     Private Const PANIC_START As Integer = CRASH_START + 1000
     Private Const PANIC_SMS_START As Integer = PANIC_START + 100
@@ -31,7 +31,7 @@ Public Class CrashPanic
     ''' </summary>
     Private Const PANIC_SMS_TOTAL_SIZE As Integer = 900
     Private Const PANIC_SMS_BODY_SIZE As Integer = 400
-    Private Const CRASH_END As Integer = CRASH_START + CRASH_SIZE
+    Public Const CRASH_END As Integer = CRASH_START + CRASH_SIZE
     ''' <summary>
     ''' Example: 25500 + 10 * 5 = 25550.
     ''' </summary>

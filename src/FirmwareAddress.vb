@@ -117,6 +117,8 @@ Public Class FirmwareAddress
         ' MTWifi, in the unit: modem, network, DHCP, IP, subnet, gateway, MAC, SSID, up time,
         ' networks found, networks analysed (texts).
         addressList.Add("MTW_STATO", 57000)
+        ' The SD card's free space in KB (R04), shown by the SD panel.
+        AggiungiBlocco(61000, "SDSpazioResiduo:4")
     End Sub
 
     ''' <summary>

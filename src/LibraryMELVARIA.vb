@@ -678,4 +678,57 @@ Module LibraryMELVARIA
     End Function
 #End Region
 
+#Region "Registrazioni e memoria"
+    ''' <summary>
+    ''' The kinds of record the unit keeps, as R10 (read them), W10 (make a new one) and W11 (send
+    ''' them now) number them.
+    ''' </summary>
+    Public Enum TipoRegistrazione
+        HeartRate = 0
+        Log = 1
+        Eventi = 2
+    End Enum
+
+    ''' <summary>
+    ''' The unit's configuration memory, R06 pages from MEMORIA_INIZIO up to MEMORIA_FINE (not
+    ''' included): every page below the users' records, which start at page 512 (Utenti).
+    ''' </summary>
+    Public Const MEMORIA_INIZIO As Integer = 0
+    Public Const MEMORIA_FINE As Integer = 512 * 256
+
+    ''' <summary>
+    ''' The bytes of the configuration memory that the memory functions leave as the unit has them
+    ''' (the panel's note): the counters' values, the dummy system's activation and the crash
+    ''' log's settings.
+    ''' </summary>
+    Public Function ByteProtetti() As HashSet(Of Integer)
+        Dim indirizzi As New FirmwareAddress(VERSIONECONNESSA)
+        Dim protetti As New HashSet(Of Integer)
+        For Each contatore As String In {"MELVARIAKgiriT", "MELVARIAMgiriT", "MinutiTotaliW", "MELVARIAOreT", "IMPULSIXGAINTOT", "TRAFFIC_TODAY", "TRAFFIC_TOTAL", "AHTOTALI"}
+            protetti.UnionWith(Enumerable.Range(indirizzi.getAddressOf(contatore), 4))
+        Next
+        protetti.Add(indirizzi.getAddressOf("DUMMYACT"))
+        protetti.UnionWith(Enumerable.Range(CrashPanic.CRASH_START, CrashPanic.CRASH_END - CrashPanic.CRASH_START))
+        Return protetti
+    End Function
+
+    ''' <summary>
+    ''' The first line of an exported .cnf, and a blank one: this program's version, then the
+    ''' unit's R00 (spaces for "|") and its bootloader version, as Main reads them offline.
+    ''' </summary>
+    Public Function IntestazioneEsportazione() As String
+        Dim blVer As String = RDW_Command("R99")
+        Dim versione As String = RDW_Command("R00")
+        Return Main.int_trad.Get_String_From_Tag("ST230", "Versione Software") & ": " & Main.softwareVer & " build " & Reflection.Assembly.GetExecutingAssembly().GetName().Version.Revision.ToString & " " & Main.int_trad.Get_String_From_Tag("ST231", "Versione Firmware") & ":" & Replace(versione, "|", " ") & " " & Main.int_trad.Get_String_From_Tag("ST232", "Versione Bootloader") & ": " & blVer & vbCrLf & vbCrLf
+    End Function
+
+    ''' <summary>
+    ''' True for a command line of a .cnf ("W07 600 1", "R0R 2$W08 10 5", "L02"), False for its
+    ''' header and blank lines.
+    ''' </summary>
+    Public Function RigaComando(ByVal riga As String) As Boolean
+        Return Text.RegularExpressions.Regex.IsMatch(riga.TrimStart("$"c), "^(R0R \d+\$)?[A-Z][0-9A-Z]{2}( |$)")
+    End Function
+#End Region
+
 End Module

@@ -304,6 +304,8 @@ Partial Public Class Main
         ONLYMEA = campi(0).Contains("MEA")
         ModalitaMEA = ONLYMEA
         ModalitaETS = campi(0).Contains("ETS")
+        ' A MELVARIACan works on the CAN bus, which Setting's CAN scan records.
+        LavoraCan = campi(0).ToUpper().Contains("CAN")
         Dim unita As Boolean = Not (ONLYMDC Or ONLYMEA Or ModalitaETS)
 
         Me.Text = "MELVARIA - " & Replace(Dispositivo, "|", " ") & " BL " & Replace(RDW_Command("R99"), "|", " ")

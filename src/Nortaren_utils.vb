@@ -64,7 +64,8 @@ Go_retry:
     Public Sub savePages(startAddr As Integer, stopAddr As Integer, ByRef pages As String)
         Try
             Dim startPage As Integer = startAddr \ 256
-            Dim stopPage As Integer = stopAddr \ 256
+            ' A stop on a page boundary ends the previous page, as in loadPages.
+            Dim stopPage As Integer = (stopAddr - 1) \ 256
             Dim startRemainder As Integer = startAddr Mod 256
             Dim stopRemainder As Integer = stopAddr Mod 256
             Dim originStartPagePre As String = ""

@@ -155,4 +155,352 @@ Partial Public Class Setting
         End Try
     End Sub
 
+#Region "Payload"
+    ''' <summary>
+    ''' The kind of record that a button of the Payload panel works on.
+    ''' </summary>
+    Private Function TipoDi(ByVal pulsante As Object) As TipoRegistrazione
+        If pulsante Is BReadHR OrElse pulsante Is BNuovoHR OrElse pulsante Is BForzaHR Then Return TipoRegistrazione.HeartRate
+        If pulsante Is BReadLog OrElse pulsante Is BNuovoLog OrElse pulsante Is BForzaLog Then Return TipoRegistrazione.Log
+        Return TipoRegistrazione.Eventi
+    End Function
+
+    ''' <summary>
+    ''' Shows the panel of a menu button that reads nothing by itself.
+    ''' </summary>
+    Private Sub MostraPannello_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BReadPayload.Click, BCanScan.Click, BMDCParametri.Click
+        HideAll()
+        GBPayload.Visible = sender Is BReadPayload
+        GBCanScan.Visible = sender Is BCanScan
+        GBMDTParametri.Visible = sender Is BMDCParametri
+    End Sub
+
+    ''' <summary>
+    ''' The unit's records of that kind (R10), one a line in TBReadPayload. "Nuovo" first has the
+    ''' unit make one now (W10), "Forza invio" first has it send them (W11).
+    ''' </summary>
+    Private Sub BReadRegistrazioni_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BReadHR.Click, BReadLog.Click, BReadEvent.Click, BNuovoHR.Click, BNuovoLog.Click, BNuovoEvento.Click, BForzaHR.Click, BForzaLog.Click, BForzaEventi.Click
+        Try
+            Main.Timer.Stop()
+            Dim tipo As Integer = TipoDi(sender)
+            If sender Is BNuovoHR Or sender Is BNuovoLog Or sender Is BNuovoEvento Then RDW_Command("W10", tipo)
+            If sender Is BForzaHR Or sender Is BForzaLog Or sender Is BForzaEventi Then RDW_Command("W11", tipo, "", True)
+            TBReadPayload.Text = Replace(RDW_Command("R10", tipo), "#", vbCrLf)
+            Main.Timer.Start()
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    Private Sub ButtonFileizzaPayload_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonFileizzaPayload.Click
+        Try
+            Dim percorso As String = FileScelto(SFDEsporta, "txt")
+            If percorso <> "" Then IO.File.WriteAllText(percorso, TBReadPayload.Text)
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+#End Region
+
+#Region "SD"
+    ''' <summary>
+    ''' Shows the SD panel: the card's state from Main's poll, its free space, and the directory
+    ''' of TBRoot as BLeggiSD reads it.
+    ''' </summary>
+    Private Sub BGestioneSD_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BGestioneSD.Click
+        Try
+            HideAll()
+            GBGestioneSD.Visible = True
+            TBStatoSD.Text = Main.TBStatoSD.Text
+            TBSDSpazioResiduo.Text = RDW_Command("R04", New FirmwareAddress(VERSIONECONNESSA).getAddressOf("SDSpazioResiduo"))
+            BLeggiSD_Click(sender, e)
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    Private Sub BFormattaSD_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BFormattaSD.Click
+        If MsgBox(BFormattaSD.Text & ": " & Main.int_trad.Get_String_From_Tag("ST103", "Sicuro di voler aggiornare i dati?"), vbYesNo) = vbYes Then FormattaSD()
+    End Sub
+
+    ''' <summary>
+    ''' Formats the card (F61, which may take a while), then lists its root again.
+    ''' </summary>
+    Friend Sub FormattaSD()
+        Try
+            Main.Timer.Stop()
+            RDW_Command("F61", "", "", True)
+            TBRoot.Text = ""
+            BLeggiSD_Click(BFormattaSD, EventArgs.Empty)
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+#End Region
+
+#Region "CAN scan"
+    ''' <summary>
+    ''' The file of the last CAN recording: one line a frame, "time;id;dlc;data;channel".
+    ''' </summary>
+    Friend FileCanScan As String = ""
+
+    ''' <summary>
+    ''' Records the CAN traffic that the unit reports (R62: "id;dlc;data;channel|...") until Stop
+    ''' clears ScanCan: each frame goes to a new file of the CanScan folder, and the grid keeps a
+    ''' row for each message and channel with its last length and data and how many came.
+    ''' </summary>
+    Private Sub BStartRecord_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BStartRecord.Click
+        Try
+            IO.Directory.CreateDirectory(Application.StartupPath & "\CanScan")
+            FileCanScan = Application.StartupPath & "\CanScan\CanScan_" & Now.ToString("yyyyMMdd_HHmmss") & ".txt"
+            Main.Timer.Stop()
+            BStartRecord.Enabled = False
+            DGWCanScan.Rows.Clear()
+            ScanCan = True
+            Do While ScanCan And Not IsDisposed
+                For Each messaggio As String In Split(RDW_Command("R62"), "|")
+                    Dim campi() As String = Split(messaggio, ";")
+                    If campi.Length < 4 Then Continue For
+                    IO.File.AppendAllText(FileCanScan, Now.ToString("HH:mm:ss.fff") & ";" & messaggio & vbCrLf)
+                    Dim riga As DataGridViewRow = DGWCanScan.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(r) r.Cells(0).Value = campi(0) And r.Cells(3).Value = campi(3))
+                    If riga Is Nothing Then
+                        DGWCanScan.Rows.Add(campi(0), campi(1), campi(2), campi(3), 1)
+                    Else
+                        riga.Cells(1).Value = campi(1)
+                        riga.Cells(2).Value = campi(2)
+                        riga.Cells(4).Value += 1
+                    End If
+                Next
+                ' Stop is taken here.
+                Wait(200)
+            Loop
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+        ScanCan = False
+        If Not IsDisposed Then BStartRecord.Enabled = True
+        Main.Timer.Start()
+    End Sub
+
+    Private Sub BStopRecord_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BStopRecord.Click
+        ScanCan = False
+    End Sub
+#End Region
+
+#Region "Parametri e memoria"
+    Private Sub BGenerafileconf_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BGenerafileconf.Click
+        Try
+            IO.Directory.CreateDirectory(Application.StartupPath & "\Parametri")
+            EsportaParametri(Application.StartupPath & "\Parametri\Esportazione_MELVARIA_" & Now.ToString("HHmmss") & ".cnf")
+            MsgBox(Main.int_trad.Get_String_From_Tag("ST100", "Esportazione completata"))
+            System.Diagnostics.Process.Start(Application.StartupPath & "\Parametri")
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes the ticked sections of the unit's settings to percorso as a .cnf, as the MDC's
+    ''' export does: the header, then each section read from the unit and written again in export
+    ''' mode, so that its write lines go to the file.
+    ''' </summary>
+    Friend Sub EsportaParametri(ByVal percorso As String)
+        Main.Timer.Stop()
+        SaveOnExpFile = False
+        IO.File.WriteAllText(percorso, IntestazioneEsportazione(), System.Text.Encoding.ASCII)
+        filexponame = percorso
+        If CBEspSetting.Checked Then
+            Esporta(AddressOf RGestAttivazioneProfili, AddressOf WGestAttivazioneProfili)
+            If VERSIONECONNESSA >= 219 Then Esporta(AddressOf MDTRCountersSettings, AddressOf MDTWCountersSettings)
+        End If
+        If CBEspADL.Checked Then Esporta(AddressOf ADL.loadParametri, AddressOf ADL.saveParametri)
+        If CBEspCraPan.Checked Then
+            Esporta(AddressOf CraPan.loadCrash, AddressOf CraPan.saveCrash)
+            Esporta(AddressOf CraPan.loadPanic, AddressOf CraPan.savePanic)
+        End If
+        If CheckBoxExpHMI.Checked Then Esporta(Sub() ButtonLeggiHMI_Click(Nothing, Nothing), Sub() ButtonScriviHMI_Click(Nothing, Nothing))
+        If CBEspCarburante.Checked And fwCarburante Then Esporta(Sub() ButtonCarburanteLeggi_Click(Nothing, Nothing), Sub() ButtonCarburanteScrivi_Click(Nothing, Nothing))
+        Main.Timer.Start()
+    End Sub
+
+    ''' <summary>
+    ''' One section of the export: leggi with export mode off loads its values, scrivi with it on
+    ''' writes their lines to filexponame. Main's Timer, which the panels' handlers start again,
+    ''' waits until the export ends.
+    ''' </summary>
+    Private Sub Esporta(ByVal leggi As Action, ByVal scrivi As Action)
+        Try
+            SaveOnExpFile = False
+            leggi()
+            SaveOnExpFile = True
+            scrivi()
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+        SaveOnExpFile = False
+        Main.Timer.Stop()
+    End Sub
+
+    ''' <summary>
+    ''' The file with that extension that the user picks in dialogo (OFDImporta to open one,
+    ''' SFDEsporta to write one), or "" when none.
+    ''' </summary>
+    Private Function FileScelto(ByVal dialogo As FileDialog, ByVal estensione As String) As String
+        dialogo.InitialDirectory = Application.StartupPath
+        dialogo.Filter = estensione & " (*." & estensione & ")|*." & estensione
+        dialogo.DefaultExt = estensione
+        If dialogo.ShowDialog = Windows.Forms.DialogResult.OK Then Return dialogo.FileName
+        Return ""
+    End Function
+
+    Private Sub BImportaSuMELVARIA_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BImportaSuMELVARIA.Click
+        Try
+            Dim percorso As String = FileScelto(OFDImporta, "cnf")
+            If percorso = "" Then Exit Sub
+            LParametriEsportazione.Text = percorso
+            If ImportaFile(percorso, PBConf) > 0 Then
+                MsgBox(Main.int_trad.Get_String_From_Tag("ST97", "Errore nell'aggiornamento dei parametri"))
+            Else
+                MsgBox(Main.int_trad.Get_String_From_Tag("ST98", "Importazione completata"))
+            End If
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Sends the command lines of the .cnf at percorso to the unit, each W06 line with its "K"
+    ''' bytes taken from the unit's page (computeImportPage), then saves (L02). Gives how many
+    ''' lines the unit refused ("?").
+    ''' </summary>
+    Friend Function ImportaFile(ByVal percorso As String, ByVal barra As ProgressBar) As Integer
+        Dim rifiutate As Integer = 0
+        Main.Timer.Stop()
+        DisableAll()
+        Try
+            Dim righe() As String = IO.File.ReadAllLines(percorso).Where(AddressOf RigaComando).ToArray()
+            barra.Maximum = righe.Length + 1
+            barra.Value = 0
+            For Each riga As String In righe
+                If RDW_Command(computeImportPage(riga.TrimStart("$"c).Trim())) = "?" Then rifiutate += 1
+                barra.Value += 1
+                barra.Refresh()
+            Next
+            RDW_Command("L02")
+            barra.Value = barra.Maximum
+        Catch ex As Exception
+            AggiornaLog(ex)
+            rifiutate += 1
+        End Try
+        EnableAll()
+        Main.Timer.Start()
+        Return rifiutate
+    End Function
+
+    Private Sub ButtonReadMemory_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonReadMemory.Click
+        Try
+            Dim percorso As String = FileScelto(SFDEsporta, "cnf")
+            If percorso <> "" Then LeggiMemoria(percorso)
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    Private Sub ButtonSaveMemory_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonSaveMemory.Click
+        Try
+            Dim percorso As String = FileScelto(OFDImporta, "cnf")
+            If percorso = "" OrElse MsgBox(Main.int_trad.Get_String_From_Tag("ST103", "Sicuro di voler aggiornare i dati?"), vbYesNo) = vbNo Then Exit Sub
+            If ImportaFile(percorso, ProgressBarGestioneMemoria) > 0 Then
+                LabelMemoryStatus.Text = Main.int_trad.Get_String_From_Tag("ST97", "Errore nell'aggiornamento dei parametri")
+            Else
+                LabelMemoryStatus.Text = Main.int_trad.Get_String_From_Tag("ST89", "Operazione completata")
+            End If
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    Private Sub ButtonVerifyMemory_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonVerifyMemory.Click
+        Try
+            Dim percorso As String = FileScelto(OFDImporta, "cnf")
+            If percorso <> "" Then VerificaMemoria(percorso)
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Reads the configuration memory (loadPages, 16 pages at a time) and writes it to percorso
+    ''' as a .cnf of W06 lines (savePages in export mode), each protected byte as "KK", which an
+    ''' import fills from the unit. False when a page could not be read.
+    ''' </summary>
+    Friend Function LeggiMemoria(ByVal percorso As String) As Boolean
+        Dim letta As Boolean = True
+        Main.Timer.Stop()
+        DisableAll()
+        Try
+            IO.File.WriteAllText(percorso, IntestazioneEsportazione(), System.Text.Encoding.ASCII)
+            filexponame = percorso
+            Dim protetti As HashSet(Of Integer) = ByteProtetti()
+            ProgressBarGestioneMemoria.Maximum = (MEMORIA_FINE - MEMORIA_INIZIO) \ 4096
+            ProgressBarGestioneMemoria.Value = 0
+            For inizio As Integer = MEMORIA_INIZIO To MEMORIA_FINE - 1 Step 4096
+                Dim pagine() As String = loadPages(inizio, inizio + 4096)
+                If pagine Is Nothing Then
+                    letta = False
+                    Exit For
+                End If
+                Dim dati() As Char = pagine(0).ToCharArray()
+                For Each b As Integer In protetti
+                    If b < inizio Or b >= inizio + 4096 Then Continue For
+                    dati((b - inizio) * 2) = "K"c
+                    dati((b - inizio) * 2 + 1) = "K"c
+                Next
+                SaveOnExpFile = True
+                savePages(inizio, inizio + 4096, New String(dati))
+                SaveOnExpFile = False
+                ProgressBarGestioneMemoria.PerformStep()
+                ProgressBarGestioneMemoria.Refresh()
+            Next
+        Catch ex As Exception
+            AggiornaLog(ex)
+            letta = False
+        End Try
+        SaveOnExpFile = False
+        LabelMemoryStatus.Text = If(letta, Main.int_trad.Get_String_From_Tag("ST89", "Operazione completata"), Main.int_trad.Get_String_From_Tag("ST301", "Il dispositivo non risponde"))
+        EnableAll()
+        Main.Timer.Start()
+        Return letta
+    End Function
+
+    ''' <summary>
+    ''' Compares the W06 lines of the .cnf at percorso with the unit's pages ("K" stands for any
+    ''' byte) and gives the pages that differ, which LabelMemoryStatus lists.
+    ''' </summary>
+    Friend Function VerificaMemoria(ByVal percorso As String) As List(Of Integer)
+        Dim diverse As New List(Of Integer)
+        Main.Timer.Stop()
+        DisableAll()
+        Try
+            Dim righe() As String = IO.File.ReadAllLines(percorso).Where(Function(r) r.StartsWith("W06 ")).ToArray()
+            ProgressBarGestioneMemoria.Maximum = righe.Length + 1
+            ProgressBarGestioneMemoria.Value = 0
+            For Each riga As String In righe
+                Dim parti() As String = Split(riga, " ")
+                Dim letta As String = RDW_Command("R06", parti(1)).ToUpper()
+                Dim attesa As String = parti(2).ToUpper()
+                If letta.Length <> attesa.Length OrElse Enumerable.Range(0, attesa.Length).Any(Function(i) attesa(i) <> "K"c And attesa(i) <> letta(i)) Then diverse.Add(CInt(parti(1)))
+                ProgressBarGestioneMemoria.PerformStep()
+                ProgressBarGestioneMemoria.Refresh()
+            Next
+            LabelMemoryStatus.Text = If(diverse.Count = 0, Main.int_trad.Get_String_From_Tag("ST89", "Operazione completata"), Main.int_trad.Get_String_From_Tag("ST93", "Errore") & ": R06 " & String.Join(", ", diverse))
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+        EnableAll()
+        Main.Timer.Start()
+        Return diverse
+    End Function
+#End Region
+
 End Class
