@@ -100,6 +100,14 @@ Public Class FirmwareAddress
                        "SourceSogliaWKE:4", "SourceSogliaQON:4", "SourceSogliaLOGOUT:4", "TIMER_WRK_ON:2",
                        "TIMER_WRK_OFF:2", "TIMER_QON_ON:2", "TIMER_QON_OFF:2", "TIMER_LOGOUT_OFF:2",
                        "LOAD_TIMER_CONT_COMP_ON:2", "LOAD_TIMER_CONT_COMP_OFF:2")
+        ' APN, FTP, the clock's GPS update and WiFi. Each WiFi list (the networks set, the networks
+        ' the unit finds) is one text: networks joined by "|", their fields by "~".
+        AggiungiBlocco(58000, "APNPinAutomatico:1", "APNPin:4", "USIM:1", "CambioAPN:1", "APNDefault:1", "NetworkType:1",
+                       "LTEType:1", "NomeApn1:50", "UserApn1:50", "PswApn1:50", "NomeApn2:50", "UserApn2:50",
+                       "PswApn2:50", "NomeApn3:50", "UserApn3:50", "PswApn3:50", "ServerFTP:50", "PortaFTP:2",
+                       "UserFTP:50", "PswFTP:50", "DirFirmwareFTP:50", "DirConfFTP:50", "DirLogFTP:50",
+                       "RTCAggiornamentoGPS:1", "WifiPort:24", "WifiSearchString:24", "WifiAssociazioneRete:1",
+                       "WifiReti:94", "WifiRetiTrovate:94")
         ' The peripherals' live state, read by Main's poll: consecutive registers from each key,
         ' bytes (R07) a step of 1, numbers (R08, R09) of 4, texts (R0S) of 20.
         ' MDC: digital inputs 1-8, relays 1-4, J1939, fiscal, work, remote, key (bytes).

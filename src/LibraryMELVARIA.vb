@@ -546,6 +546,236 @@ Module LibraryMELVARIA
     End Sub
 #End Region
 
+#Region "Connessioni"
+    ''' <summary>
+    ''' APN (MDTRApn, MDTWApn): the PIN and whether the unit enters it, USIM support, the automatic
+    ''' change between the three APNs and the default one, the network type and LTE technology (list
+    ''' positions), and name, user and password of APN 1 to 3 (index 0 to 2).
+    ''' </summary>
+    Public APNPinAutomatico As Boolean
+    Public APNPin As String = ""
+    Public USIM As Boolean
+    Public CambioAPN As Boolean
+    Public APNDefault As Integer
+    Public NetworkType As Integer
+    Public LTEType As Integer
+    Public NomeApn() As String = {"", "", ""}
+    Public UserApn() As String = {"", "", ""}
+    Public PswApn() As String = {"", "", ""}
+
+    ''' <summary>FTP connection (MDTRFTP, MDTWFTP): server, port, credentials and folders.</summary>
+    Public ServerFTP As String = ""
+    Public PortaFTP As String = ""
+    Public UserFTP As String = ""
+    Public PswFTP As String = ""
+    Public DirFirmwareFTP As String = ""
+    Public DirConfFTP As String = ""
+    Public DirLogFTP As String = ""
+
+    ''' <summary>
+    ''' WiFi (MDTRWifi, MDTWWifi): port, search string and how a network is recognised (0 MAC,
+    ''' 1 SSID); WifiReti the networks set and WifiRetiTrovate those the unit finds (MDTRRetiWifi),
+    ''' networks joined by "|" and their fields by "~", as the grids' columns.
+    ''' </summary>
+    Public WifiPort As String = ""
+    Public WifiSearchString As String = ""
+    Public WifiAssociazioneRete As Integer
+    Public WifiReti As String = ""
+    Public WifiRetiTrovate As String = ""
+
+    ''' <summary>
+    ''' The unit's clock (MDTRRTC, MDTWRTC): date and time as shown, in the formats below, and 1
+    ''' when the unit sets it from the GPS.
+    ''' </summary>
+    Public RTCData As String = ""
+    Public RTCOra As String = ""
+    Public RTCAggiornamentoGPS As Integer
+    Public Const FORMATO_DATA_RTC As String = "d/M/yyyy"
+    Public Const FORMATO_ORA_RTC As String = "H:m:s"
+
+    ''' <summary>
+    ''' Writes what MDTRConnessione reads, then L02.
+    ''' </summary>
+    Public Sub MDTWConnessione()
+        Try
+            ScriviIndirizzo("0S", "Host", Host)
+            ScriviIndirizzo("0S", "Dir", Dir)
+            ScriviIndirizzo("0S", "User", User)
+            ScriviIndirizzo("0S", "Code", Code)
+            ScriviIndirizzo("0S", "Psw", Psw)
+            ScriviIndirizzo("08", "Port", Port)
+            ScriviIndirizzo("08", "PortaSocket", PortaSocket)
+            ScriviIndirizzo("04", "MaxPostSize", MaxPostSize)
+            ScriviIndirizzo("08", "maxoldday", maxoldday)
+            ScriviIndirizzo("07", "CHIP", CHIP)
+            ScriviIndirizzo("07", "HREN", HREN)
+            ScriviIndirizzo("07", "ShTrLo", ShTrLo)
+            ScriviIndirizzo("07", "RChProf", RChProf)
+            ScriviIndirizzo("07", "MOD_INVIO", MOD_INVIO)
+            ScriviIndirizzo("07", "MAX_ATTEMP_FILE_DELETE", MAX_ATTEMP_FILE_DELETE)
+            ScriviIndirizzo("07", "OLD_FILE_ACTION", OLD_FILE_ACTION)
+            ScriviIndirizzo("07", "DUMMYACT", DUMMYACT)
+            ScriviIndirizzo("07", "HTTPS", HTTPS)
+            ScriviIndirizzo("07", "TRAFFIC_CONTROL_ENABLED", TRAFFIC_CONTROL_ENABLED)
+            ScriviIndirizzo("04", "TRAFFIC_CONTROL_VALUE", TRAFFIC_CONTROL_VALUE)
+            RDW_Command("L02", "", "", False, False, "")
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    Public Sub MDTRApn()
+        Try
+            APNPinAutomatico = LeggiFlag("APNPinAutomatico")
+            APNPin = LeggiIndirizzo("0S", "APNPin")
+            USIM = LeggiFlag("USIM")
+            CambioAPN = LeggiFlag("CambioAPN")
+            APNDefault = Val(LeggiIndirizzo("07", "APNDefault"))
+            NetworkType = Val(LeggiIndirizzo("07", "NetworkType"))
+            LTEType = Val(LeggiIndirizzo("07", "LTEType"))
+            For i As Integer = 0 To 2
+                NomeApn(i) = LeggiIndirizzo("0S", "NomeApn" & i + 1)
+                UserApn(i) = LeggiIndirizzo("0S", "UserApn" & i + 1)
+                PswApn(i) = LeggiIndirizzo("0S", "PswApn" & i + 1)
+            Next
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes what MDTRApn reads, then L02.
+    ''' </summary>
+    Public Sub MDTWApn()
+        Try
+            ScriviIndirizzo("07", "APNPinAutomatico", APNPinAutomatico)
+            ScriviIndirizzo("0S", "APNPin", APNPin)
+            ScriviIndirizzo("07", "USIM", USIM)
+            ScriviIndirizzo("07", "CambioAPN", CambioAPN)
+            ScriviIndirizzo("07", "APNDefault", APNDefault)
+            ScriviIndirizzo("07", "NetworkType", NetworkType)
+            ScriviIndirizzo("07", "LTEType", LTEType)
+            For i As Integer = 0 To 2
+                ScriviIndirizzo("0S", "NomeApn" & i + 1, NomeApn(i))
+                ScriviIndirizzo("0S", "UserApn" & i + 1, UserApn(i))
+                ScriviIndirizzo("0S", "PswApn" & i + 1, PswApn(i))
+            Next
+            RDW_Command("L02", "", "", False, False, "")
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    Public Sub MDTRFTP()
+        Try
+            ServerFTP = LeggiIndirizzo("0S", "ServerFTP")
+            PortaFTP = LeggiIndirizzo("08", "PortaFTP")
+            UserFTP = LeggiIndirizzo("0S", "UserFTP")
+            PswFTP = LeggiIndirizzo("0S", "PswFTP")
+            DirFirmwareFTP = LeggiIndirizzo("0S", "DirFirmwareFTP")
+            DirConfFTP = LeggiIndirizzo("0S", "DirConfFTP")
+            DirLogFTP = LeggiIndirizzo("0S", "DirLogFTP")
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes what MDTRFTP reads, then L02.
+    ''' </summary>
+    Public Sub MDTWFTP()
+        Try
+            ScriviIndirizzo("0S", "ServerFTP", ServerFTP)
+            ScriviIndirizzo("08", "PortaFTP", PortaFTP)
+            ScriviIndirizzo("0S", "UserFTP", UserFTP)
+            ScriviIndirizzo("0S", "PswFTP", PswFTP)
+            ScriviIndirizzo("0S", "DirFirmwareFTP", DirFirmwareFTP)
+            ScriviIndirizzo("0S", "DirConfFTP", DirConfFTP)
+            ScriviIndirizzo("0S", "DirLogFTP", DirLogFTP)
+            RDW_Command("L02", "", "", False, False, "")
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    Public Sub MDTRWifi()
+        Try
+            WifiPort = LeggiIndirizzo("0S", "WifiPort")
+            WifiSearchString = LeggiIndirizzo("0S", "WifiSearchString")
+            WifiAssociazioneRete = Val(LeggiIndirizzo("07", "WifiAssociazioneRete"))
+            WifiReti = LeggiIndirizzo("0S", "WifiReti")
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes what MDTRWifi reads, then L02.
+    ''' </summary>
+    Public Sub MDTWWifi()
+        Try
+            ScriviIndirizzo("0S", "WifiPort", WifiPort)
+            ScriviIndirizzo("0S", "WifiSearchString", WifiSearchString)
+            ScriviIndirizzo("07", "WifiAssociazioneRete", WifiAssociazioneRete)
+            ScriviIndirizzo("0S", "WifiReti", WifiReti)
+            RDW_Command("L02", "", "", False, False, "")
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The networks that the unit's WiFi module finds around it: MAC, SSID, authentication and
+    ''' signal of each.
+    ''' </summary>
+    Public Sub MDTRRetiWifi()
+        Try
+            WifiRetiTrovate = LeggiIndirizzo("0S", "WifiRetiTrovate")
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Reads the unit's clock (R30: date and time packed as MDCRRTC decodes them) and whether the
+    ''' GPS sets it.
+    ''' </summary>
+    Public Sub MDTRRTC()
+        Try
+            Dim T() As String = Split(RDW_Command("R30", "", "", False, False, ""), "|")
+            Dim giorno As Long = CLng(T(0))
+            Dim ora As Long = CLng(T(1))
+            RTCData = nortaren_FormattaGiorno(CStr(giorno And 255), CStr(giorno \ 256 And 255), CStr(giorno \ 65536))
+            RTCOra = FormattaOra(CStr(ora \ 65536 And 255), CStr(ora \ 256 And 255), CStr(ora And 255))
+            RTCAggiornamentoGPS = Val(LeggiIndirizzo("07", "RTCAggiornamentoGPS"))
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Sets the unit's clock to RTCData and RTCOra with W30, packed as MDCWRTC packs them, writes
+    ''' RTCAggiornamentoGPS, then L02.
+    ''' </summary>
+    Public Sub MDTWRTC()
+        Try
+            Dim quando As Date = Date.ParseExact(RTCData & " " & RTCOra, FORMATO_DATA_RTC & " " & FORMATO_ORA_RTC, Globalization.CultureInfo.InvariantCulture)
+            RDW_Command("W30", "", (quando.Year * 65536 + quando.Month * 256 + quando.Day) & "|" & (quando.Hour * 65536 + quando.Minute * 256 + quando.Second) & "|" & CInt(quando.DayOfWeek) & "|" & quando.DayOfYear, False, False, "")
+            ScriviIndirizzo("07", "RTCAggiornamentoGPS", RTCAggiornamentoGPS)
+            RDW_Command("L02", "", "", False, False, "")
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' True when testo is a date or a time in formato (FORMATO_DATA_RTC, FORMATO_ORA_RTC).
+    ''' </summary>
+    Public Function ValidoRTC(ByVal testo As String, ByVal formato As String) As Boolean
+        Return Date.TryParseExact(testo, formato, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, Nothing)
+    End Function
+#End Region
+
 #Region "Collegamento"
     ''' <summary>
     ''' The TCP link of a remote connection to TBIPSocket:TBPortSocket, Nothing when closed.
