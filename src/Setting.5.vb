@@ -336,4 +336,289 @@ Partial Public Class Setting
         End If
 
     End Sub
+
+#Region "APN"
+    Private Sub BMDTConnAPN_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BMDTConnAPN.Click, BMDTAPNLeggi.Click
+        Try
+            If Not LeggiPannello(sender, GBMDTApn, AddressOf MDTRApn) Then Exit Sub
+            Me.CBAPNPinAutomatico.Checked = APNPinAutomatico
+            Me.TBAPNPin.Text = APNPin
+            Me.CheckBoxEnableUSIM.Checked = USIM
+            Me.CBCambioAPN.Checked = CambioAPN
+            Me.CBAPNDefault.SelectedIndex = APNDefault
+            Me.ComboBoxNetworkType.SelectedIndex = NetworkType
+            Me.ComboBoxLTEType.SelectedIndex = LTEType
+            Me.TBNomeApn1.Text = NomeApn(0)
+            Me.TBUserID1.Text = UserApn(0)
+            Me.TBAPassw1.Text = PswApn(0)
+            Me.TBNomeApn2.Text = NomeApn(1)
+            Me.TBUserID2.Text = UserApn(1)
+            Me.TBAPassw2.Text = PswApn(1)
+            Me.TBNomeApn3.Text = NomeApn(2)
+            Me.TBUserID3.Text = UserApn(2)
+            Me.TBAPassw3.Text = PswApn(2)
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    Private Sub BAPNScrivi_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BAPNScrivi.Click
+        Try
+            APNPinAutomatico = CBAPNPinAutomatico.Checked
+            APNPin = TBAPNPin.Text
+            USIM = CheckBoxEnableUSIM.Checked
+            CambioAPN = CBCambioAPN.Checked
+            APNDefault = CBAPNDefault.SelectedIndex
+            NetworkType = ComboBoxNetworkType.SelectedIndex
+            LTEType = ComboBoxLTEType.SelectedIndex
+            NomeApn = {TBNomeApn1.Text, TBNomeApn2.Text, TBNomeApn3.Text}
+            UserApn = {TBUserID1.Text, TBUserID2.Text, TBUserID3.Text}
+            PswApn = {TBAPassw1.Text, TBAPassw2.Text, TBAPassw3.Text}
+            ScriviPannello(GBMDTApn, AddressOf MDTWApn)
+            BMDTConnAPN_Click(BMDTAPNLeggi, e)
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Shows pannello alone, read with lettura as BMDTConn_Click reads: the poll stopped, the form
+    ''' disabled and the progress panel shown meanwhile. In a data call only a "Leggi" button reads;
+    ''' False when nothing was read.
+    ''' </summary>
+    Private Function LeggiPannello(ByVal sender As Object, ByVal pannello As GroupBox, ByVal lettura As Action) As Boolean
+        HideAll()
+        Dim leggi As Boolean = sender.ToString.Contains(Main.int_trad.Get_String_From_Tag("ST94", "Leggi")) Or Not LavoraChiamataDati
+        If leggi Then
+            Main.Timer.Stop()
+            GBPB.Visible = True
+            DisableAll()
+            lettura()
+            EnableAll()
+            GBPB.Visible = False
+            Main.Timer.Start()
+        End If
+        pannello.Visible = True
+        ' Main's copy of the clock panel's visibility, as HideAll keeps it.
+        My.Forms.Main.GBMDTSetupRTC_Visible = GBMDTSetupRTC.Visible
+        Return leggi
+    End Function
+
+    ''' <summary>
+    ''' Runs a write routine as BSalvaGestETS_Click does: the poll stopped, the form disabled and the
+    ''' progress panel shown in place of pannello.
+    ''' </summary>
+    Private Sub ScriviPannello(ByVal pannello As GroupBox, ByVal scrittura As Action)
+        DisableAll()
+        Main.Timer.Stop()
+        pannello.Visible = False
+        GBPB.Visible = True
+        scrittura()
+        EnableAll()
+        GBPB.Visible = False
+        pannello.Visible = True
+        Main.Timer.Start()
+    End Sub
+#End Region
+
+#Region "HTTP"
+    Private Sub BMDTSalvaConn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BMDTSalvaConn.Click
+        Try
+            Host = TBMDTHost.Text
+            Dir = TBMDTDir.Text
+            User = TBMDTUsers.Text
+            Code = TBMDTCode.Text
+            Psw = TBMDTPassword.Text
+            Port = TBMDTPort.Text
+            CHIP = CBCHIP.Checked
+            HREN = CBHREN.Checked
+            ShTrLo = CBShortTracking.Checked
+            RChProf = CBReportProfilo.Checked
+            PortaSocket = TBSocketPorta.Text
+            MaxPostSize = TBMaxPostSize.Text
+            maxoldday = TBScadenzaFNI.Text
+            MOD_INVIO = CBModInvio.SelectedIndex
+            MAX_ATTEMP_FILE_DELETE = TBTentativiInvioFileNonInviati.Text
+            OLD_FILE_ACTION = CBOperazioneFileNonInviati.SelectedIndex
+            DUMMYACT = CheckBoxDummyActive.Checked
+            ' What the firmware lacks keeps the value read, as BMDTConn_Click leaves it.
+            If CBHTTPS.Enabled Then HTTPS = CBHTTPS.Checked
+            If GroupBoxConfSogliaDati.Enabled Then
+                TRAFFIC_CONTROL_ENABLED = RadioButtonHTTPTrafficBlock_309C.Checked
+                TRAFFIC_CONTROL_VALUE = TextBoxHTTPTrafficBlockSoglia_309C.Text
+            End If
+            ScriviPannello(GBMDTConnessione, AddressOf MDTWConnessione)
+            BMDTConn_Click(BMDTAggiornaConn, e)
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+#End Region
+
+#Region "FTP"
+    Private Sub BMDTConnFTP_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BMDTConnFTP.Click, BMDTLeggiFTP.Click
+        Try
+            If Not LeggiPannello(sender, GBMDTConnFTP, AddressOf MDTRFTP) Then Exit Sub
+            Me.TBMDTServerFTP.Text = ServerFTP
+            Me.TBMDTPortaFTP.Text = PortaFTP
+            Me.TBMDTUsername.Text = UserFTP
+            Me.TBMDTPasswordFTP.Text = PswFTP
+            Me.TBMDTDirectoryFirmwareFTP.Text = DirFirmwareFTP
+            Me.TBMDTDirectoryFileConfFTP.Text = DirConfFTP
+            Me.TBMDTFileLogFTP.Text = DirLogFTP
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    Private Sub BMDTScriviFTP_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BMDTScriviFTP.Click
+        Try
+            ServerFTP = TBMDTServerFTP.Text
+            PortaFTP = TBMDTPortaFTP.Text
+            UserFTP = TBMDTUsername.Text
+            PswFTP = TBMDTPasswordFTP.Text
+            DirFirmwareFTP = TBMDTDirectoryFirmwareFTP.Text
+            DirConfFTP = TBMDTDirectoryFileConfFTP.Text
+            DirLogFTP = TBMDTFileLogFTP.Text
+            ScriviPannello(GBMDTConnFTP, AddressOf MDTWFTP)
+            BMDTConnFTP_Click(BMDTLeggiFTP, e)
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+#End Region
+
+#Region "WiFi"
+    Private Sub BConnWifi_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BConnWifi.Click, BConnWifiLeggi.Click
+        Try
+            If Not LeggiPannello(sender, GBConnWifi, AddressOf MDTRWifi) Then Exit Sub
+            Me.TBWifiPort.Text = WifiPort
+            Me.TBWifiSearchString.Text = WifiSearchString
+            Me.CBWifiAssociazioneRete.SelectedIndex = WifiAssociazioneRete
+            RetiInGriglia(WifiReti, DGWRetiTotali)
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    Private Sub BConnWifiScrivi_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BConnWifiScrivi.Click
+        Try
+            WifiPort = TBWifiPort.Text
+            WifiSearchString = TBWifiSearchString.Text
+            WifiAssociazioneRete = CBWifiAssociazioneRete.SelectedIndex
+            WifiReti = RetiDaGriglia(DGWRetiTotali)
+            ScriviPannello(GBConnWifi, AddressOf MDTWWifi)
+            BConnWifi_Click(BConnWifiLeggi, e)
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    Private Sub BScanWifi_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BScanWifi.Click
+        Try
+            Main.Timer.Stop()
+            MDTRRetiWifi()
+            Main.Timer.Start()
+            RetiInGriglia(WifiRetiTrovate, DGWReti)
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The grid's rows as the unit keeps a network list: rows joined by "|", cells by "~"; a check
+    ''' box goes as 1 or 0 and a list cell as the position of its item.
+    ''' </summary>
+    Private Function RetiDaGriglia(ByVal griglia As DataGridView) As String
+        Dim reti As New List(Of String)
+        For Each riga As DataGridViewRow In griglia.Rows
+            If riga.IsNewRow Then Continue For
+            Dim campi As New List(Of String)
+            For Each cella As DataGridViewCell In riga.Cells
+                If TypeOf cella Is DataGridViewCheckBoxCell Then
+                    campi.Add(Math.Abs(CInt(CBool(If(cella.Value, False)))))
+                ElseIf TypeOf cella Is DataGridViewComboBoxCell Then
+                    campi.Add(CType(cella, DataGridViewComboBoxCell).Items.IndexOf(cella.Value))
+                Else
+                    campi.Add(CStr(cella.Value))
+                End If
+            Next
+            reti.Add(String.Join("~", campi))
+        Next
+        Return String.Join("|", reti)
+    End Function
+
+    ''' <summary>
+    ''' Fills griglia with a network list as RetiDaGriglia writes it; a list position outside the
+    ''' list leaves its cell empty.
+    ''' </summary>
+    Private Sub RetiInGriglia(ByVal reti As String, ByVal griglia As DataGridView)
+        griglia.Rows.Clear()
+        For Each rete As String In Split(reti, "|")
+            If rete = "" Then Continue For
+            Dim campi() As String = Split(rete, "~")
+            Dim riga As DataGridViewRow = griglia.Rows(griglia.Rows.Add())
+            For i As Integer = 0 To Math.Min(campi.Length, riga.Cells.Count) - 1
+                Dim cella As DataGridViewCell = riga.Cells(i)
+                If TypeOf cella Is DataGridViewCheckBoxCell Then
+                    cella.Value = Val(campi(i)) <> 0
+                ElseIf TypeOf cella Is DataGridViewComboBoxCell Then
+                    Dim voci As DataGridViewComboBoxCell.ObjectCollection = CType(cella, DataGridViewComboBoxCell).Items
+                    If Val(campi(i)) >= 0 And Val(campi(i)) < voci.Count Then cella.Value = voci(CInt(Val(campi(i))))
+                Else
+                    cella.Value = campi(i)
+                End If
+            Next
+        Next
+    End Sub
+#End Region
+
+#Region "RTC"
+    Private Sub BMDTSetupRTC_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BMDTSetupRTC.Click, BMDTRTCAggiorna.Click
+        Try
+            If Not LeggiPannello(sender, GBMDTSetupRTC, AddressOf MDTRRTC) Then Exit Sub
+            Me.TBRTCData.Text = RTCData
+            Me.TBRTCOra.Text = RTCOra
+            Me.CBAggiornamentoGPS.SelectedIndex = RTCAggiornamentoGPS
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Sets the unit's clock to the date and time in the boxes; a box that holds no date or time is
+    ''' marked and nothing is written.
+    ''' </summary>
+    Private Sub BMDTRTCSalva_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BMDTRTCSalva.Click
+        Try
+            Dim dataOk As Boolean = Segna(TBRTCData, ValidoRTC(TBRTCData.Text, FORMATO_DATA_RTC))
+            If Not (Segna(TBRTCOra, ValidoRTC(TBRTCOra.Text, FORMATO_ORA_RTC)) And dataOk) Then Exit Sub
+            RTCData = TBRTCData.Text
+            RTCOra = TBRTCOra.Text
+            RTCAggiornamentoGPS = CBAggiornamentoGPS.SelectedIndex
+            ScriviPannello(GBMDTSetupRTC, AddressOf MDTWRTC)
+            BMDTSetupRTC_Click(BMDTRTCAggiorna, e)
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Gives ok back, and marks casella while it is not.
+    ''' </summary>
+    Private Function Segna(ByVal casella As Control, ByVal ok As Boolean) As Boolean
+        casella.BackColor = If(ok, SystemColors.Window, Color.Salmon)
+        Return ok
+    End Function
+
+    ''' <summary>
+    ''' Sets the unit's clock to the PC's time.
+    ''' </summary>
+    Private Sub BMDTSincronizzaRTC_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BMDTSincronizzaRTC.Click
+        Dim adesso As Date = Now
+        TBRTCData.Text = adesso.ToString("dd'/'MM'/'yyyy")
+        TBRTCOra.Text = adesso.ToString("HH':'mm':'ss")
+        BMDTRTCSalva_Click(sender, e)
+    End Sub
+#End Region
 End Class
