@@ -145,11 +145,7 @@ Partial Public Class Unita
             If comando.Length = 3 AndAlso comando.StartsWith("R") Then
                 Return Leggi(nodo, comando.Substring(1), indirizzo) & vbCr
             ElseIf comando.Length = 3 AndAlso comando.StartsWith("W") Then
-                ' A write with no address ("W30 value") has its value in the second place.
-                If parti.Length = 2 Then
-                    valore = indirizzo
-                    indirizzo = ""
-                End If
+                ' "Wxx addr" with no value (RDW_Command leaves an empty one out) empties addr.
                 Scrivi(nodo, comando.Substring(1), indirizzo, valore)
                 Return valore & vbCr
             End If
