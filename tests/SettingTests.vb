@@ -1,13 +1,13 @@
 Imports Device
 
 Public Class SettingTests
-    Private ReadOnly indirizzi As New FirmwareAddress(219)
+    Private Shared ReadOnly indirizzi As New FirmwareAddress(219)
 
     ''' <summary>
     ''' Runs prova on a Setting window over a link to unita, with a 219A unit as Start leaves it,
     ''' then closes window and link.
     ''' </summary>
-    Private Sub ConSetting(unita As Unita, prova As Action(Of Setting))
+    Friend Shared Sub ConSetting(unita As Unita, prova As Action(Of Setting))
         Collega(unita)
         VERSIONECONNESSA = 219
         VERSIONECONNESSACHAR = "A"
@@ -22,11 +22,11 @@ Public Class SettingTests
         End Try
     End Sub
 
-    Private Sub Imposta(unita As Unita, area As String, chiave As String, valore As String)
+    Friend Shared Sub Imposta(unita As Unita, area As String, chiave As String, valore As String)
         unita.Scrivi(0, area, CStr(indirizzi.getAddressOf(chiave)), valore)
     End Sub
 
-    Private Function Letto(unita As Unita, area As String, chiave As String) As String
+    Friend Shared Function Letto(unita As Unita, area As String, chiave As String) As String
         Return unita.Leggi(0, area, CStr(indirizzi.getAddressOf(chiave)))
     End Function
 
