@@ -5,7 +5,7 @@ Public Class SettingTests
 
     ''' <summary>
     ''' Runs prova on a Setting window over a link to unita, with a 219A unit as Start leaves it,
-    ''' then closes window and link.
+    ''' then closes window and link, and Main, whose poll the window's reads start again.
     ''' </summary>
     Friend Shared Sub ConSetting(unita As Unita, prova As Action(Of Setting))
         Collega(unita)
@@ -19,6 +19,7 @@ Public Class SettingTests
             End Using
         Finally
             Scollega(unita)
+            MELVARIA.My.MyProject.Forms.Main.Dispose()
         End Try
     End Sub
 
