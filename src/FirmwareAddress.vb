@@ -117,6 +117,25 @@ Public Class FirmwareAddress
         ' MTWifi, in the unit: modem, network, DHCP, IP, subnet, gateway, MAC, SSID, up time,
         ' networks found, networks analysed (texts).
         addressList.Add("MTW_STATO", 57000)
+        ' The unit's settings of Setting's panels (LeggiRegistri, ScriviRegistri). Gain: the
+        ' correction of each measure (decimals).
+        AggiungiBlocco(60000, "GainVBint:4", "GainVBext:4", "GainX:4", "GainY:4", "GainZ:4", "GainVAux:4",
+                       "GainCorrente:4", "GainCorr1:4", "GainCorr2:4", "GainCorr3:4")
+        ' Battery: sensor type, polarity and input (positions in their lists), cells, analysis time;
+        ' reset, minimum and topped-up cell voltages (decimals).
+        AggiungiBlocco(60100, "BattTipoSensore:1", "BattPolSensore:1", "BattInSensore:1", "BattNElementi:1",
+                       "BattTempoAnalisi:2", "BattVElementoReset:4", "BattVElementoMinimo:4", "BattBiberon:4")
+        ' Fuel tank: the analog input, the SPN multiplier, how many samples, the delta timer, the
+        ' curve filter; then the samples' inputs and their outputs (20 decimals each).
+        AggiungiBlocco(60200, "CarbIngAssoc:1", "CarbNumeroDecimali:1", "CarbNumeroCampioni:1", "CarbTimerDeltaRld:2",
+                       "CarbCoefficienteCurva:4", "CarbCampioniIn:80", "CarbCampioniOut:80")
+        ' I/O: one byte a relay (MELVARIA 1-2, MDCL 1-3, MDC 1-4) for normally open and blink, then
+        ' the blink's on and off times (hundredths of a second).
+        AggiungiBlocco(60400, "ReleNA:9", "ReleBlink:9", "ReleBlinkTOn:18", "ReleBlinkTOff:18")
+        ' Advanced: the firmware and parameters to load, the phone number, the parameters loaded and
+        ' the GPS firmware (texts); the crash log's program number, position, size and carry.
+        AggiungiBlocco(60500, "NewFM:50", "NewPR:50", "NTel:50", "CurPR:50", "GpsFirmware:50",
+                       "CLAdvProgNumber:4", "CLAdvCurrentPos:4", "CLAdvMaxSize:4", "CLAdvRiporto:4")
     End Sub
 
     ''' <summary>

@@ -546,6 +546,46 @@ Module LibraryMELVARIA
     End Sub
 #End Region
 
+#Region "Registri dei pannelli"
+    ''' <summary>
+    ''' Fills each box from the unit's registers of one area (07 bytes, 08 and 04 numbers, 09
+    ''' decimals, 0S texts), the first at the address FirmwareAddress names chiave and each next
+    ''' one passo further on: a CheckBox is ticked by a value other than 0, a ComboBox takes the
+    ''' value as its position (the first where its list has none), another box shows the value. A
+    ''' disabled box, a setting the connected firmware lacks, keeps what it shows.
+    ''' </summary>
+    Public Sub LeggiRegistri(ByVal area As String, ByVal chiave As String, ByVal passo As Integer, ByVal ParamArray caselle() As Control)
+        Dim indirizzo As Integer = New FirmwareAddress(VERSIONECONNESSA).getAddressOf(chiave)
+        For i As Integer = 0 To caselle.Length - 1
+            If Not caselle(i).Enabled Then Continue For
+            Dim valore As String = RDW_Command("R" & area, indirizzo + passo * i, "", False, area = "09", "")
+            If TypeOf caselle(i) Is CheckBox Then
+                CType(caselle(i), CheckBox).Checked = Val(valore) <> 0
+            ElseIf TypeOf caselle(i) Is ComboBox Then
+                Dim lista As ComboBox = caselle(i)
+                lista.SelectedIndex = If(Val(valore) >= 0 And Val(valore) < lista.Items.Count, CInt(Val(valore)), 0)
+            Else
+                caselle(i).Text = valore
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Writes what LeggiRegistri reads: a CheckBox as 1 or 0, a ComboBox its position, another box
+    ''' its text; disabled boxes are left out.
+    ''' </summary>
+    Public Sub ScriviRegistri(ByVal area As String, ByVal chiave As String, ByVal passo As Integer, ByVal ParamArray caselle() As Control)
+        Dim indirizzo As Integer = New FirmwareAddress(VERSIONECONNESSA).getAddressOf(chiave)
+        For i As Integer = 0 To caselle.Length - 1
+            If Not caselle(i).Enabled Then Continue For
+            Dim valore As Object = caselle(i).Text
+            If TypeOf caselle(i) Is CheckBox Then valore = Math.Abs(CInt(CType(caselle(i), CheckBox).Checked))
+            If TypeOf caselle(i) Is ComboBox Then valore = CType(caselle(i), ComboBox).SelectedIndex
+            RDW_Command("W" & area, indirizzo + passo * i, valore, False, area = "09", "")
+        Next
+    End Sub
+#End Region
+
 #Region "Collegamento"
     ''' <summary>
     ''' The TCP link of a remote connection to TBIPSocket:TBPortSocket, Nothing when closed.
