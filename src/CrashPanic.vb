@@ -525,7 +525,8 @@ Public Class CrashPanic
 
             Dim temp As New List(Of String)
             For Each str As String In strSMS1
-                temp.Add(Nortaren_HexToStr(str))
+                ' A number fills its slot with NUL characters, left out as the text's are.
+                temp.Add(Nortaren_HexToStr(str).Replace(Chr(0), ""))
             Next
 
             ' Set directly, bypassing the setter; the loop above always yields exactly three

@@ -177,14 +177,14 @@ Go_retry:
 
 
     ''' <summary>
-    ''' Data is ByRef and is consumed, so the caller's string is left empty. Hex(Asc) is not
-    ''' zero-padded, so a character below &amp;H10 gives only one digit.
+    ''' Data is ByRef and is consumed, so the caller's string is left empty. Each character gives
+    ''' two digits, a line break too.
     ''' </summary>
     Public Function Nortaren_StrToHex(ByRef Data As String, Optional ByVal length As Integer = -1) As String
         Dim str As String
         Dim Result As String = ""
         While Data.Length > 0
-            str = Hex(Asc(Data.Substring(0, 1).ToString))
+            str = Hex(Asc(Data.Substring(0, 1).ToString)).PadLeft(2, "0"c)
             Data = Data.Substring(1, Data.Length - 1)
             Result = Result & str
         End While
