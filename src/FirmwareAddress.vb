@@ -117,6 +117,21 @@ Public Class FirmwareAddress
         ' MTWifi, in the unit: modem, network, DHCP, IP, subnet, gateway, MAC, SSID, up time,
         ' networks found, networks analysed (texts).
         addressList.Add("MTW_STATO", 57000)
+        ' The Setting window's accelerometer action (AccelComando: 1 zero, 2 reset of the axes,
+        ' 3-5 offset of X, Y, Z), the unit's AUX minutes and its pulse counters (input, gain).
+        AggiungiBlocco(59000, "AccelComando:1", "MinutiAux:4", "IngressoContagiri1:1", "IngressoContagiri2:1",
+                       "IngressoImpulsi:1", "GainContagiri1:4", "GainContagiri2:4", "GainContaImpulsi:4")
+        ' Profiles 0-3, each from 59100 + 100 * profile: its privacy flag, then for each group of
+        ' GRUPPI_PROFILO "Profilo<n>_<group>_" mode, option, times mask, period and search time.
+        For profilo As Integer = 0 To 3
+            Dim campi As New List(Of String) From {"Profilo" & profilo & "_Privacy:1"}
+            For Each gruppo As String In LibraryMELVARIA.GRUPPI_PROFILO
+                For Each campo As String In {"Modo:1", "Opzione:1", "Orari:1", "Periodo:2", "Ricerca:2"}
+                    campi.Add("Profilo" & profilo & "_" & gruppo & "_" & campo)
+                Next
+            Next
+            AggiungiBlocco(59100 + 100 * profilo, campi.ToArray())
+        Next
     End Sub
 
     ''' <summary>

@@ -546,6 +546,209 @@ Module LibraryMELVARIA
     End Sub
 #End Region
 
+#Region "Setting: profili, accelerometro, filtro GPS e contatori"
+    ''' <summary>
+    ''' The parameter groups of a profile, as the Setting window's BLeggiP.../BScriviP... name
+    ''' them: heart rate and its sending, log acquisition and sending, event sending, updates of
+    ''' the configuration file and of the firmware, unsent files, GPS.
+    ''' </summary>
+    Public GRUPPI_PROFILO() As String = {"PHR", "PIHR", "PAL", "PIL", "PIE", "PFC", "PAF", "PFNI", "PGPS"}
+
+    ''' <summary>
+    ''' One profile (RProfilo, WProfilo), an entry a group of GRUPPI_PROFILO: the mode and the
+    ''' option (values, FTP/POST, GPS off after search or fix) as positions in their lists, the
+    ''' eight times as a mask (bit 0 the first), the period and the GPS search time; and the
+    ''' profile's privacy flag.
+    ''' </summary>
+    Public PModo(8) As Integer
+    Public POpzione(8) As Integer
+    Public POrari(8) As Integer
+    Public PPeriodo(8) As String
+    Public PRicerca(8) As String
+    Public PPrivacy As Boolean
+
+    ''' <summary>
+    ''' The unit's pulse counters (RContatori, WContatori): digital input (position in the list)
+    ''' and gain of revolution counters 1 and 2 and of the pulse counter.
+    ''' </summary>
+    Public IngressoContagiri1 As Integer
+    Public IngressoContagiri2 As Integer
+    Public IngressoImpulsi As Integer
+    Public GainContagiri1 As String = ""
+    Public GainContagiri2 As String = ""
+    Public GainContaImpulsi As String = ""
+
+    ''' <summary>
+    ''' The unit's total counters by their FirmwareAddress keys, four bytes each (RContatoriTotali
+    ''' and WContatoriTotali go through the keys it holds).
+    ''' </summary>
+    Public ContatoriTotali As New Dictionary(Of String, String)
+
+    ''' <summary>
+    ''' Reads gruppo of profilo, or with no group the privacy flag and every group.
+    ''' </summary>
+    Public Sub RProfilo(ByVal profilo As Integer, Optional ByVal gruppo As String = "")
+        Try
+            If gruppo = "" Then PPrivacy = LeggiFlag("Profilo" & profilo & "_Privacy")
+            For g As Integer = 0 To GRUPPI_PROFILO.Length - 1
+                If gruppo <> "" And gruppo <> GRUPPI_PROFILO(g) Then Continue For
+                Dim k As String = "Profilo" & profilo & "_" & GRUPPI_PROFILO(g) & "_"
+                PModo(g) = Val(LeggiIndirizzo("07", k & "Modo"))
+                POpzione(g) = Val(LeggiIndirizzo("07", k & "Opzione"))
+                POrari(g) = Val(LeggiIndirizzo("07", k & "Orari"))
+                PPeriodo(g) = LeggiIndirizzo("08", k & "Periodo")
+                PRicerca(g) = LeggiIndirizzo("08", k & "Ricerca")
+            Next
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes what RProfilo reads, then L02.
+    ''' </summary>
+    Public Sub WProfilo(ByVal profilo As Integer, Optional ByVal gruppo As String = "")
+        Try
+            If gruppo = "" Then ScriviIndirizzo("07", "Profilo" & profilo & "_Privacy", PPrivacy)
+            For g As Integer = 0 To GRUPPI_PROFILO.Length - 1
+                If gruppo <> "" And gruppo <> GRUPPI_PROFILO(g) Then Continue For
+                Dim k As String = "Profilo" & profilo & "_" & GRUPPI_PROFILO(g) & "_"
+                ScriviIndirizzo("07", k & "Modo", PModo(g))
+                ScriviIndirizzo("07", k & "Opzione", POpzione(g))
+                ScriviIndirizzo("07", k & "Orari", POrari(g))
+                ScriviIndirizzo("08", k & "Periodo", PPeriodo(g))
+                ScriviIndirizzo("08", k & "Ricerca", PRicerca(g))
+            Next
+            RDW_Command("L02", "", "", False, False, "")
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes what RAccelerometro reads, then L02.
+    ''' </summary>
+    Public Sub WAccelerometro()
+        Try
+            ScriviIndirizzo("07", "GAccel", GAccel)
+            ScriviIndirizzo("07", "YAccel", YAccel)
+            ScriviIndirizzo("08", "RMDelay", RMDelay)
+            ScriviIndirizzo("08", "RMSensibilita", RMSensibilita)
+            RDW_Command("L02", "", "", False, False, "")
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Asks the accelerometer for an action (the codes of AccelComando in FirmwareAddress).
+    ''' </summary>
+    Public Sub ComandoAccelerometro(ByVal codice As Integer)
+        ScriviIndirizzo("07", "AccelComando", codice)
+    End Sub
+
+    ''' <summary>
+    ''' Writes what LeggiFiltroGPS reads, then L02; the fields that older firmware lacks (as the
+    ''' Setting window's DisVersion and GPS filter read gate them) are left out.
+    ''' </summary>
+    Public Sub ScriviFiltroGPS()
+        Try
+            ScriviIndirizzo("07", "Check2DFix", Check2DFix)
+            ScriviIndirizzo("07", "Check3DFix", Check3DFix)
+            ScriviIndirizzo("07", "CheckNSat", CheckNSat)
+            ScriviIndirizzo("07", "CheckOnly3DFix", CheckOnly3DFix)
+            ScriviIndirizzo("07", "CheckNSatConf", CheckNSatConf)
+            ScriviIndirizzo("09", "Check2DPDOP", Check2DPDOP)
+            ScriviIndirizzo("09", "Check2DVDOP", Check2DVDOP)
+            ScriviIndirizzo("09", "Check2DHDOP", Check2DHDOP)
+            ScriviIndirizzo("09", "Check3DPDOP", Check3DPDOP)
+            ScriviIndirizzo("09", "Check3DVDOP", Check3DVDOP)
+            ScriviIndirizzo("09", "Check3DHDOP", Check3DHDOP)
+            ScriviIndirizzo("07", "AnalisiVarGPS", AnalisiVarGPS)
+            If FirmwareAlmeno(217) Then
+                ScriviIndirizzo("08", "GenLogLimit", GenLogLimit)
+                ScriviIndirizzo("08", "DeltaAcc", DeltaAcc)
+            End If
+            If FirmwareAlmeno(217, "H") Then ScriviIndirizzo("07", "GPSMinimumSpeed", GPSMinimumSpeed)
+            If FirmwareAlmeno(218, "C") Then ScriviIndirizzo("07", "LVSRPreventOffline", LVSRPreventOffline)
+            If FirmwareAlmeno(217, "J") Then
+                ScriviIndirizzo("07", "LVSREnable", LVSREnable)
+                ScriviIndirizzo("08", "LVSRValueTimeout", LVSRValueTimeout)
+                ScriviIndirizzo("08", "LVSROverspeedDelay", LVSROverspeedDelay)
+                ScriviIndirizzo("07", "LVSROverspeedOffset", LVSROverspeedOffset)
+            End If
+            RDW_Command("L02", "", "", False, False, "")
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    Public Sub RContatori()
+        Try
+            MELVARIASourceOreGiri = Val(LeggiIndirizzo("07", "MELVARIASourceOreGiri"))
+            IngressoContagiri1 = Val(LeggiIndirizzo("07", "IngressoContagiri1"))
+            IngressoContagiri2 = Val(LeggiIndirizzo("07", "IngressoContagiri2"))
+            IngressoImpulsi = Val(LeggiIndirizzo("07", "IngressoImpulsi"))
+            GainContagiri1 = LeggiIndirizzo("09", "GainContagiri1")
+            GainContagiri2 = LeggiIndirizzo("09", "GainContagiri2")
+            GainContaImpulsi = LeggiIndirizzo("09", "GainContaImpulsi")
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes what RContatori reads, then L02.
+    ''' </summary>
+    Public Sub WContatori()
+        Try
+            ScriviIndirizzo("07", "MELVARIASourceOreGiri", MELVARIASourceOreGiri)
+            ScriviIndirizzo("07", "IngressoContagiri1", IngressoContagiri1)
+            ScriviIndirizzo("07", "IngressoContagiri2", IngressoContagiri2)
+            ScriviIndirizzo("07", "IngressoImpulsi", IngressoImpulsi)
+            ScriviIndirizzo("09", "GainContagiri1", GainContagiri1)
+            ScriviIndirizzo("09", "GainContagiri2", GainContagiri2)
+            ScriviIndirizzo("09", "GainContaImpulsi", GainContaImpulsi)
+            RDW_Command("L02", "", "", False, False, "")
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    Public Sub RContatoriTotali()
+        Try
+            For Each chiave As String In ContatoriTotali.Keys.ToList()
+                ContatoriTotali(chiave) = LeggiIndirizzo("04", chiave)
+            Next
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes the counters that ContatoriTotali holds, then L02; the data traffic ones only from
+    ''' firmware 217.
+    ''' </summary>
+    Public Sub WContatoriTotali()
+        Try
+            For Each contatore As KeyValuePair(Of String, String) In ContatoriTotali
+                If FirmwareAlmeno(217) Or Not contatore.Key.StartsWith("TRAFFIC") Then ScriviIndirizzo("04", contatore.Key, contatore.Value)
+            Next
+            RDW_Command("L02", "", "", False, False, "")
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' True when the connected firmware is numero with the letter lettera or a later one, or a
+    ''' later number.
+    ''' </summary>
+    Private Function FirmwareAlmeno(ByVal numero As Integer, Optional ByVal lettera As String = "") As Boolean
+        Return VERSIONECONNESSA > numero Or (VERSIONECONNESSA = numero And VERSIONECONNESSACHAR >= lettera)
+    End Function
+#End Region
+
 #Region "Collegamento"
     ''' <summary>
     ''' The TCP link of a remote connection to TBIPSocket:TBPortSocket, Nothing when closed.

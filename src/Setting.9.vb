@@ -283,4 +283,296 @@ Partial Public Class Setting
     End Sub
 
 #End Region
+
+#Region "Sull'unita"
+    ''' <summary>
+    ''' Runs lavoro, a read or write of the unit, as the panels do: Main's poll stopped and the
+    ''' commands disabled (the progress box shown) until it returns.
+    ''' </summary>
+    Private Sub SullUnita(ByVal lavoro As Action)
+        Main.Timer.Stop()
+        DisableAll()
+        lavoro()
+        EnableAll()
+        Main.Timer.Start()
+    End Sub
+#End Region
+
+#Region "Profili"
+    ''' <summary>
+    ''' The boxes of each group of GRUPPI_PROFILO, in its order: mode list, period, times, option
+    ''' list (Nothing where the group has none) and GPS search time (Nothing but for the GPS).
+    ''' </summary>
+    Friend Function ControlliProfilo() As Control()()
+        Return {New Control() {CBPConfHeartRate, TBPHRPeriodo, CBLPHearthRate, CBPConfHeartRateVMVI, Nothing},
+                New Control() {CBPConfInvioHR, TBPIHRPeriodo, CBLPInvioHearthRate, CBPPostInvioHR, Nothing},
+                New Control() {CBPConfAcquisizione, TBPALPeriodo, CLBPAcquisizioneLog, CBPConfAcquisizioneVMVI, Nothing},
+                New Control() {CBPConfInvioDati, TBPIDPeriodo, CLBPInvioDati, CBPPostInvioDati, Nothing},
+                New Control() {CBPConfInvioEventi, TBPIEPeriodo, CBLPInvioEventi, CBPPostInvioEventi, Nothing},
+                New Control() {CBPConfFileConf, TBPFCPeriodo, CBLPFileConf, Nothing, Nothing},
+                New Control() {CBPConfAggFirmware, TBPAFPeriodo, CBLPAggiornamentoFirmware, Nothing, Nothing},
+                New Control() {CBPConfFNI, TBPFNIPeriodo, CBLPFileNonInviati, CBPPostFNI, Nothing},
+                New Control() {CBPConfGPS, TBPRicarica, CBLPGPS, CBPConfFixTime, TBPRicerca}}
+    End Function
+
+    ''' <summary>
+    ''' Shows the panel with no profile chosen: a profile's button chooses and reads one.
+    ''' </summary>
+    Private Sub BProfili_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BProfili.Click
+        HideAll()
+        ' Mono keeps a list's ticks by item, so the eight equal "00:00" of a times list would tick
+        ' together: each becomes an object of its own that shows the same text.
+        For Each c() As Control In ControlliProfilo()
+            Dim orari As CheckedListBox = c(2)
+            For i As Integer = 0 To orari.Items.Count - 1
+                orari.Items(i) = New Text.StringBuilder(orari.Items(i).ToString)
+            Next
+        Next
+        ProfiloSelezionato = -1
+        GBProfilo.Visible = False
+        GBProfili.Visible = True
+    End Sub
+
+    ''' <summary>
+    ''' Chooses the button's profile (BProfilo1 is profile 0) and reads it whole.
+    ''' </summary>
+    Private Sub BProfilo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BProfilo1.Click, BProfilo2.Click, BProfilo3.Click, BProfilo4.Click
+        ProfiloSelezionato = Array.IndexOf({BProfilo1, BProfilo2, BProfilo3, BProfilo4}, sender)
+        GBProfilo.Text = CType(sender, Button).Text
+        LeggiGruppiProfilo("")
+        GBProfilo.Visible = True
+    End Sub
+
+    Private Sub BProfiliScrivi_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BProfiliScrivi.Click
+        ScriviGruppiProfilo("")
+    End Sub
+
+    ''' <summary>
+    ''' Each group's Leggi and Scrivi: the group is the name's end (BLeggiPAL reads PAL).
+    ''' </summary>
+    Private Sub BLeggiP_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BLeggiPAF.Click, BLeggiPAL.Click, BLeggiPFC.Click, BLeggiPFNI.Click, BLeggiPGPS.Click, BLeggiPHR.Click, BLeggiPIE.Click, BLeggiPIHR.Click, BLeggiPIL.Click
+        LeggiGruppiProfilo(CType(sender, Button).Name.Substring("BLeggi".Length))
+    End Sub
+
+    Private Sub BScriviP_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BScriviPAF.Click, BScriviPAL.Click, BScriviPFC.Click, BScriviPFNI.Click, BScriviPGPS.Click, BScriviPHR.Click, BScriviPIE.Click, BScriviPIHR.Click, BScriviPIL.Click
+        ScriviGruppiProfilo(CType(sender, Button).Name.Substring("BScrivi".Length))
+    End Sub
+
+    ''' <summary>
+    ''' Reads gruppo of the chosen profile ("" every group and the privacy flag) into its boxes.
+    ''' </summary>
+    Private Sub LeggiGruppiProfilo(ByVal gruppo As String)
+        Try
+            SullUnita(Sub() RProfilo(ProfiloSelezionato, gruppo))
+            If gruppo = "" Then CBPrivacy.Checked = PPrivacy
+            Dim controlli()() As Control = ControlliProfilo()
+            For g As Integer = 0 To GRUPPI_PROFILO.Length - 1
+                If gruppo <> "" And gruppo <> GRUPPI_PROFILO(g) Then Continue For
+                Dim c() As Control = controlli(g)
+                CType(c(0), ComboBox).SelectedIndex = PModo(g)
+                c(1).Text = PPeriodo(g)
+                For i As Integer = 0 To 7
+                    CType(c(2), CheckedListBox).SetItemChecked(i, Intobit(POrari(g), i))
+                Next
+                If c(3) IsNot Nothing Then CType(c(3), ComboBox).SelectedIndex = POpzione(g)
+                If c(4) IsNot Nothing Then c(4).Text = PRicerca(g)
+            Next
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes gruppo of the chosen profile ("" every group and the privacy flag) as its boxes
+    ''' give it, then shows what the unit kept.
+    ''' </summary>
+    Private Sub ScriviGruppiProfilo(ByVal gruppo As String)
+        Try
+            PPrivacy = CBPrivacy.Checked
+            Dim controlli()() As Control = ControlliProfilo()
+            For g As Integer = 0 To GRUPPI_PROFILO.Length - 1
+                Dim c() As Control = controlli(g)
+                PModo(g) = CType(c(0), ComboBox).SelectedIndex
+                PPeriodo(g) = c(1).Text
+                POrari(g) = 0
+                For Each i As Integer In CType(c(2), CheckedListBox).CheckedIndices
+                    POrari(g) = POrari(g) Or (1 << i)
+                Next
+                POpzione(g) = If(c(3) Is Nothing, 0, CType(c(3), ComboBox).SelectedIndex)
+                PRicerca(g) = If(c(4) Is Nothing, "0", c(4).Text)
+            Next
+            SullUnita(Sub() WProfilo(ProfiloSelezionato, gruppo))
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+        LeggiGruppiProfilo(gruppo)
+    End Sub
+
+    ''' <summary>
+    ''' Enables the boxes that the group's mode uses. The lists end with "Timer", "Timer
+    ''' sincronizzato a Time 1" and "Time multipli" (the times); before them "Non attivo" and, in
+    ''' lists of five, an immediate or always-on mode, or "Non attivo" again. The option counts
+    ''' for any active mode, the GPS's (off after search or fix) and search time only when timed.
+    ''' </summary>
+    Private Sub CBPConf_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBPConfAcquisizione.SelectedIndexChanged, CBPConfAggFirmware.SelectedIndexChanged, CBPConfFNI.SelectedIndexChanged, CBPConfFileConf.SelectedIndexChanged, CBPConfGPS.SelectedIndexChanged, CBPConfHeartRate.SelectedIndexChanged, CBPConfInvioDati.SelectedIndexChanged, CBPConfInvioEventi.SelectedIndexChanged, CBPConfInvioHR.SelectedIndexChanged
+        Dim lista As ComboBox = sender
+        Dim c() As Control = ControlliProfilo().First(Function(g) g(0) Is lista)
+        Dim modo As Integer = lista.SelectedIndex
+        Dim ultimo As Integer = lista.Items.Count - 1
+        Dim attivo As Boolean = modo > 0 AndAlso lista.Items(modo).ToString <> lista.Items(0).ToString
+        Dim aTempo As Boolean = attivo And modo >= ultimo - 2
+        c(1).Enabled = aTempo And modo < ultimo
+        c(2).Enabled = modo >= ultimo - 1
+        If c(3) IsNot Nothing Then c(3).Enabled = If(c(4) Is Nothing, attivo, aTempo)
+        If c(4) IsNot Nothing Then c(4).Enabled = aTempo
+    End Sub
+#End Region
+
+#Region "Accelerometro"
+    ''' <summary>
+    ''' The forward direction lies across gravity: the four directions of the other two axes, in
+    ''' the order of the gravity list (YAccel is a position in this list).
+    ''' </summary>
+    Private Sub CBDirezioneG_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBDirezioneG.SelectedIndexChanged
+        CBDirezioneA.Items.Clear()
+        If CBDirezioneG.SelectedIndex < 0 Then Exit Sub
+        For Each direzione As String In CBDirezioneG.Items
+            If direzione(0) <> CStr(CBDirezioneG.SelectedItem)(0) Then CBDirezioneA.Items.Add(direzione)
+        Next
+        CBDirezioneA.SelectedIndex = 0
+    End Sub
+
+    Private Sub BScriviAccelerometro_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BScriviAccelerometro.Click
+        Try
+            GAccel = CBDirezioneG.SelectedIndex
+            YAccel = CBDirezioneA.SelectedIndex
+            RMDelay = TBRMDelay.Text
+            RMSensibilita = TBRMSensibilita.Text
+            SullUnita(AddressOf WAccelerometro)
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+        ' What the unit kept is read back and shown.
+        BAccelerometro_Click(BLeggiAccelerometro, e)
+    End Sub
+
+    ''' <summary>
+    ''' Zero, reset of the axes and the offset of X, Y or Z: AccelComando codes 1 to 5.
+    ''' </summary>
+    Private Sub ComandoAccelerometro_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BZAccelerometro.Click, BresetAssi.Click, BOffsetX.Click, MOffsetY.Click, BOffseZ.Click
+        Dim codice As Integer = Array.IndexOf({BZAccelerometro, BresetAssi, BOffsetX, MOffsetY, BOffseZ}, sender) + 1
+        SullUnita(Sub() ComandoAccelerometro(codice))
+    End Sub
+#End Region
+
+#Region "Filtro GPS"
+    Private Sub BScriviFiltroGPS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BScriviFiltroGPS.Click
+        Try
+            Check2DFix = CBAttivaFiltro2D.Checked
+            Check3DFix = CBAttivaFiltro3D.Checked
+            CheckNSat = CBAttivaFiltroSatelliti.Checked
+            CheckOnly3DFix = CBAttivaFiltroSolo3dFix.Checked
+            CheckNSatConf = TBFiltroNSatelliti.Text
+            Check2DPDOP = TBFiltro2DPDOP.Text
+            Check2DVDOP = TBFiltro2DVDOP.Text
+            Check2DHDOP = TBFiltro2DHDOP.Text
+            Check3DPDOP = TBFiltro3DPDOP.Text
+            Check3DVDOP = TBFiltro3DVDOP.Text
+            Check3DHDOP = TBFiltro3DHDOP.Text
+            ' One bit a profile, the first column bit 0, as the read lays them out.
+            Dim profili As DataGridViewRow = DGWFiltGPSProf.Rows(0)
+            AnalisiVarGPS = Enumerable.Range(0, 4).Sum(Function(i) Math.Abs(CInt(profili.Cells(i).Value)) << i)
+            GenLogLimit = TextBoxGenLogLimit.Text
+            DeltaAcc = TextBoxDeltaTAccelerazione.Text
+            GPSMinimumSpeed = TextBoxGPSMinimumSpeed.Text
+            LVSRPreventOffline = CheckBoxLVSRPreventOffline.Checked
+            LVSREnable = Math.Abs(CInt(CheckBoxEnableLVSR.Checked))
+            LVSRValueTimeout = TextBoxLVSRValueTimeout.Text
+            LVSROverspeedDelay = TextBoxLVSROverspeedDelay.Text
+            LVSROverspeedOffset = TextBoxLVSROverspeedOffset.Text
+            SullUnita(AddressOf ScriviFiltroGPS)
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+        BLeggiFiltroGPS_Click(BLeggiFiltroGPS, e)
+    End Sub
+#End Region
+
+#Region "Contatori"
+    ''' <summary>
+    ''' The boxes of the unit's total counters by their FirmwareAddress keys.
+    ''' </summary>
+    Private Function CaselleContatori() As Dictionary(Of String, TextBox)
+        Return New Dictionary(Of String, TextBox) From {{"MELVARIAKgiriT", TBMDTKGiri}, {"MELVARIAMgiriT", TBMDTMGiri}, {"MELVARIAOreT", TBMDTOre},
+            {"MinutiTotaliW", TBMinutiTotaliWRK}, {"IMPULSIXGAINTOT", TBImpulsiPerGain}, {"AHTOTALI", TBAHTotali}, {"MinutiAux", TBMinutiAux},
+            {"TRAFFIC_TODAY", TextBoxContatoriTrafficoDatiOggi}, {"TRAFFIC_TOTAL", TextBoxContatoriTrafficoDatiTotale}}
+    End Function
+
+    ''' <summary>
+    ''' The menu button and the panel's Leggi: the source of the hour and revolution counters, the
+    ''' pulse counters and the totals. As BMDTConn, in a data call only Leggi reads.
+    ''' </summary>
+    Private Sub BContatori_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BContatori.Click, BAggiornaContatori.Click
+        Try
+            HideAll()
+            GBContatori.Visible = True
+            If Not sender.ToString.Contains(Main.int_trad.Get_String_From_Tag("ST94", "Leggi")) And LavoraChiamataDati Then Exit Sub
+            SullUnita(AddressOf RContatori)
+            CBSelezioneOreGiri.SelectedIndex = CInt(MELVARIASourceOreGiri)
+            CBIngressoContagiri1.SelectedIndex = IngressoContagiri1
+            CBIngressoContagiri2.SelectedIndex = IngressoContagiri2
+            CBIngressoImpulsi.SelectedIndex = IngressoImpulsi
+            TBGainContagiri1.Text = GainContagiri1
+            TBGainContagiri2.Text = GainContagiri2
+            TBGainContaImpulsi.Text = GainContaImpulsi
+            BMDTImpostazioniContatori_Click(sender, e)
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    Private Sub BSalvaContatori_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BSalvaContatori.Click
+        Try
+            MELVARIASourceOreGiri = CBSelezioneOreGiri.SelectedIndex.ToString
+            IngressoContagiri1 = CBIngressoContagiri1.SelectedIndex
+            IngressoContagiri2 = CBIngressoContagiri2.SelectedIndex
+            IngressoImpulsi = CBIngressoImpulsi.SelectedIndex
+            GainContagiri1 = TBGainContagiri1.Text
+            GainContagiri2 = TBGainContagiri2.Text
+            GainContaImpulsi = TBGainContaImpulsi.Text
+            SullUnita(AddressOf WContatori)
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+        BContatori_Click(BAggiornaContatori, e)
+    End Sub
+
+    ''' <summary>
+    ''' The totals' Leggi. Disabled boxes (the data traffic before firmware 217) keep their text.
+    ''' </summary>
+    Private Sub BMDTImpostazioniContatori_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BMDTImpostazioniContatori.Click
+        Try
+            ContatoriTotali = CaselleContatori().ToDictionary(Function(c) c.Key, Function(c) "")
+            SullUnita(AddressOf RContatoriTotali)
+            For Each casella As KeyValuePair(Of String, TextBox) In CaselleContatori()
+                If casella.Value.Enabled Then casella.Value.Text = ContatoriTotali(casella.Key)
+            Next
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The totals' Scrivi: the unit's counters take the boxes' values.
+    ''' </summary>
+    Private Sub BMDTImpostazioniAggiornaContatori_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BMDTImpostazioniAggiornaContatori.Click
+        Try
+            ContatoriTotali = CaselleContatori().ToDictionary(Function(c) c.Key, Function(c) c.Value.Text)
+            SullUnita(AddressOf WContatoriTotali)
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+        BMDTImpostazioniContatori_Click(sender, e)
+    End Sub
+#End Region
 End Class

@@ -4,12 +4,12 @@ Public Class SettingTests
     Private ReadOnly indirizzi As New FirmwareAddress(219)
 
     ''' <summary>
-    ''' Runs prova on a Setting window over a link to unita, with a 219A unit as Start leaves it,
-    ''' then closes window and link.
+    ''' Runs prova on a Setting window over a link to unita, with a 219A unit (or firmware versione)
+    ''' as Start leaves it, then closes window and link.
     ''' </summary>
-    Private Sub ConSetting(unita As Unita, prova As Action(Of Setting))
+    Friend Shared Sub ConSetting(unita As Unita, prova As Action(Of Setting), Optional versione As Integer = 219)
         Collega(unita)
-        VERSIONECONNESSA = 219
+        VERSIONECONNESSA = versione
         VERSIONECONNESSACHAR = "A"
         MELVARIA.My.MyProject.Forms.Main.int_trad = New GR_muidbinterface.Interfaccia_dbTraduzioni
         Try
@@ -104,17 +104,29 @@ Public Class SettingTests
     End Sub
 
     <Fact>
-    Public Sub LeggeLAccelerometro()
+    Public Sub LeggeEScriveLAccelerometro()
         Dim unita As Unita = NuovaUnita()
         Imposta(unita, "07", "GAccel", "3")
+        Imposta(unita, "07", "YAccel", "2")
         Imposta(unita, "08", "RMDelay", "250")
         Imposta(unita, "08", "RMSensibilita", "7")
         ConSetting(unita, Sub(finestra)
                               finestra.BAccelerometro.PerformClick()
                               Assert.True(finestra.GBAccelerometro.Visible)
                               Assert.Equal(3, finestra.CBDirezioneG.SelectedIndex)
-                              Assert.Equal("250", RMDelay)
-                              Assert.Equal("7", RMSensibilita)
+                              Assert.Equal({"Z+", "Z-", "X+", "X-"}, finestra.CBDirezioneA.Items.Cast(Of String)())
+                              Assert.Equal("X+", finestra.CBDirezioneA.SelectedItem)
+                              Assert.Equal("250", finestra.TBRMDelay.Text)
+                              Assert.Equal("7", finestra.TBRMSensibilita.Text)
+
+                              finestra.CBDirezioneG.SelectedIndex = 0
+                              finestra.CBDirezioneA.SelectedIndex = 3
+                              finestra.TBRMDelay.Text = "40"
+                              finestra.BScriviAccelerometro.PerformClick()
+                              Assert.Equal("0", Letto(unita, "07", "GAccel"))
+                              Assert.Equal("3", Letto(unita, "07", "YAccel"))
+                              Assert.Equal("40", Letto(unita, "08", "RMDelay"))
+                              Assert.Equal("X-", finestra.CBDirezioneA.SelectedItem)
                           End Sub)
     End Sub
 
