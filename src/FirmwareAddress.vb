@@ -117,6 +117,16 @@ Public Class FirmwareAddress
         ' MTWifi, in the unit: modem, network, DHCP, IP, subnet, gateway, MAC, SSID, up time,
         ' networks found, networks analysed (texts).
         addressList.Add("MTW_STATO", 57000)
+        ' The SPN window's tables (LibraryMELVARIA, "SPN tabelle"): one address a row, where the unit
+        ' keeps the whole row as one record, its cells after the name separated by "|" (R0S/W0S); a
+        ' block's size is its number of rows. The MDC keeps its own tables (AI_MDC, DI_MDC,
+        ' SEGNALI_MDC) in its memory, node 2. The settings beside the tables follow the sizes above.
+        AggiungiBlocco(62000, "SPN_MDTMDC:110", "SPN_CAN1:50", "SPN_CAN2:50", "SPN_RS232:20", "SPN_URTI:8", "SPN_ADL:22",
+                       "AI_MELVARIA:6", "SEGNALI_MELVARIA:60", "OBD_SPN:143")
+        AggiungiBlocco(62500, "ABCAN1:1", "SOURCE_CAN1:1", "ABCAN2:1", "SOURCE_CAN2:1", "ABRS232:1", "SOURCE_RS232:1",
+                       "OBD_CONF:1", "OBD_ACT:1", "OBD_SPNType:1", "OBD_SPNNum:1", "OBD_SPNPol:1", "OBD_SPNTimerOn:2",
+                       "OBD_SPNVal:4", "OBD_CUSTOM_ID:50", "OBD_PRESENTI:100")
+        AggiungiBlocco(62800, "AI_MDC:8", "DI_MDC:8", "SEGNALI_MDC:50")
     End Sub
 
     ''' <summary>

@@ -103,6 +103,334 @@ Module LibraryMELVARIA
     End Function
 #End Region
 
+#Region "SPN tabelle"
+    ''' <summary>
+    ''' The rows of the SPN window's grid that were edited: CellValidating marks the row's position,
+    ''' whatever grid it is in. A saver writes those rows, or all of them while AllToSave is set.
+    ''' </summary>
+    Public MODSPN(142) As Boolean
+    Public AllToSave As Boolean
+
+    ''' <summary>
+    ''' CAN 1, CAN 2 and RS232: on (1) or off (0), and the protocol as a position in the window's
+    ''' "Tipologia" list. GestioneRegistri walks SOURCE_RS232 as text.
+    ''' </summary>
+    Public ABCAN1 As Integer
+    Public ABCAN2 As Integer
+    Public ABRS232 As Integer
+    Public SOURCE_CAN1 As Integer
+    Public SOURCE_CAN2 As Integer
+    Public SOURCE_RS232 As String = "0"
+
+    ''' <summary>
+    ''' OBD: the protocol (position in its list), the custom identifier, what activates the
+    ''' request (bit 0 the comparator, bits 1-4 inputs 1-4), and the comparator's SPN type,
+    ''' number, polarity, threshold and delay.
+    ''' </summary>
+    Public OBD_CONF As Integer
+    Public OBD_CUSTOM_ID As String = ""
+    Public OBD_ACT As Integer
+    Public OBD_SPNType As Integer
+    Public OBD_SPNNum As Integer
+    Public OBD_SPNPol As Integer
+    Public OBD_SPNVal As String = ""
+    Public OBD_SPNTimerOn As String = ""
+
+    ''' <summary>
+    ''' The lists of the tables' columns that the designer leaves empty: an SPN's polarity and the
+    ''' value it takes (instant or the mean over "Tempo valore medio"), the channels of a received
+    ''' CAN message, and the rows of the tables that point a source at an SPN: the unit's analog
+    ''' values, the MDC's analog and digital inputs, and the signals of each.
+    ''' </summary>
+    Public SPN_POLARITA() As String = {"Polarità +", "Polarità -"}
+    Public SPN_SELEZIONE() As String = {"Valore istantaneo", "Valore medio"}
+    Public CANALI_CAN() As String = {"CAN 1", "CAN 2"}
+    Public AI_MELVARIA() As String = {"VBint", "VBext", "VAux", "X", "Y", "Z"}
+    Public AI_MDC() As String = Codici("AI", 8, "0").Split("~"c)
+    Public DI_MDC() As String = Codici("DI", 8, "0").Split("~"c)
+    Public SEGNALI_MELVARIA() As String = Codici("Segnale ", 60).Split("~"c)
+    Public SEGNALI_MDC() As String = Codici("Segnale ", 50).Split("~"c)
+
+    ''' <summary>
+    ''' pulisci True: no row counts as edited (after a load or a save); False: every row does, as
+    ''' after the table's reset.
+    ''' </summary>
+    Public Sub ClearModSPN(ByVal pulisci As Boolean)
+        For i As Integer = 0 To MODSPN.Length - 1
+            MODSPN(i) = Not pulisci
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The SPN tables of the unit (internal SPNs, CAN 1, CAN 2, RS232, crash, work areas): one row
+    ''' an SPN, with its profiles, alarms, polarity, times, levels, value and outputs.
+    ''' </summary>
+    Public Sub SpnMDCMDT(ByVal griglia As DataGridView, ByVal pol As DataGridViewComboBoxColumn, ByVal sel As DataGridViewComboBoxColumn)
+        LeggiSPN(griglia, pol, sel, SPN_MDTMDC, "SPN_MDTMDC")
+    End Sub
+
+    Public Sub SSpnMDCMDT(ByVal griglia As DataGridView, ByVal pol As DataGridViewComboBoxColumn, ByVal sel As DataGridViewComboBoxColumn)
+        ScriviTabella(griglia, "SPN_MDTMDC")
+    End Sub
+
+    Public Sub SpnCan1(ByVal griglia As DataGridView, ByVal pol As DataGridViewComboBoxColumn, ByVal sel As DataGridViewComboBoxColumn)
+        ABCAN1 = Val(LeggiIndirizzo("07", "ABCAN1"))
+        SOURCE_CAN1 = Val(LeggiIndirizzo("07", "SOURCE_CAN1"))
+        LeggiSPN(griglia, pol, sel, SPN_CAN, "SPN_CAN1")
+    End Sub
+
+    Public Sub SSpnCan1(ByVal griglia As DataGridView, ByVal pol As DataGridViewComboBoxColumn, ByVal sel As DataGridViewComboBoxColumn)
+        ScriviIndirizzo("07", "ABCAN1", ABCAN1)
+        ScriviIndirizzo("07", "SOURCE_CAN1", SOURCE_CAN1)
+        ScriviTabella(griglia, "SPN_CAN1")
+    End Sub
+
+    Public Sub SpnCan2(ByVal griglia As DataGridView, ByVal pol As DataGridViewComboBoxColumn, ByVal sel As DataGridViewComboBoxColumn)
+        ABCAN2 = Val(LeggiIndirizzo("07", "ABCAN2"))
+        SOURCE_CAN2 = Val(LeggiIndirizzo("07", "SOURCE_CAN2"))
+        LeggiSPN(griglia, pol, sel, SPN_CAN, "SPN_CAN2")
+    End Sub
+
+    Public Sub SSpnCan2(ByVal griglia As DataGridView, ByVal pol As DataGridViewComboBoxColumn, ByVal sel As DataGridViewComboBoxColumn)
+        ScriviIndirizzo("07", "ABCAN2", ABCAN2)
+        ScriviIndirizzo("07", "SOURCE_CAN2", SOURCE_CAN2)
+        ScriviTabella(griglia, "SPN_CAN2")
+    End Sub
+
+    Public Sub SpnRS232(ByVal griglia As DataGridView, ByVal pol As DataGridViewComboBoxColumn, ByVal sel As DataGridViewComboBoxColumn)
+        ABRS232 = Val(LeggiIndirizzo("07", "ABRS232"))
+        SOURCE_RS232 = CStr(Val(LeggiIndirizzo("07", "SOURCE_RS232")))
+        LeggiSPN(griglia, pol, sel, SPN_RS232, "SPN_RS232")
+    End Sub
+
+    Public Sub SSpnRS232(ByVal griglia As DataGridView, ByVal pol As DataGridViewComboBoxColumn, ByVal sel As DataGridViewComboBoxColumn)
+        ScriviIndirizzo("07", "ABRS232", ABRS232)
+        ScriviIndirizzo("07", "SOURCE_RS232", SOURCE_RS232)
+        ScriviTabella(griglia, "SPN_RS232")
+    End Sub
+
+    Public Sub SpnUrti(ByVal griglia As DataGridView, ByVal pol As DataGridViewComboBoxColumn, ByVal sel As DataGridViewComboBoxColumn)
+        LeggiSPN(griglia, pol, sel, SPNURTI_NAMES, "SPN_URTI")
+    End Sub
+
+    Public Sub SSpnUrti(ByVal griglia As DataGridView, ByVal pol As DataGridViewComboBoxColumn, ByVal sel As DataGridViewComboBoxColumn)
+        ScriviTabella(griglia, "SPN_URTI")
+    End Sub
+
+    Public Sub spnADL(ByVal griglia As DataGridView, ByVal pol As DataGridViewComboBoxColumn, ByVal sel As DataGridViewComboBoxColumn)
+        LeggiSPN(griglia, pol, sel, SPN_ADL, "SPN_ADL")
+    End Sub
+
+    Public Sub SspnADL(ByVal griglia As DataGridView, ByVal pol As DataGridViewComboBoxColumn, ByVal sel As DataGridViewComboBoxColumn)
+        ScriviTabella(griglia, "SPN_ADL")
+    End Sub
+
+    ''' <summary>
+    ''' The analog values of the unit and the analog and digital inputs of the MDC: the source's
+    ''' range, the output's range (analog) or the polarity (digital), and the SPN it feeds.
+    ''' </summary>
+    Public Sub SpnAIMDT(ByVal griglia As DataGridView, ByVal sorgente As DataGridViewComboBoxColumn, ByVal spn As DataGridViewComboBoxColumn)
+        RiempiColonna(sorgente, AI_MELVARIA)
+        LeggiTabella(griglia, AI_MELVARIA, "AI_MELVARIA")
+    End Sub
+
+    Public Sub SSpnAIMDT(ByVal griglia As DataGridView, ByVal sorgente As DataGridViewComboBoxColumn, ByVal spn As DataGridViewComboBoxColumn)
+        ScriviTabella(griglia, "AI_MELVARIA")
+    End Sub
+
+    Public Sub SpnAI(ByVal griglia As DataGridView, ByVal sorgente As DataGridViewComboBoxColumn, ByVal spn As DataGridViewComboBoxColumn)
+        RiempiColonna(sorgente, AI_MDC)
+        LeggiTabella(griglia, AI_MDC, "AI_MDC", NODEMDC)
+    End Sub
+
+    Public Sub SSpnAI(ByVal griglia As DataGridView, ByVal sorgente As DataGridViewComboBoxColumn, ByVal spn As DataGridViewComboBoxColumn)
+        ScriviTabella(griglia, "AI_MDC", NODEMDC)
+    End Sub
+
+    Public Sub SpnDI(ByVal griglia As DataGridView, ByVal sorgente As DataGridViewComboBoxColumn, ByVal pol As DataGridViewComboBoxColumn, ByVal spn As DataGridViewComboBoxColumn)
+        RiempiColonna(sorgente, DI_MDC)
+        RiempiColonna(pol, SPN_POLARITA)
+        LeggiTabella(griglia, DI_MDC, "DI_MDC", NODEMDC)
+    End Sub
+
+    Public Sub SSpnDI(ByVal griglia As DataGridView, ByVal sorgente As DataGridViewComboBoxColumn, ByVal pol As DataGridViewComboBoxColumn, ByVal spn As DataGridViewComboBoxColumn)
+        ScriviTabella(griglia, "DI_MDC", NODEMDC)
+    End Sub
+
+    ''' <summary>
+    ''' The SPN that each signal of the unit, or of the MDC, feeds.
+    ''' </summary>
+    Public Sub SpnSetupMELVARIA(ByVal griglia As DataGridView, ByVal spn As DataGridViewComboBoxColumn)
+        LeggiTabella(griglia, SEGNALI_MELVARIA, "SEGNALI_MELVARIA")
+    End Sub
+
+    Public Sub SSpnSetupMELVARIA(ByVal griglia As DataGridView, ByVal spn As DataGridViewComboBoxColumn)
+        ScriviTabella(griglia, "SEGNALI_MELVARIA")
+    End Sub
+
+    Public Sub SpnSetupMDC(ByVal griglia As DataGridView, ByVal spn As DataGridViewComboBoxColumn)
+        LeggiTabella(griglia, SEGNALI_MDC, "SEGNALI_MDC", NODEMDC)
+    End Sub
+
+    Public Sub SSpnSetupMDC(ByVal griglia As DataGridView, ByVal spn As DataGridViewComboBoxColumn)
+        ScriviTabella(griglia, "SEGNALI_MDC", NODEMDC)
+    End Sub
+
+    ''' <summary>
+    ''' The OBD settings, and one row a position of the SPN window's GET_PID_CODE: the PID,
+    ''' whether the vehicle gives it (the unit's OBD_PRESENTI holds "1" at the PID's place) and the
+    ''' CAN SPN it goes to. The grid is emptied first.
+    ''' </summary>
+    Public Sub SPN_OBD_GET(ByVal griglia As DataGridView, ByVal spn As DataGridViewComboBoxColumn)
+        Try
+            OBD_CONF = Val(LeggiIndirizzo("07", "OBD_CONF"))
+            OBD_CUSTOM_ID = LeggiIndirizzo("0S", "OBD_CUSTOM_ID")
+            OBD_ACT = Val(LeggiIndirizzo("07", "OBD_ACT"))
+            OBD_SPNType = Val(LeggiIndirizzo("07", "OBD_SPNType"))
+            OBD_SPNNum = Val(LeggiIndirizzo("07", "OBD_SPNNum"))
+            OBD_SPNPol = Val(LeggiIndirizzo("07", "OBD_SPNPol"))
+            OBD_SPNVal = LeggiIndirizzo("09", "OBD_SPNVal")
+            OBD_SPNTimerOn = LeggiIndirizzo("08", "OBD_SPNTimerOn")
+            Dim presenti As String = LeggiIndirizzo("0S", "OBD_PRESENTI")
+
+            Dim finestra As SPN = CType(griglia.FindForm(), SPN)
+            Dim codici() As Integer = Enumerable.Range(0, 143).Select(Function(i) CInt(finestra.GET_PID_CODE(i))).ToArray()
+            ' "PID 13.2": the second row of PID 0x13.
+            Dim nomi() As String = codici.Select(Function(c, i) "PID " & Hex(c).PadLeft(2, "0"c) & "." & (codici.Take(i).Count(Function(p) p = c) + 1)).ToArray()
+            griglia.Rows.Clear()
+            LeggiTabella(griglia, nomi, "OBD_SPN", 0, 3)
+            For Each riga As DataGridViewRow In griglia.Rows
+                riga.Cells(1).Value = If(Mid(presenti, codici(riga.Index), 1) = "1", "Sì", "No")
+            Next
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes the OBD settings and every row: the grid marks no edited rows.
+    ''' </summary>
+    Public Sub SPN_OBD_SET(ByVal griglia As DataGridView, ByVal spn As DataGridViewComboBoxColumn)
+        Try
+            ScriviIndirizzo("07", "OBD_CONF", OBD_CONF)
+            ScriviIndirizzo("0S", "OBD_CUSTOM_ID", OBD_CUSTOM_ID)
+            ScriviIndirizzo("07", "OBD_ACT", OBD_ACT)
+            ScriviIndirizzo("07", "OBD_SPNType", OBD_SPNType)
+            ScriviIndirizzo("07", "OBD_SPNNum", OBD_SPNNum)
+            ScriviIndirizzo("07", "OBD_SPNPol", OBD_SPNPol)
+            ScriviIndirizzo("09", "OBD_SPNVal", OBD_SPNVal)
+            ScriviIndirizzo("08", "OBD_SPNTimerOn", OBD_SPNTimerOn)
+            ScriviTabella(griglia, "OBD_SPN", 0, 3, True)
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Gives colonna the names, unless the designer already gave it its list.
+    ''' </summary>
+    Public Sub RiempiColonna(ByVal colonna As DataGridViewComboBoxColumn, ByVal nomi() As String)
+        If colonna.Items.Count = 0 Then colonna.Items.AddRange(nomi)
+    End Sub
+
+    Private Sub LeggiSPN(ByVal griglia As DataGridView, ByVal pol As DataGridViewComboBoxColumn, ByVal sel As DataGridViewComboBoxColumn, ByVal nomi() As String, ByVal chiave As String)
+        RiempiColonna(pol, SPN_POLARITA)
+        RiempiColonna(sel, SPN_SELEZIONE)
+        LeggiTabella(griglia, nomi, chiave)
+    End Sub
+
+    ''' <summary>
+    ''' Adds to griglia one row a name: the name, then the record that node nodo keeps for that row
+    ''' at chiave's address plus the row's position (R0S), one "|"-separated field a column from
+    ''' primaColonna on: check boxes 1 or 0, lists the item's position, the rest its text; a field
+    ''' the record lacks is 0. Each row advances the window's bar; Main.StopLoad (the window's
+    ''' Stop) ends the load.
+    ''' </summary>
+    Private Sub LeggiTabella(ByVal griglia As DataGridView, ByVal nomi() As String, ByVal chiave As String, Optional ByVal nodo As Integer = 0, Optional ByVal primaColonna As Integer = 1)
+        Try
+            Dim barra As ProgressBar = CType(griglia.FindForm(), SPN).PBSPN
+            barra.Value = 0
+            barra.Maximum = nomi.Length
+            Dim inizio As Integer = New FirmwareAddress(VERSIONECONNESSA).getAddressOf(chiave)
+            For r As Integer = 0 To nomi.Length - 1
+                Application.DoEvents()
+                If Main.StopLoad Then Exit For
+                Dim record As String = RDW_Command(PrefissoNodo(nodo) & "R0S", inizio + r, "", False, True, "")
+                Dim campi() As String = If(record = "", {}, record.Split("|"c))
+                Dim valori(griglia.ColumnCount - 1) As Object
+                valori(0) = nomi(r)
+                For c As Integer = primaColonna To griglia.ColumnCount - 1
+                    valori(c) = ValoreCella(griglia.Columns(c), If(c - primaColonna < campi.Length, campi(c - primaColonna), "0"))
+                Next
+                griglia.Rows.Add(valori)
+                barra.Value += 1
+            Next
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes the records of griglia's edited rows (all of them with tutte or AllToSave) where
+    ''' LeggiTabella reads them; a node then saves with L02.
+    ''' </summary>
+    Private Sub ScriviTabella(ByVal griglia As DataGridView, ByVal chiave As String, Optional ByVal nodo As Integer = 0, Optional ByVal primaColonna As Integer = 1, Optional ByVal tutte As Boolean = False)
+        Try
+            Dim barra As ProgressBar = CType(griglia.FindForm(), SPN).PBSPN
+            barra.Value = 0
+            barra.Maximum = griglia.Rows.Count
+            Dim inizio As Integer = New FirmwareAddress(VERSIONECONNESSA).getAddressOf(chiave)
+            For Each riga As DataGridViewRow In griglia.Rows
+                If tutte OrElse AllToSave OrElse MODSPN(riga.Index) Then
+                    Dim campi = riga.Cells.Cast(Of DataGridViewCell)().Skip(primaColonna).Select(AddressOf CampoCella)
+                    RDW_Command(PrefissoNodo(nodo) & "W0S", inizio + riga.Index, String.Join("|", campi), False, True, "")
+                End If
+                barra.Value += 1
+            Next
+            If PrefissoNodo(nodo) <> "" Then RDW_Command(PrefissoNodo(nodo) & "L02", "", "", False, False, "")
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+
+    Private Function ValoreCella(ByVal colonna As DataGridViewColumn, ByVal campo As String) As Object
+        If TypeOf colonna Is DataGridViewCheckBoxColumn Then Return Val(campo) <> 0
+        If TypeOf colonna Is DataGridViewComboBoxColumn Then
+            Dim voci As DataGridViewComboBoxCell.ObjectCollection = CType(colonna, DataGridViewComboBoxColumn).Items
+            Dim i As Integer = CInt(Val(campo))
+            Return voci(If(i >= 0 And i < voci.Count, i, 0))
+        End If
+        Return campo
+    End Function
+
+    Private Function CampoCella(ByVal cella As DataGridViewCell) As String
+        If TypeOf cella Is DataGridViewCheckBoxCell Then Return If(CBool(cella.Value), "1", "0")
+        If TypeOf cella Is DataGridViewComboBoxCell Then Return CStr(CType(cella.OwningColumn, DataGridViewComboBoxColumn).Items.IndexOf(cella.Value))
+        Return CStr(cella.Value)
+    End Function
+
+    ''' <summary>
+    ''' "R0R n$" for a table of node nodo, relayed as LibraryMDC relays; "" for the unit's tables
+    ''' and while the program is linked to the MDC itself.
+    ''' </summary>
+    Private Function PrefissoNodo(ByVal nodo As Integer) As String
+        If nodo = 0 OrElse Main.ModalitaMDC OrElse Main.ONLYMDC Then Return ""
+        Return "R0R " & CStr(nodo) & "$"
+    End Function
+#End Region
+
+#Region "Griglie"
+    ''' <summary>
+    ''' For a bit grid's CellValueChanged: the 0 or 1 put in a check box cell becomes its Boolean,
+    ''' the only value that Mono's check box cell draws (the saves take either).
+    ''' </summary>
+    Public Sub CellaBitInBooleano(ByVal griglia As DataGridView, ByVal e As DataGridViewCellEventArgs)
+        If e.RowIndex < 0 Or e.ColumnIndex < 0 Then Exit Sub
+        Dim cella As DataGridViewCell = griglia.Rows(e.RowIndex).Cells(e.ColumnIndex)
+        If TypeOf cella.Value Is Long Or TypeOf cella.Value Is Integer Then cella.Value = CBool(cella.Value)
+    End Sub
+#End Region
+
 #Region "Formati"
     ''' <summary>
     ''' "hh:mm:ss" from the three parts of a packed time, each padded to two digits.

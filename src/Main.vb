@@ -935,6 +935,13 @@ Partial Public Class Main
     End Function
 #End Region
 
+#Region "Finestre SPN"
+    Private Sub BSPN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BSPN.Click
+        SPN.Show()
+        SPN.Focus()
+    End Sub
+#End Region
+
 #Region "Finestre Setting"
     Private Sub BMDTSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BMDTSetting.Click
         Setting.Show()

@@ -172,7 +172,7 @@ Partial Public Class SPN
     End Sub
 
     'Close
-    Private Sub SPN_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub SPN_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Main.Focus()
     End Sub
 
@@ -262,7 +262,7 @@ Partial Public Class SPN
     End Sub
 
     'Form Load
-    Private Sub SPN_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SPN_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' Tag is set late-bound on the inner child controls of each NumericUpDown. This relies
             ' on Option Strict being off.
@@ -278,6 +278,8 @@ Partial Public Class SPN
             Main.int_trad.Load_Traduzioni(Me, Main.language, Main.ShowTags)
             LoadLang()
             DisVersion()
+            RiempiColonna(CanGenChannel, CANALI_CAN)
+            RiempiColonna(CanGenSPNPuntato, SPN_CAN)
 
             BSPNSalva.Enabled = False
             BSPNAggiorna.Enabled = True

@@ -187,10 +187,10 @@ Partial Public Class SPN
 
             If (DGWSPNConfDI.Visible) Then 'DIMDC
                 For i = 0 To DGWSPNConfDI.Rows.Count - 1
-                    ' All three columns take the item at the row's own index, so each combo column
-                    ' needs at least as many items as the grid has rows.
+                    ' The source and the SPN take the item at the row's own index, the polarity its
+                    ' first item.
                     DGWSPNConfDI.Rows(i).Cells.Item(0).Value = SRC_DI.Items(i)
-                    DGWSPNConfDI.Rows(i).Cells.Item(1).Value = POL_DI_MDC.Items(i)
+                    DGWSPNConfDI.Rows(i).Cells.Item(1).Value = POL_DI_MDC.Items(0)
                     DGWSPNConfDI.Rows(i).Cells.Item(2).Value = DI_SPN_MDC.Items(i)
                 Next
             End If
@@ -534,6 +534,10 @@ Partial Public Class SPN
             AggiornaLog(ex)
         End Try
         performaLayouts()
+    End Sub
+
+    Private Sub DataGridViewOBDAct_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridViewOBDAct.CellValueChanged
+        CellaBitInBooleano(sender, e)
     End Sub
 
     Private Sub TabControlSPN_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles TabControlSPN.SelectedIndexChanged

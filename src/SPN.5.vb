@@ -90,11 +90,11 @@ Partial Public Class SPN
             HideAll()
             GBPB.Visible = True
 
-            SettingMDC.PB.Value = 0
+            PBSPN.Value = 0
             'Visualizzo e carico la barra di progresso
             Dim NODE As String = ""
-            SettingMDC.PB.Style = ProgressBarStyle.Continuous
-            SettingMDC.PB.Maximum = 6
+            PBSPN.Style = ProgressBarStyle.Continuous
+            PBSPN.Maximum = 6
             Dim TestoComandoJBUS As String
             Dim StartByte As Integer
 
@@ -175,7 +175,7 @@ Partial Public Class SPN
                 TestoComandoJBUS = "W07"
                 LibraryMELVARIA.RDW_Command(NODE & TestoComandoJBUS, StartByte + (50 * x) + 15, Canale, False, False, "")
 
-                SettingMDC.PB.Value += 1
+                PBSPN.Value += 1
             Next
 
             ' Sent once, and only after every slot has been written.

@@ -111,13 +111,11 @@ Partial Public Class Setting
     End Sub
 
     ''' <summary>
-    ''' The bit grids are filled with 0 and 1; Mono's check box cell draws only Boolean values, so
-    ''' a number put in a cell becomes its Boolean (the save takes either).
+    ''' The bit grids are filled with 0 and 1, which CellaBitInBooleano turns into the Booleans
+    ''' that Mono's check box cell draws.
     ''' </summary>
     Private Sub GrigliaBit_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DGWStatiWRK.CellValueChanged, DGWStatiQON.CellValueChanged, DGWStatiLogOut.CellValueChanged, DGWFiltGPSProf.CellValueChanged, DGCounterHoursE.CellValueChanged, DGCounterHoursA.CellValueChanged, DGCounterHoursS.CellValueChanged
-        If e.RowIndex < 0 Or e.ColumnIndex < 0 Then Exit Sub
-        Dim cella As DataGridViewCell = CType(sender, DataGridView).Rows(e.RowIndex).Cells(e.ColumnIndex)
-        If TypeOf cella.Value Is Long Or TypeOf cella.Value Is Integer Then cella.Value = CBool(cella.Value)
+        CellaBitInBooleano(sender, e)
     End Sub
 
     ''' <summary>
