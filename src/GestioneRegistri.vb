@@ -100,9 +100,7 @@ Public Class GestioneRegistri
                         sw.WriteLine(item & "|" & item & "|" & "1" & "|" & "n/d" & "|CAN")
                     Next
 
-                    ' SOURCE_RS232 is walked character by character, so each character becomes one
-                    ' code.
-                    For Each chr As Char In SOURCE_RS232
+                    For Each chr As String In SPN_RS232
                         sw.WriteLine(chr & "|" & chr & "|" & "1" & "|" & "n/d" & "|RS232")
                     Next
                 End Using
@@ -373,14 +371,14 @@ Public Class GestioneRegistri
                     ' ones, and what precedes them is whole degrees. N or E keeps the sign;
                     ' anything else makes it negative.
                     lt = CDbl(lt.Substring(lt.Length - 9, 7)) / 60 + CDbl(lt.Substring(0, lt.Length - 9))
-                ElseIf lt = 0 Then
+                ElseIf lt = "0" Then
                     'nop
                 Else
                     lt = -1 * (CDbl(lt.Substring(lt.Length - 9, 7)) / 60 + CDbl(lt.Substring(0, lt.Length - 9)))
                 End If
                 If lng.Contains("N") Or lng.Contains("E") Then
                     lng = CDbl(lng.Substring(lng.Length - 9, 7)) / 60 + CDbl(lng.Substring(0, lng.Length - 9))
-                ElseIf lng = 0 Then
+                ElseIf lng = "0" Then
                     'nop
                 Else
                     lng = -1 * (CDbl(lng.Substring(lng.Length - 9, 7)) / 60 + CDbl(lng.Substring(0, lng.Length - 9)))

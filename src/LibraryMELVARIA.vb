@@ -678,4 +678,24 @@ Module LibraryMELVARIA
     End Function
 #End Region
 
+#Region "Aree di lavoro"
+    ''' <summary>
+    ''' The label of each work area in the unit's slot order (ADL.aree): the names of the ADL SPNs,
+    ''' one an area.
+    ''' </summary>
+    Public Function getADLTypes() As String()
+        Return SPN_ADL
+    End Function
+
+    ''' <summary>
+    ''' Draws the points of area on the page of mappa (TLL\msdps.html): its script AddADL takes the
+    ''' area's ID, the points as "lat,lon;lat,lon;..." and the colour (Nothing: the page's own for
+    ''' that ID).
+    ''' </summary>
+    Public Sub loadPuntiADL(ByVal area As ADL.AreaDiLavoro, ByVal mappa As WebBrowser, ByVal colore As String)
+        Dim punti As String = String.Join(";", area.Punti.Select(Function(p) p.lat_dbl.ToString(Globalization.CultureInfo.InvariantCulture) & "," & p.lon_dbl.ToString(Globalization.CultureInfo.InvariantCulture)))
+        mappa.Document.InvokeScript("AddADL", New Object() {area.conf.ID, punti, colore})
+    End Sub
+#End Region
+
 End Module

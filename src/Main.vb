@@ -935,6 +935,27 @@ Partial Public Class Main
     End Function
 #End Region
 
+#Region "Finestre Registri"
+    Private Sub BGestioneRegistri_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BGestioneRegistri.Click
+        GestioneRegistri.Show()
+        GestioneRegistri.BringToFront()
+    End Sub
+
+    ''' <summary>
+    ''' Opens the map page in Locator and marks the unit's position as the status poll last gave it.
+    ''' </summary>
+    Private Sub BLocalizza_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BLocalizza.Click
+        Try
+            Locator.Show()
+            Locator.Focus()
+            Locator.WBMap.Navigate(Application.StartupPath & "\TLL\msdps.html")
+            Locator.WBMap.Document.InvokeScript("AddDirect", New Object() {TBLat.Text, TBLon.Text})
+        Catch ex As Exception
+            AggiornaLog(ex)
+        End Try
+    End Sub
+#End Region
+
 #Region "Finestre Setting"
     Private Sub BMDTSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BMDTSetting.Click
         Setting.Show()

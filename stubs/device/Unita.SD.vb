@@ -6,17 +6,25 @@ Partial Public Class Unita
 
     ''' <summary>
     ''' "type~name~size~date|" for each entry of the folder percorso ("\"-separated, "" for the
-    ''' card), ".." first below the card, ended by "~EOF~".
+    ''' card), ".." first below the card, ended by "~EOF~". A path that names no folder lists the
+    ''' entries of its parent whose names begin with its last part (BACKUP\20240305: that day's
+    ''' files in BACKUP).
     ''' </summary>
     Private Function ElencoSD(percorso As String) As String
         Dim cartella As String = PercorsoSD(percorso)
+        Dim inizio As String = ""
         Dim elenco As New Text.StringBuilder
-        If percorso.Trim("\"c) <> "" Then elenco.Append("dir~..~0~|")
+        If percorso.Trim("\"c) <> "" And Not IO.Directory.Exists(cartella) Then
+            inizio = IO.Path.GetFileName(cartella)
+            cartella = IO.Path.GetDirectoryName(cartella)
+        ElseIf percorso.Trim("\"c) <> "" Then
+            elenco.Append("dir~..~0~|")
+        End If
         If IO.Directory.Exists(cartella) Then
-            For Each d As String In IO.Directory.GetDirectories(cartella).OrderBy(Function(x) x)
+            For Each d As String In IO.Directory.GetDirectories(cartella, inizio & "*").OrderBy(Function(x) x)
                 elenco.Append("dir~" & IO.Path.GetFileName(d) & "~0~" & IO.Directory.GetLastWriteTime(d).ToString("dd/MM/yyyy HH:mm") & "|")
             Next
-            For Each f As String In IO.Directory.GetFiles(cartella).OrderBy(Function(x) x)
+            For Each f As String In IO.Directory.GetFiles(cartella, inizio & "*").OrderBy(Function(x) x)
                 elenco.Append("file~" & IO.Path.GetFileName(f) & "~" & New IO.FileInfo(f).Length & "~" & IO.File.GetLastWriteTime(f).ToString("dd/MM/yyyy HH:mm") & "|")
             Next
         End If
