@@ -113,14 +113,14 @@ Module LibraryMELVARIA
 
     ''' <summary>
     ''' CAN 1, CAN 2 and RS232: on (1) or off (0), and the protocol as a position in the window's
-    ''' "Tipologia" list. GestioneRegistri walks SOURCE_RS232 as text.
+    ''' "Tipologia" list.
     ''' </summary>
     Public ABCAN1 As Integer
     Public ABCAN2 As Integer
     Public ABRS232 As Integer
     Public SOURCE_CAN1 As Integer
     Public SOURCE_CAN2 As Integer
-    Public SOURCE_RS232 As String = "0"
+    Public SOURCE_RS232 As Integer
 
     ''' <summary>
     ''' OBD: the protocol (position in its list), the custom identifier, what activates the
@@ -199,7 +199,7 @@ Module LibraryMELVARIA
 
     Public Sub SpnRS232(ByVal griglia As DataGridView, ByVal pol As DataGridViewComboBoxColumn, ByVal sel As DataGridViewComboBoxColumn)
         ABRS232 = Val(LeggiIndirizzo("07", "ABRS232"))
-        SOURCE_RS232 = CStr(Val(LeggiIndirizzo("07", "SOURCE_RS232")))
+        SOURCE_RS232 = Val(LeggiIndirizzo("07", "SOURCE_RS232"))
         LeggiSPN(griglia, pol, sel, SPN_RS232, "SPN_RS232")
     End Sub
 
@@ -1530,6 +1530,26 @@ Module LibraryMELVARIA
     Public Function RigaComando(ByVal riga As String) As Boolean
         Return Text.RegularExpressions.Regex.IsMatch(riga.TrimStart("$"c), "^(R0R \d+\$)?[A-Z][0-9A-Z]{2}( |$)")
     End Function
+#End Region
+
+#Region "Aree di lavoro"
+    ''' <summary>
+    ''' The label of each work area in the unit's slot order (ADL.aree): the names of the ADL SPNs,
+    ''' one an area.
+    ''' </summary>
+    Public Function getADLTypes() As String()
+        Return SPN_ADL
+    End Function
+
+    ''' <summary>
+    ''' Draws the points of area on the page of mappa (TLL\msdps.html): its script AddADL takes the
+    ''' area's ID, the points as "lat,lon;lat,lon;..." and the colour (Nothing: the page's own for
+    ''' that ID).
+    ''' </summary>
+    Public Sub loadPuntiADL(ByVal area As ADL.AreaDiLavoro, ByVal mappa As WebBrowser, ByVal colore As String)
+        Dim punti As String = String.Join(";", area.Punti.Select(Function(p) p.lat_dbl.ToString(Globalization.CultureInfo.InvariantCulture) & "," & p.lon_dbl.ToString(Globalization.CultureInfo.InvariantCulture)))
+        mappa.Document.InvokeScript("AddADL", New Object() {area.conf.ID, punti, colore})
+    End Sub
 #End Region
 
 End Module
