@@ -125,6 +125,9 @@ Public Class FirmwareAddress
         ' MTWifi, in the unit: modem, network, DHCP, IP, subnet, gateway, MAC, SSID, up time,
         ' networks found, networks analysed (texts).
         addressList.Add("MTW_STATO", 57000)
+        ' The peripherals the unit has found, one byte each (1 present): MDCL, NFC reader, battery
+        ' guard, MTWifi, FRAM, gyroscope, HMI, MEA.
+        addressList.Add("PERIFERICHE", 57300)
         ' The unit's settings of Setting's panels (LeggiRegistri, ScriviRegistri). Gain: the
         ' correction of each measure (decimals).
         AggiungiBlocco(60000, "GainVBint:4", "GainVBext:4", "GainX:4", "GainY:4", "GainZ:4", "GainVAux:4",

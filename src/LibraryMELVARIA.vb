@@ -427,7 +427,7 @@ Module LibraryMELVARIA
     Public Sub CellaBitInBooleano(ByVal griglia As DataGridView, ByVal e As DataGridViewCellEventArgs)
         If e.RowIndex < 0 Or e.ColumnIndex < 0 Then Exit Sub
         Dim cella As DataGridViewCell = griglia.Rows(e.RowIndex).Cells(e.ColumnIndex)
-        If TypeOf cella.Value Is Long Or TypeOf cella.Value Is Integer Then cella.Value = CBool(cella.Value)
+        If TypeOf cella Is DataGridViewCheckBoxCell AndAlso (TypeOf cella.Value Is Long Or TypeOf cella.Value Is Integer) Then cella.Value = CBool(cella.Value)
     End Sub
 #End Region
 

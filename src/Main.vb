@@ -597,6 +597,8 @@ Partial Public Class Main
         For Each sensore In sensori
             LeggiCaselle(0, "09", sensore.Key, 0, sensore.Value)
         Next
+        LeggiCaselle(0, "07", "PERIFERICHE", 1, CBMDCL, CBETSUP, CBBatteryGuard, CBMTW, CheckBoxFramPresente, CheckBoxGyroPresente, CheckBoxHMIPresente, CheckBoxMeaPresente)
+        FRAM_PRESENTE = CheckBoxFramPresente.Checked
         Dim gx As Double = Val(TBAIX.Text.Replace(GetSeparator(), "."))
         Dim gy As Double = Val(TBAIY.Text.Replace(GetSeparator(), "."))
         Dim gz As Double = Val(TBAIZ.Text.Replace(GetSeparator(), "."))

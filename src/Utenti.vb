@@ -752,4 +752,12 @@ Public Class Utenti
     Main.Timer.Start()
     EnableAll()
   End Sub
+
+  ''' <summary>
+  ''' The users' and the outputs' check box columns are filled with 0 and 1: CellaBitInBooleano
+  ''' turns them into the Booleans that Mono's check box cell draws (the saves take either).
+  ''' </summary>
+  Private Sub Griglie_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DGWGestioneUtenti.CellValueChanged, DGWOUT.CellValueChanged
+    CellaBitInBooleano(sender, e)
+  End Sub
 End Class

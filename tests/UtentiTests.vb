@@ -43,9 +43,9 @@ Public Class UtentiTests
                              finestra.BGestioneUtenti.PerformClick()
                              Dim riga As DataGridViewRow = finestra.DGWGestioneUtenti.Rows(0)
                              Assert.Equal({"1A2B3C4D", "0011223344556677", "Mario"}, Celle(riga, 0, 3))
-                             Assert.Equal({0, 0, 1, 0, 0}, Celle(riga, 3, 5))
+                             Assert.Equal({False, False, True, False, False}, Celle(riga, 3, 5))
                              Assert.Equal({"PROFILO2", "31/12/24", "01/01/25", "08:30:00", "17:45:30"}, Celle(riga, 8, 5))
-                             Assert.Equal({1, 0, 0, 0, 0, 0, 1}, Celle(riga, 13, 7))
+                             Assert.Equal({True, False, False, False, False, False, True}, Celle(riga, 13, 7))
                          End Sub)
     End Sub
 
@@ -133,7 +133,7 @@ Public Class UtentiTests
                              Assert.Equal(12, finestra.DGWOUT.Rows.Count)
                              Dim riga As DataGridViewRow = finestra.DGWOUT.Rows(1)
                              Assert.Equal({"OUT2", True}, Celle(riga, 0, 2))
-                             Assert.Equal({0L, 0L, 0L, 0L, 1L, 0L, 0L, 0L, 0L, 0L, 0L, 1L}, Celle(riga, 2, 12))
+                             Assert.Equal({False, False, False, False, True, False, False, False, False, False, False, True}, Celle(riga, 2, 12))
                              Assert.True(finestra.CBTIMECHECK.Checked)
                          End Sub)
     End Sub
@@ -162,7 +162,7 @@ Public Class UtentiTests
                              RDW_Command("W73", 0, "9 1|0|1")
                              finestra.BProfili.PerformClick()
                              Assert.Equal(10, finestra.DGWOUT.Rows.Count)
-                             Assert.Equal(1L, finestra.DGWOUT.Rows(9).Cells(2).Value)
+                             Assert.Equal(True, finestra.DGWOUT.Rows(9).Cells(2).Value)
                              Assert.True(finestra.CBTIMECHECK.Checked)
                              finestra.BProfiliSalva.PerformClick()
                              Assert.Equal(10, RDW_Command("R73", 0).Split("*"c).Length - 1)
@@ -177,7 +177,7 @@ Public Class UtentiTests
                              finestra.BProfili.PerformClick()
                              finestra.BResetCampi.PerformClick()
                              Assert.Equal(12, finestra.DGWOUT.Rows.Count)
-                             Assert.Equal({"OUT5", False, 0, 0, 0}, Celle(finestra.DGWOUT.Rows(4), 0, 5))
+                             Assert.Equal({"OUT5", False, False, False, False}, Celle(finestra.DGWOUT.Rows(4), 0, 5))
                          End Sub)
     End Sub
 End Class
