@@ -302,25 +302,114 @@ Partial Public Class Setting
     ''' <summary>
     ''' Writes the ticked sections of the unit's settings to percorso as a .cnf, as the MDC's
     ''' export does: the header, then each section read from the unit and written again in export
-    ''' mode, so that its write lines go to the file.
+    ''' mode, so that its write lines go to the file. The HTTP code and password and the SIM PIN
+    ''' go in only when their boxes are ticked.
     ''' </summary>
     Friend Sub EsportaParametri(ByVal percorso As String)
         Main.Timer.Stop()
         SaveOnExpFile = False
         IO.File.WriteAllText(percorso, IntestazioneEsportazione(), System.Text.Encoding.ASCII)
         filexponame = percorso
+        If CBEspAPN.Checked Then
+            Esporta(AddressOf MDTRApn, AddressOf MDTWApn)
+            If Not CBEspPinCode.Checked Then TogliRighe("APNPin")
+        End If
+        If CBEspConn.Checked Then
+            Esporta(AddressOf MDTRConnessione, AddressOf MDTWConnessione)
+            If Not CBEspEscCodPsw.Checked Then TogliRighe("Code", "Psw")
+            Esporta(AddressOf MDTRFTP, AddressOf MDTWFTP)
+        End If
+        If CBEspWIFI.Checked Then Esporta(AddressOf MDTRWifi, AddressOf MDTWWifi)
         If CBEspSetting.Checked Then
+            Esporta(AddressOf MDTRRTC, AddressOf MDTWRTC)
+            Esporta(AddressOf RAccelerometro, AddressOf WAccelerometro)
+            Esporta(AddressOf RContatori, AddressOf WContatori)
             Esporta(AddressOf RGestAttivazioneProfili, AddressOf WGestAttivazioneProfili)
             If VERSIONECONNESSA >= 219 Then Esporta(AddressOf MDTRCountersSettings, AddressOf MDTWCountersSettings)
         End If
+        If CheckBoxEspValoriContatori.Checked Then Esporta(Sub() BMDTImpostazioniContatori_Click(Nothing, Nothing), AddressOf WContatoriTotali)
+        If CBEspProfili.Checked Then
+            For Each profilo As Integer In Enumerable.Range(0, 4)
+                Esporta(Sub() RProfilo(profilo), Sub() WProfilo(profilo))
+            Next
+        End If
+        ' DisVersion disables the box, leaving its tick, on firmware without the filter.
+        If CBEspFiltgps.Checked And CBEspFiltgps.Enabled Then Esporta(AddressOf LeggiFiltroGPS, AddressOf ScriviFiltroGPS)
+        If CBEspIO.Checked Then
+            Esporta(Sub() RegistriIO(False), Sub() RegistriIO(True))
+            Esporta(Sub() RegistriGain(False), Sub() RegistriGain(True))
+        End If
+        If CBEspBatteria.Checked Then Esporta(Sub() RegistriBatteria(False), Sub() RegistriBatteria(True))
+        ' "Serbatoio" is the tank panel (BCarburante); the fuel tablet, which has no box, goes with it.
+        If CBEspCarburante.Checked Then
+            Esporta(Sub() RegistriCarburante(False), Sub() RegistriCarburante(True))
+            If fwCarburante Then Esporta(Sub() ButtonCarburanteLeggi_Click(Nothing, Nothing), Sub() ButtonCarburanteScrivi_Click(Nothing, Nothing))
+        End If
+        If CBEspVmax.Checked Then Esporta(Sub() BLeggiVmax_Click(Nothing, Nothing), Sub() BSalvaVmax_Click(Nothing, Nothing))
         If CBEspADL.Checked Then Esporta(AddressOf ADL.loadParametri, AddressOf ADL.saveParametri)
         If CBEspCraPan.Checked Then
             Esporta(AddressOf CraPan.loadCrash, AddressOf CraPan.saveCrash)
             Esporta(AddressOf CraPan.loadPanic, AddressOf CraPan.savePanic)
         End If
         If CheckBoxExpHMI.Checked Then Esporta(Sub() ButtonLeggiHMI_Click(Nothing, Nothing), Sub() ButtonScriviHMI_Click(Nothing, Nothing))
-        If CBEspCarburante.Checked And fwCarburante Then Esporta(Sub() ButtonCarburanteLeggi_Click(Nothing, Nothing), Sub() ButtonCarburanteScrivi_Click(Nothing, Nothing))
+        If CBEspUtenti.Checked Then
+            ' The users window's routines fill its grids and bar: a window of the export's own.
+            Using finestra As New Utenti
+                Esporta(Sub() finestra.CaricaUtenti(finestra.DGWGestioneUtenti, finestra.ProfUtente), Sub() finestra.SalvaUtenti(finestra.DGWGestioneUtenti, finestra.ProfUtente))
+                For Each profilo As Integer In Enumerable.Range(0, 8)
+                    finestra.PROFILOSEL = profilo
+                    Esporta(AddressOf finestra.CaricaProfilo, AddressOf finestra.SalvaProfilo)
+                Next
+            End Using
+        End If
+        EsportaSPN()
         Main.Timer.Start()
+    End Sub
+
+    ''' <summary>
+    ''' The ticked SPN tables, loaded and saved as the SPN window does, on the grids of an SPN
+    ''' window of the export's own (never shown, so an open SPN window keeps its rows), every row
+    ''' written (AllToSave).
+    ''' </summary>
+    Private Sub EsportaSPN()
+        Main.StopLoad = False
+        AllToSave = True
+        Using f As New SPN
+            If CBEspCan1.Checked Then EsportaTabella(AddressOf SpnCan1, AddressOf SSpnCan1, f.DGWCANSPN1, f.SPN_CAN1_POL, f.SPN_CAN1_SEL)
+            If CBEspCan2.Checked Then EsportaTabella(AddressOf SpnCan2, AddressOf SSpnCan2, f.DGWCANSPN2, f.SPN_CAN2_POL, f.SPN_CAN2_SEL)
+            If CBEspSPNRS232.Checked Then EsportaTabella(AddressOf SpnRS232, AddressOf SSpnRS232, f.DGWRS232, f.DGWRS232POL, f.DGWRS232SL)
+            If CBEspSpnOBD.Checked Then Esporta(Sub() SPN_OBD_GET(f.DGWOBDViewer, f.DGWOBDST4), Sub() SPN_OBD_SET(f.DGWOBDViewer, f.DGWOBDST4))
+            If CBEspSpnADL.Checked Then EsportaTabella(AddressOf spnADL, AddressOf SspnADL, f.DGWSPNADL, f.SPN_ADL_POL, f.SPN_ADL_SEL)
+            If CBEspSPNMDTMDCACC.Checked Then
+                EsportaTabella(AddressOf SpnMDCMDT, AddressOf SSpnMDCMDT, f.DGWMDCSPN, f.SPN_MDC_POL, f.SPN_MDC_SEL)
+                ' The crash SPNs need 217D, as the SPN window's save says.
+                If fw217D Then EsportaTabella(AddressOf SpnUrti, AddressOf SSpnUrti, f.DGWSPNSpeciali, f.DGWSPNSPol, f.DGWSPNSSel)
+            End If
+            If CBEspSPNDIAIMDT.Checked Then
+                EsportaTabella(AddressOf SpnAIMDT, AddressOf SSpnAIMDT, f.DGWSetupAIMDT, f.STSetupAIMDT01, f.STSetupAIMDT06)
+                EsportaTabella(AddressOf SpnAI, AddressOf SSpnAI, f.DGWSPNConfAI, f.SRC_AI, f.AI_SPN_MDC)
+                Esporta(Sub() SpnDI(f.DGWSPNConfDI, f.SRC_DI, f.POL_DI_MDC, f.DI_SPN_MDC), Sub() SSpnDI(f.DGWSPNConfDI, f.SRC_DI, f.POL_DI_MDC, f.DI_SPN_MDC))
+                Esporta(Sub() SpnSetupMELVARIA(f.DGWSPNSetupMELVARIA, f.DGWSetupMDTSPNPuntato), Sub() SSpnSetupMELVARIA(f.DGWSPNSetupMELVARIA, f.DGWSetupMDTSPNPuntato))
+                Esporta(Sub() SpnSetupMDC(f.DGWSSMDC, f.DGWSSMDC_ST2), Sub() SSpnSetupMDC(f.DGWSSMDC, f.DGWSSMDC_ST2))
+            End If
+        End Using
+        AllToSave = False
+    End Sub
+
+    ''' <summary>One SPN table: its loader and saver on griglia and its two list columns.</summary>
+    Private Sub EsportaTabella(ByVal leggi As Action(Of DataGridView, DataGridViewComboBoxColumn, DataGridViewComboBoxColumn), ByVal scrivi As Action(Of DataGridView, DataGridViewComboBoxColumn, DataGridViewComboBoxColumn),
+                               ByVal griglia As DataGridView, ByVal colonna1 As DataGridViewComboBoxColumn, ByVal colonna2 As DataGridViewComboBoxColumn)
+        Esporta(Sub() leggi(griglia, colonna1, colonna2), Sub() scrivi(griglia, colonna1, colonna2))
+    End Sub
+
+    ''' <summary>
+    ''' Takes out of the export the lines that write the texts at those FirmwareAddress keys.
+    ''' </summary>
+    Private Sub TogliRighe(ByVal ParamArray chiavi() As String)
+        Dim indirizzi As New FirmwareAddress(VERSIONECONNESSA)
+        Dim tolte() As String = chiavi.Select(Function(k) "W0S " & CStr(indirizzi.getAddressOf(k))).ToArray()
+        Dim righe = IO.File.ReadAllLines(filexponame).Where(Function(r) Not tolte.Any(Function(t) r = t OrElse r.StartsWith(t & " ")))
+        IO.File.WriteAllText(filexponame, String.Join(vbCrLf, righe) & vbCrLf)
     End Sub
 
     ''' <summary>

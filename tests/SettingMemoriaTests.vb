@@ -76,9 +76,17 @@ Public Class SettingMemoriaTests
         unita.Scrivi(0, "07", CStr(indirizzi.getAddressOf("MDTWKE")), "5")
         unita.Scrivi(0, "04", CStr(indirizzi.getAddressOf("CounterHoursE_Threshold")), "1500")
         unita.Scrivi(0, "0S", "55000", "3331234567")
+        unita.Scrivi(0, "0S", CStr(indirizzi.getAddressOf("NomeApn1")), "web.apn")
+        unita.Scrivi(0, "0S", CStr(indirizzi.getAddressOf("APNPin")), "1234")
+        unita.Scrivi(0, "0S", CStr(indirizzi.getAddressOf("Code")), "C0D1CE")
+        unita.Scrivi(0, "07", CStr(indirizzi.getAddressOf("CarbIngAssoc")), "3")
+        unita.Scrivi(0, "0S", CStr(indirizzi.getAddressOf("SPN_CAN1") + 2), "1|0|0|0|1")
+        unita.Scrivi(0, "08", "39004", "1")
+        unita.Scrivi(0, "06", "512", "4D3C2B1A" & New String("0"c, 504))
         ConSetting(unita, Sub(finestra)
                               Dim file As String = FileTemporaneo()
                               finestra.CBEspCraPan.Checked = False
+                              finestra.CBEspPinCode.Checked = False
                               finestra.EsportaParametri(file)
                               Dim righe() As String = IO.File.ReadAllLines(file)
                               Assert.Contains("Versione Firmware:MELVARIA 219A 00001234 Versione Bootloader: 1.02", righe(0))
@@ -88,7 +96,15 @@ Public Class SettingMemoriaTests
                               Assert.Contains("L02", righe)
                               ' The work areas' first page keeps the unit's bytes before the areas.
                               Assert.Contains(righe, Function(r) r.StartsWith("W06 273 KKKK"))
-                              Assert.DoesNotContain(righe, Function(r) r.StartsWith("R"))
+                              Assert.Contains("W0S " & indirizzi.getAddressOf("NomeApn1") & " web.apn", righe)
+                              Assert.Contains("W0S " & indirizzi.getAddressOf("Code") & " C0D1CE", righe)
+                              Assert.DoesNotContain(righe, Function(r) r.StartsWith("W0S " & indirizzi.getAddressOf("APNPin")))
+                              ' A panel's registers, an SPN table's record, the users.
+                              Assert.Contains("W07 " & indirizzi.getAddressOf("CarbIngAssoc") & " 3", righe)
+                              Assert.Contains(righe, Function(r) r.StartsWith("W0S " & (indirizzi.getAddressOf("SPN_CAN1") + 2) & " 1|0|0|0|1|"))
+                              Assert.Contains("W08 39004 1", righe)
+                              Assert.Contains(righe, Function(r) r.StartsWith("W06 512 4D3C2B1A"))
+                              Assert.DoesNotContain(righe, Function(r) Text.RegularExpressions.Regex.Replace(r, "^R0R \d+\$", "").StartsWith("R"))
                               ' The crash log's section (page 97) was not ticked.
                               Assert.DoesNotContain(righe, Function(r) r.StartsWith("W06 97 "))
                               Assert.False(SaveOnExpFile)
