@@ -1,5 +1,5 @@
-' Starts the unit stand-in: Device <port> [--model M] [--version V] [--serial S] [--memory file]
-'     [--refuse block] [--refusals n] [--phone N] [--sd folder]
+' The unit stand-in's program (stubs/device): Device <port> [--model M] [--version V] [--serial S]
+'     [--memory file] [--refuse block] [--refusals n] [--phone N] [--sd folder]
 ' The list of remote units is served on HTTP port+1, the modem listens on port+2.
 Module Program
     Sub Main(args As String())
