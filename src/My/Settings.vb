@@ -8,6 +8,7 @@ Namespace My
         ''' </summary>
         Private Sub MySettings_SettingsSaving(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
             For Each valore As System.Configuration.SettingsPropertyValue In PropertyValues
+                ' Reading the value first is what sets UsingDefaultValue for a setting never read.
                 Dim letto As Object = valore.PropertyValue
                 If valore.UsingDefaultValue Then valore.SerializedValue = valore.Property.DefaultValue
             Next
