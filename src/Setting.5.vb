@@ -374,7 +374,7 @@ Partial Public Class Setting
             NomeApn = {TBNomeApn1.Text, TBNomeApn2.Text, TBNomeApn3.Text}
             UserApn = {TBUserID1.Text, TBUserID2.Text, TBUserID3.Text}
             PswApn = {TBAPassw1.Text, TBAPassw2.Text, TBAPassw3.Text}
-            ScriviPannello(GBMDTApn, AddressOf MDTWApn)
+            LavoraSuPannello(GBMDTApn, AddressOf MDTWApn)
             BMDTConnAPN_Click(BMDTAPNLeggi, e)
         Catch ex As Exception
             AggiornaLog(ex)
@@ -389,36 +389,12 @@ Partial Public Class Setting
     Private Function LeggiPannello(ByVal sender As Object, ByVal pannello As GroupBox, ByVal lettura As Action) As Boolean
         HideAll()
         Dim leggi As Boolean = sender.ToString.Contains(Main.int_trad.Get_String_From_Tag("ST94", "Leggi")) Or Not LavoraChiamataDati
-        If leggi Then
-            Main.Timer.Stop()
-            GBPB.Visible = True
-            DisableAll()
-            lettura()
-            EnableAll()
-            GBPB.Visible = False
-            Main.Timer.Start()
-        End If
+        If leggi Then LavoraSuPannello(pannello, lettura)
         pannello.Visible = True
         ' Main's copy of the clock panel's visibility, as HideAll keeps it.
         My.Forms.Main.GBMDTSetupRTC_Visible = GBMDTSetupRTC.Visible
         Return leggi
     End Function
-
-    ''' <summary>
-    ''' Runs a write routine as BSalvaGestETS_Click does: the poll stopped, the form disabled and the
-    ''' progress panel shown in place of pannello.
-    ''' </summary>
-    Private Sub ScriviPannello(ByVal pannello As GroupBox, ByVal scrittura As Action)
-        DisableAll()
-        Main.Timer.Stop()
-        pannello.Visible = False
-        GBPB.Visible = True
-        scrittura()
-        EnableAll()
-        GBPB.Visible = False
-        pannello.Visible = True
-        Main.Timer.Start()
-    End Sub
 #End Region
 
 #Region "HTTP"
@@ -447,7 +423,7 @@ Partial Public Class Setting
                 TRAFFIC_CONTROL_ENABLED = RadioButtonHTTPTrafficBlock_309C.Checked
                 TRAFFIC_CONTROL_VALUE = TextBoxHTTPTrafficBlockSoglia_309C.Text
             End If
-            ScriviPannello(GBMDTConnessione, AddressOf MDTWConnessione)
+            LavoraSuPannello(GBMDTConnessione, AddressOf MDTWConnessione)
             BMDTConn_Click(BMDTAggiornaConn, e)
         Catch ex As Exception
             AggiornaLog(ex)
@@ -480,7 +456,7 @@ Partial Public Class Setting
             DirFirmwareFTP = TBMDTDirectoryFirmwareFTP.Text
             DirConfFTP = TBMDTDirectoryFileConfFTP.Text
             DirLogFTP = TBMDTFileLogFTP.Text
-            ScriviPannello(GBMDTConnFTP, AddressOf MDTWFTP)
+            LavoraSuPannello(GBMDTConnFTP, AddressOf MDTWFTP)
             BMDTConnFTP_Click(BMDTLeggiFTP, e)
         Catch ex As Exception
             AggiornaLog(ex)
@@ -507,7 +483,7 @@ Partial Public Class Setting
             WifiSearchString = TBWifiSearchString.Text
             WifiAssociazioneRete = CBWifiAssociazioneRete.SelectedIndex
             WifiReti = RetiDaGriglia(DGWRetiTotali)
-            ScriviPannello(GBConnWifi, AddressOf MDTWWifi)
+            LavoraSuPannello(GBConnWifi, AddressOf MDTWWifi)
             BConnWifi_Click(BConnWifiLeggi, e)
         Catch ex As Exception
             AggiornaLog(ex)
@@ -596,7 +572,7 @@ Partial Public Class Setting
             RTCData = TBRTCData.Text
             RTCOra = TBRTCOra.Text
             RTCAggiornamentoGPS = CBAggiornamentoGPS.SelectedIndex
-            ScriviPannello(GBMDTSetupRTC, AddressOf MDTWRTC)
+            LavoraSuPannello(GBMDTSetupRTC, AddressOf MDTWRTC)
             BMDTSetupRTC_Click(BMDTRTCAggiorna, e)
         Catch ex As Exception
             AggiornaLog(ex)

@@ -492,20 +492,27 @@ Partial Public Class Setting
     End Sub
 
     ''' <summary>
-    ''' Runs lavoro as the panels' reads and writes do: commands and status poll stopped, the
-    ''' progress box in place of pannello while it talks to the unit; an error is only logged.
+    ''' Runs lavoro, a read or write of the unit, as the panels do: commands disabled and Main's
+    ''' poll stopped, the progress box in place of pannello (where one is given) while it talks to
+    ''' the unit; an error is only logged.
     ''' </summary>
     Private Sub LavoraSuPannello(ByVal pannello As GroupBox, ByVal lavoro As Action)
         DisableAll()
         Main.Timer.Stop()
-        pannello.Visible = False
+        If pannello IsNot Nothing Then
+            pannello.Visible = False
+            GBPB.Visible = True
+        End If
         Try
             lavoro()
         Catch ex As Exception
             AggiornaLog(ex)
         End Try
         EnableAll()
-        pannello.Visible = True
+        If pannello IsNot Nothing Then
+            GBPB.Visible = False
+            pannello.Visible = True
+        End If
         Main.Timer.Start()
     End Sub
 

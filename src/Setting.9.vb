@@ -284,20 +284,6 @@ Partial Public Class Setting
 
 #End Region
 
-#Region "Sull'unita"
-    ''' <summary>
-    ''' Runs lavoro, a read or write of the unit, as the panels do: Main's poll stopped and the
-    ''' commands disabled (the progress box shown) until it returns.
-    ''' </summary>
-    Private Sub SullUnita(ByVal lavoro As Action)
-        Main.Timer.Stop()
-        DisableAll()
-        lavoro()
-        EnableAll()
-        Main.Timer.Start()
-    End Sub
-#End Region
-
 #Region "Profili"
     ''' <summary>
     ''' The boxes of each group of GRUPPI_PROFILO, in its order: mode list, period, times, option
@@ -363,7 +349,7 @@ Partial Public Class Setting
     ''' </summary>
     Private Sub LeggiGruppiProfilo(ByVal gruppo As String)
         Try
-            SullUnita(Sub() RProfilo(ProfiloSelezionato, gruppo))
+            LavoraSuPannello(Nothing, Sub() RProfilo(ProfiloSelezionato, gruppo))
             If gruppo = "" Then CBPrivacy.Checked = PPrivacy
             Dim controlli()() As Control = ControlliProfilo()
             For g As Integer = 0 To GRUPPI_PROFILO.Length - 1
@@ -401,7 +387,7 @@ Partial Public Class Setting
                 POpzione(g) = If(c(3) Is Nothing, 0, CType(c(3), ComboBox).SelectedIndex)
                 PRicerca(g) = If(c(4) Is Nothing, "0", c(4).Text)
             Next
-            SullUnita(Sub() WProfilo(ProfiloSelezionato, gruppo))
+            LavoraSuPannello(Nothing, Sub() WProfilo(ProfiloSelezionato, gruppo))
         Catch ex As Exception
             AggiornaLog(ex)
         End Try
@@ -448,7 +434,7 @@ Partial Public Class Setting
             YAccel = CBDirezioneA.SelectedIndex
             RMDelay = TBRMDelay.Text
             RMSensibilita = TBRMSensibilita.Text
-            SullUnita(AddressOf WAccelerometro)
+            LavoraSuPannello(Nothing, AddressOf WAccelerometro)
         Catch ex As Exception
             AggiornaLog(ex)
         End Try
@@ -461,7 +447,7 @@ Partial Public Class Setting
     ''' </summary>
     Private Sub ComandoAccelerometro_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BZAccelerometro.Click, BresetAssi.Click, BOffsetX.Click, MOffsetY.Click, BOffseZ.Click
         Dim codice As Integer = Array.IndexOf({BZAccelerometro, BresetAssi, BOffsetX, MOffsetY, BOffseZ}, sender) + 1
-        SullUnita(Sub() ComandoAccelerometro(codice))
+        LavoraSuPannello(Nothing, Sub() ComandoAccelerometro(codice))
     End Sub
 #End Region
 
@@ -490,7 +476,7 @@ Partial Public Class Setting
             LVSRValueTimeout = TextBoxLVSRValueTimeout.Text
             LVSROverspeedDelay = TextBoxLVSROverspeedDelay.Text
             LVSROverspeedOffset = TextBoxLVSROverspeedOffset.Text
-            SullUnita(AddressOf ScriviFiltroGPS)
+            LavoraSuPannello(Nothing, AddressOf ScriviFiltroGPS)
         Catch ex As Exception
             AggiornaLog(ex)
         End Try
@@ -517,7 +503,7 @@ Partial Public Class Setting
             HideAll()
             GBContatori.Visible = True
             If Not sender.ToString.Contains(Main.int_trad.Get_String_From_Tag("ST94", "Leggi")) And LavoraChiamataDati Then Exit Sub
-            SullUnita(AddressOf RContatori)
+            LavoraSuPannello(Nothing, AddressOf RContatori)
             CBSelezioneOreGiri.SelectedIndex = CInt(MELVARIASourceOreGiri)
             CBIngressoContagiri1.SelectedIndex = IngressoContagiri1
             CBIngressoContagiri2.SelectedIndex = IngressoContagiri2
@@ -540,7 +526,7 @@ Partial Public Class Setting
             GainContagiri1 = TBGainContagiri1.Text
             GainContagiri2 = TBGainContagiri2.Text
             GainContaImpulsi = TBGainContaImpulsi.Text
-            SullUnita(AddressOf WContatori)
+            LavoraSuPannello(Nothing, AddressOf WContatori)
         Catch ex As Exception
             AggiornaLog(ex)
         End Try
@@ -553,7 +539,7 @@ Partial Public Class Setting
     Private Sub BMDTImpostazioniContatori_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BMDTImpostazioniContatori.Click
         Try
             ContatoriTotali = CaselleContatori().ToDictionary(Function(c) c.Key, Function(c) "")
-            SullUnita(AddressOf RContatoriTotali)
+            LavoraSuPannello(Nothing, AddressOf RContatoriTotali)
             For Each casella As KeyValuePair(Of String, TextBox) In CaselleContatori()
                 If casella.Value.Enabled Then casella.Value.Text = ContatoriTotali(casella.Key)
             Next
@@ -568,7 +554,7 @@ Partial Public Class Setting
     Private Sub BMDTImpostazioniAggiornaContatori_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BMDTImpostazioniAggiornaContatori.Click
         Try
             ContatoriTotali = CaselleContatori().ToDictionary(Function(c) c.Key, Function(c) c.Value.Text)
-            SullUnita(AddressOf WContatoriTotali)
+            LavoraSuPannello(Nothing, AddressOf WContatoriTotali)
         Catch ex As Exception
             AggiornaLog(ex)
         End Try
