@@ -226,6 +226,19 @@ Partial Public Class Main
         PicRX.BackgroundImage = My.Resources.pallina_nera
     End Sub
 
+    ''' <summary>
+    ''' Disposes the designer's components with the form, the timers among them, which would
+    ''' otherwise go on ticking on a disposed window.
+    ''' </summary>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then components.Dispose()
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Timer.Stop()
         TimerCollegamento.Stop()
@@ -524,14 +537,15 @@ Partial Public Class Main
 
 #Region "Stato"
     ''' <summary>
-    ''' The poll, while a link is open and not offline: the unit's status record (R01) and sensors,
-    ''' then the registers of the peripheral whose tab is shown. The timer waits meanwhile. Offline
+    ''' The poll, while a link is open and neither offline nor exporting (its reads would go into the
+    ''' export file): the unit's status record (R01) and sensors, then the registers of the
+    ''' peripheral whose tab is shown. The timer waits meanwhile. Offline
     ''' there is no unit to poll: the windows start Main's Timer again after their work, and it
     ''' stops at its next tick.
     ''' </summary>
     Private Sub Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer.Tick
         Timer.Stop()
-        If LavoraOffline Or Not Collegato() Then Exit Sub
+        If LavoraOffline Or SaveOnExpFile Or Not Collegato() Then Exit Sub
         Try
             If ONLYMDC Or ONLYMEA Or ModalitaETS Then
                 MostraSalute(-1)
