@@ -41,11 +41,7 @@ Public Class FirmwareTests
     Public Sub IlBottoneDiMainApreLaFinestraEFermaIlPoll()
         Dim unita As Unita = NuovaUnita()
         Using principale As Main = MELVARIA.My.MyProject.Forms.Main
-            principale.Show()
-            principale.CBConnSock.Checked = True
-            principale.TBIPSocket.Text = "127.0.0.1"
-            principale.TBPortSocket.Text = CStr(unita.Porta)
-            principale.BStart.PerformClick()
+            AvviaDaMain(principale, unita)
             Try
                 Assert.True(principale.Timer.Enabled)
                 principale.BGestioneFirmware.PerformClick()
@@ -65,11 +61,7 @@ Public Class FirmwareTests
         Dim unita As Unita = NuovaUnita()
         unita.Rispondi("R98")
         Using principale As Main = MELVARIA.My.MyProject.Forms.Main
-            principale.Show()
-            principale.CBConnSock.Checked = True
-            principale.TBIPSocket.Text = "127.0.0.1"
-            principale.TBPortSocket.Text = CStr(unita.Porta)
-            principale.BStart.PerformClick()
+            AvviaDaMain(principale, unita)
             Try
                 Assert.Contains("BT", principale.Text)
                 Assert.True(principale.BGestioneFirmware.Enabled)

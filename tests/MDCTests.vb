@@ -4,11 +4,7 @@ Public Class MDCTests
     ''' <summary>Starts the program on unita over TCP, as a user does, and opens SettingMDC from Main's button.</summary>
     Private Function Apri(unita As Unita) As SettingMDC
         Dim finestra As Main = MELVARIA.My.MyProject.Forms.Main
-        finestra.Show()
-        finestra.CBConnSock.Checked = True
-        finestra.TBIPSocket.Text = "127.0.0.1"
-        finestra.TBPortSocket.Text = CStr(unita.Porta)
-        finestra.BStart.PerformClick()
+        AvviaDaMain(finestra, unita)
         finestra.BSettingMDC.PerformClick()
         Return MELVARIA.My.MyProject.Forms.SettingMDC
     End Function

@@ -7,32 +7,6 @@ Imports Device
 Public Class SettingAreeTests
     Private ReadOnly indirizzi As New FirmwareAddress(219)
 
-    ''' <summary>
-    ''' Runs prova on the Setting window the program uses (its default instance, which ADL's save
-    ''' reaches too) over a link to unita, with a 219A unit as Start leaves it; Main, whose status
-    ''' poll the panels restart, goes with it.
-    ''' </summary>
-    Private Sub ConSetting(unita As Unita, prova As Action(Of Setting))
-        Collega(unita)
-        VERSIONECONNESSA = 219
-        VERSIONECONNESSACHAR = "A"
-        Using principale As Main = MELVARIA.My.MyProject.Forms.Main
-            principale.int_trad = New GR_muidbinterface.Interfaccia_dbTraduzioni
-            Try
-                Using finestra As Setting = MELVARIA.My.MyProject.Forms.Setting
-                    finestra.Show()
-                    prova(finestra)
-                End Using
-            Finally
-                Scollega(unita)
-            End Try
-        End Using
-    End Sub
-
-    Private Function Letto(unita As Unita, area As String, chiave As String, Optional passo As Integer = 0) As String
-        Return unita.Leggi(0, area, CStr(indirizzi.getAddressOf(chiave) + passo))
-    End Function
-
     Private Shared Function Decimale(testo As String) As String
         Return testo.Replace(".", GetSeparator())
     End Function
@@ -40,7 +14,7 @@ Public Class SettingAreeTests
     <Fact>
     Public Sub UnaNuovaAreaConIPuntiEConfermataScrittaERiletta()
         Dim unita As Unita = NuovaUnita()
-        ConSetting(unita, Sub(finestra)
+        SettingTests.ConSetting(unita, Sub(finestra)
                               finestra.BAdl.PerformClick()
                               Assert.True(finestra.GBAdl.Visible)
                               Dim griglia As DataGridView = finestra.DataGridViewADL
@@ -87,7 +61,7 @@ Public Class SettingAreeTests
         ' The first area (address 70000, byte 112 of page 273) starts on 31 February: ADL.vb puts
         ' an empty area in its place.
         unita.Scrivi(0, "06", "273", (New String("0"c, 224) & "00000000" & "1F021800").PadRight(512, "0"c))
-        ConSetting(unita, Sub(finestra)
+        SettingTests.ConSetting(unita, Sub(finestra)
                               finestra.BAdl.PerformClick()
                               Assert.Equal(22, finestra.DataGridViewADL.Rows.Count)
                               Assert.Equal({0, "AD01 - 0 punti", False}, Enumerable.Range(0, 3).Select(Function(c) finestra.DataGridViewADL.Rows(0).Cells(c).Value))
@@ -103,7 +77,7 @@ Public Class SettingAreeTests
     <Fact>
     Public Sub EliminaSvuotaLAreaSelezionata()
         Dim unita As Unita = NuovaUnita()
-        ConSetting(unita, Sub(finestra)
+        SettingTests.ConSetting(unita, Sub(finestra)
                               finestra.BAdl.PerformClick()
                               Dim griglia As DataGridView = finestra.DataGridViewADL
                               griglia.CurrentCell = griglia.Rows(15).Cells(0)
@@ -121,7 +95,7 @@ Public Class SettingAreeTests
         Dim unita As Unita = NuovaUnita()
         FRAM_PRESENTE = True
         Try
-            ConSetting(unita, Sub(finestra)
+            SettingTests.ConSetting(unita, Sub(finestra)
                                   finestra.ButtonCrashPanic.PerformClick()
                                   Assert.True(finestra.GroupBoxCrashPanic.Visible)
                                   finestra.DataGridViewCrashAct.Rows(0).Cells(2).Value = True
@@ -168,7 +142,7 @@ Public Class SettingAreeTests
     <Fact>
     Public Sub SenzaFramSiScriveSoloIlPanic()
         Dim unita As Unita = NuovaUnita()
-        ConSetting(unita, Sub(finestra)
+        SettingTests.ConSetting(unita, Sub(finestra)
                               finestra.ButtonCrashPanic.PerformClick()
                               Assert.False(finestra.GroupBoxCrashLog.Enabled)
                               finestra.TextBoxValoreSPN_crash.Text = "1500"
@@ -184,7 +158,7 @@ Public Class SettingAreeTests
     <Fact>
     Public Sub LimitiDiVelocitaScrittiERilettiPoiCancellati()
         Dim unita As Unita = NuovaUnita()
-        ConSetting(unita, Sub(finestra)
+        SettingTests.ConSetting(unita, Sub(finestra)
                               finestra.Bvmax.PerformClick()
                               Dim tabella As DataGridView = finestra.DataGridViewVMaxs
                               Assert.Equal(5, tabella.Rows.Count)
@@ -204,7 +178,7 @@ Public Class SettingAreeTests
     <Fact>
     Public Sub SerbatoioScrittoERiletto()
         Dim unita As Unita = NuovaUnita()
-        ConSetting(unita, Sub(finestra)
+        SettingTests.ConSetting(unita, Sub(finestra)
                               finestra.BCarburante.PerformClick()
                               Assert.True(finestra.GBCarburante.Visible)
                               finestra.CBCarbIngAssoc.SelectedIndex = 3
@@ -213,8 +187,8 @@ Public Class SettingAreeTests
                               finestra.DGWCampCarbu.Rows.Add(Nothing, Decimale("0.5"), "0")
                               finestra.DGWCampCarbu.Rows.Add(Nothing, Decimale("9.5"), "120")
                               finestra.BScriviCarburante.PerformClick()
-                              Assert.Equal({"3", "2", "60"}, {Letto(unita, "07", "CarbIngAssoc"), Letto(unita, "07", "CarbNumeroCampioni"), Letto(unita, "08", "CarbTimerDeltaRld")})
-                              Assert.Equal({"0.5", "9.5", "120"}, {Letto(unita, "09", "CarbCoefficienteCurva"), Letto(unita, "09", "CarbCampioniIn", 4), Letto(unita, "09", "CarbCampioniOut", 4)})
+                              Assert.Equal({"3", "2", "60"}, {SettingTests.Letto(unita, "07", "CarbIngAssoc"), SettingTests.Letto(unita, "07", "CarbNumeroCampioni"), SettingTests.Letto(unita, "08", "CarbTimerDeltaRld")})
+                              Assert.Equal({"0.5", "9.5", "120"}, {SettingTests.Letto(unita, "09", "CarbCoefficienteCurva"), SettingTests.Letto(unita, "09", "CarbCampioniIn", 4), SettingTests.Letto(unita, "09", "CarbCampioniOut", 4)})
                               Dim righe = finestra.DGWCampCarbu.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).ToList()
                               Assert.Equal(2, righe.Count)
                               Assert.Equal({2, Decimale("9.5"), "120"}, {righe(1).Cells(0).Value, righe(1).Cells(1).Value, righe(1).Cells(2).Value})
@@ -224,14 +198,14 @@ Public Class SettingAreeTests
     <Fact>
     Public Sub BatteriaScrittaERiletta()
         Dim unita As Unita = NuovaUnita()
-        ConSetting(unita, Sub(finestra)
+        SettingTests.ConSetting(unita, Sub(finestra)
                               finestra.BBatteria.PerformClick()
                               finestra.CBTipoSensore.SelectedIndex = 2
                               finestra.CBInSensore.SelectedIndex = 1
                               finestra.TBETSDNNElementi.Text = "12"
                               finestra.TBETSDNVElementoMinimo.Text = Decimale("1.8")
                               finestra.BScriviBatteria.PerformClick()
-                              Assert.Equal({"2", "1", "12", "1.8"}, {Letto(unita, "07", "BattTipoSensore"), Letto(unita, "07", "BattInSensore"), Letto(unita, "07", "BattNElementi"), Letto(unita, "09", "BattVElementoMinimo")})
+                              Assert.Equal({"2", "1", "12", "1.8"}, {SettingTests.Letto(unita, "07", "BattTipoSensore"), SettingTests.Letto(unita, "07", "BattInSensore"), SettingTests.Letto(unita, "07", "BattNElementi"), SettingTests.Letto(unita, "09", "BattVElementoMinimo")})
                               finestra.CBTipoSensore.SelectedIndex = 0
                               finestra.BLeggiBatteria.PerformClick()
                               Assert.Equal(2, finestra.CBTipoSensore.SelectedIndex)
@@ -242,13 +216,13 @@ Public Class SettingAreeTests
     <Fact>
     Public Sub ReleScrittiERiletti()
         Dim unita As Unita = NuovaUnita()
-        ConSetting(unita, Sub(finestra)
+        SettingTests.ConSetting(unita, Sub(finestra)
                               finestra.BConfIO.PerformClick()
                               finestra.CBRele3NA.Checked = True
                               finestra.CheckBoxRL4MDC_blink.Checked = True
                               finestra.TextBoxRL4MDC_blink_tON.Text = "50"
                               finestra.BConfIOScrivi.PerformClick()
-                              Assert.Equal({"0", "1", "1", "50"}, {Letto(unita, "07", "ReleNA", 1), Letto(unita, "07", "ReleNA", 2), Letto(unita, "07", "ReleBlink", 8), Letto(unita, "08", "ReleBlinkTOn", 16)})
+                              Assert.Equal({"0", "1", "1", "50"}, {SettingTests.Letto(unita, "07", "ReleNA", 1), SettingTests.Letto(unita, "07", "ReleNA", 2), SettingTests.Letto(unita, "07", "ReleBlink", 8), SettingTests.Letto(unita, "08", "ReleBlinkTOn", 16)})
                               finestra.CBRele3NA.Checked = False
                               finestra.BConfIOLeggi.PerformClick()
                               Assert.True(finestra.CBRele3NA.Checked)
@@ -258,13 +232,13 @@ Public Class SettingAreeTests
     <Fact>
     Public Sub PrimaDel217IlLampeggioNonSiScrive()
         Dim unita As Unita = NuovaUnita()
-        ConSetting(unita, Sub(finestra)
+        SettingTests.ConSetting(unita, Sub(finestra)
                               VERSIONECONNESSA = 216
                               finestra.BConfIO.PerformClick()
                               finestra.CBRele1NA.Checked = True
                               finestra.TextBoxRL1MELVARIA_blink_tON.Text = "50"
                               finestra.BConfIOScrivi.PerformClick()
-                              Assert.Equal({"1", "0"}, {Letto(unita, "07", "ReleNA"), Letto(unita, "08", "ReleBlinkTOn")})
+                              Assert.Equal({"1", "0"}, {SettingTests.Letto(unita, "07", "ReleNA"), SettingTests.Letto(unita, "08", "ReleBlinkTOn")})
                           End Sub)
     End Sub
 
@@ -273,14 +247,14 @@ Public Class SettingAreeTests
         Dim unita As Unita = NuovaUnita()
         unita.Scrivi(0, "0S", CStr(indirizzi.getAddressOf("CurPR")), "PAR12")
         unita.Scrivi(0, "04", CStr(indirizzi.getAddressOf("CLAdvMaxSize")), "4096")
-        ConSetting(unita, Sub(finestra)
+        SettingTests.ConSetting(unita, Sub(finestra)
                               finestra.BAdvanced.PerformClick()
                               Assert.Equal({"219A", "PAR12", "4096"}, {finestra.TBCurFM.Text, finestra.TBCurPR.Text, finestra.TextBoxCLAdvMaxSize.Text})
                               finestra.TBNewFM.Text = "MELVARIA_220A.bin"
                               finestra.TBNTel.Text = "0123456789"
                               finestra.TBCurPR.Text = "PAR99"
                               finestra.BScriviParametriFM.PerformClick()
-                              Assert.Equal({"MELVARIA_220A.bin", "0123456789", "PAR12"}, {Letto(unita, "0S", "NewFM"), Letto(unita, "0S", "NTel"), Letto(unita, "0S", "CurPR")})
+                              Assert.Equal({"MELVARIA_220A.bin", "0123456789", "PAR12"}, {SettingTests.Letto(unita, "0S", "NewFM"), SettingTests.Letto(unita, "0S", "NTel"), SettingTests.Letto(unita, "0S", "CurPR")})
                               Assert.Equal("PAR12", finestra.TBCurPR.Text)
                           End Sub)
     End Sub
@@ -288,13 +262,13 @@ Public Class SettingAreeTests
     <Fact>
     Public Sub GainScrittiERiletti()
         Dim unita As Unita = NuovaUnita()
-        ConSetting(unita, Sub(finestra)
+        SettingTests.ConSetting(unita, Sub(finestra)
                               finestra.BGain.PerformClick()
                               Assert.True(finestra.GBGain.Visible)
                               finestra.TBG2.Text = Decimale("1.25")
                               finestra.TBGainCorr3.Text = "3"
                               finestra.BScriviGain.PerformClick()
-                              Assert.Equal({"1.25", "3"}, {Letto(unita, "09", "GainX"), Letto(unita, "09", "GainCorr3")})
+                              Assert.Equal({"1.25", "3"}, {SettingTests.Letto(unita, "09", "GainX"), SettingTests.Letto(unita, "09", "GainCorr3")})
                               Assert.Equal(Decimale("1.25"), finestra.TBG2.Text)
                           End Sub)
     End Sub

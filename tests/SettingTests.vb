@@ -4,17 +4,17 @@ Public Class SettingTests
     Private Shared ReadOnly indirizzi As New FirmwareAddress(219)
 
     ''' <summary>
-    ''' Runs prova on a Setting window over a link to unita, with a 219A unit (or firmware versione)
-    ''' as Start leaves it, then closes window and link, and Main, whose poll the window's reads start
-    ''' again.
+    ''' Runs prova on the Setting window the program uses (its default instance, which ADL's save
+    ''' reaches too) over a link to unita, with a 219A unit (or firmware versione) as Start leaves
+    ''' it, then closes window and link, and Main, whose poll the window's reads start again.
     ''' </summary>
     Friend Shared Sub ConSetting(unita As Unita, prova As Action(Of Setting), Optional versione As Integer = 219)
         Collega(unita)
         VERSIONECONNESSA = versione
         VERSIONECONNESSACHAR = "A"
-        MELVARIA.My.MyProject.Forms.Main.int_trad = New GR_muidbinterface.Interfaccia_dbTraduzioni
+        MELVARIA.My.MyProject.Forms.Main.Show()
         Try
-            Using finestra As New Setting
+            Using finestra As Setting = MELVARIA.My.MyProject.Forms.Setting
                 finestra.Show()
                 prova(finestra)
             End Using
@@ -28,8 +28,8 @@ Public Class SettingTests
         unita.Scrivi(0, area, CStr(indirizzi.getAddressOf(chiave)), valore)
     End Sub
 
-    Friend Shared Function Letto(unita As Unita, area As String, chiave As String) As String
-        Return unita.Leggi(0, area, CStr(indirizzi.getAddressOf(chiave)))
+    Friend Shared Function Letto(unita As Unita, area As String, chiave As String, Optional passo As Integer = 0) As String
+        Return unita.Leggi(0, area, CStr(indirizzi.getAddressOf(chiave) + passo))
     End Function
 
     ''' <summary>A folder for the SMS gateway stand-in with one account holding 1 euro.</summary>
@@ -45,11 +45,7 @@ Public Class SettingTests
     Public Sub MainApreSettingEdExitLaChiude()
         Dim unita As Unita = NuovaUnita()
         Using finestra As Main = MELVARIA.My.MyProject.Forms.Main
-            finestra.Show()
-            finestra.CBConnSock.Checked = True
-            finestra.TBIPSocket.Text = "127.0.0.1"
-            finestra.TBPortSocket.Text = CStr(unita.Porta)
-            finestra.BStart.PerformClick()
+            AvviaDaMain(finestra, unita)
             Try
                 finestra.BMDTSetting.PerformClick()
                 Dim impostazioni As Setting = MELVARIA.My.MyProject.Forms.Setting

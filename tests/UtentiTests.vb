@@ -13,11 +13,7 @@ Public Class UtentiTests
     ''' </summary>
     Private Shared Sub ConUtenti(unita As Unita, prova As Action(Of Utenti))
         Using principale As Main = MELVARIA.My.MyProject.Forms.Main
-            principale.Show()
-            principale.CBConnSock.Checked = True
-            principale.TBIPSocket.Text = "127.0.0.1"
-            principale.TBPortSocket.Text = CStr(unita.Porta)
-            principale.BStart.PerformClick()
+            AvviaDaMain(principale, unita)
             principale.BGestioneUtenti.PerformClick()
             Dim finestra As Utenti = MELVARIA.My.MyProject.Forms.Utenti
             Try
