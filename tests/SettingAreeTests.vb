@@ -142,6 +142,7 @@ Public Class SettingAreeTests
     <Fact>
     Public Sub SenzaFramSiScriveSoloIlPanic()
         Dim unita As Unita = NuovaUnita()
+        FRAM_PRESENTE = False
         SettingTests.ConSetting(unita, Sub(finestra)
                               finestra.ButtonCrashPanic.PerformClick()
                               Assert.False(finestra.GroupBoxCrashLog.Enabled)
