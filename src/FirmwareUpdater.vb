@@ -27,8 +27,12 @@ Public Class FirmwareUpdater
         AggiornaETSDN = CBDestinazione.SelectedIndex = 4
         AggiornaMEA = CBDestinazione.SelectedIndex = 5
         AggiornaETSUP = CBDestinazione.SelectedIndex = 6
-        LeggiFirmware(TBFile.Text)
-        CaricaFirmware()
+        ' Nothing is sent unless the file was read through.
+        If Not LeggiFirmware(TBFile.Text) Then
+            MsgBox(Main.int_trad.Get_String_From_Tag("ST303", "Impossibile leggere il file del firmware:") & " " & TBFile.Text)
+            Exit Sub
+        End If
+        MsgBox(If(CaricaFirmware() = "OK", Main.int_trad.Get_String_From_Tag("ST304", "Aggiornamento firmware completato"), Main.int_trad.Get_String_From_Tag("ST305", "Aggiornamento firmware non riuscito")))
     End Sub
 
     ''' <summary>

@@ -8,7 +8,11 @@ Module UpdateFirmware
   Dim totbyte As Integer
   Dim DaStampare As String
 
-  Sub LeggiFirmware(Filename As String)
+  ''' <summary>
+  ''' Reads Filename into FirmwareFinale. True once its blocks are ready, when it gets to its
+  ''' "Firmware pronto" message; False when the file could not be read (the error is logged).
+  ''' </summary>
+  Function LeggiFirmware(Filename As String) As Boolean
     Try
 
       Dim fs As System.IO.FileStream = New System.IO.FileStream(Filename, IO.FileMode.Open)
@@ -69,11 +73,12 @@ Module UpdateFirmware
           FirmwareFinale(totbyte) = FirmwareFinale(totbyte) + "0"
         End While
       End If
+      LeggiFirmware = True
       MessageBox.Show(Main.int_trad.Get_String_From_Tag("ST276", "Firmware pronto per essere caricato!!!"))
     Catch ex As Exception
       LibraryMELVARIA.AggiornaLog(ex)
     End Try
-  End Sub
+  End Function
 
   ''' <summary>
   ''' Returns "OK" or "KO". A nonzero lol starts the upload at that block instead of block 1.

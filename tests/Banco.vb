@@ -24,6 +24,25 @@ Module Banco
         finestra.BStart.PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' Runs azione, answering each message box that it opens with its first button (OK, Yes), and
+    ''' gives their texts (Mono's message box keeps its text in msgbox_text).
+    ''' </summary>
+    Function Messaggi(azione As Action) As List(Of String)
+        Dim testi As New List(Of String)
+        Using orologio As New Timer With {.Interval = 50}
+            AddHandler orologio.Tick, Sub()
+                                          For Each dialogo As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" And f.Visible).ToList()
+                                              testi.Add(CStr(dialogo.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialogo)))
+                                              dialogo.Controls.OfType(Of Button)().First().PerformClick()
+                                          Next
+                                      End Sub
+            orologio.Start()
+            azione()
+        End Using
+        Return testi
+    End Function
+
     Sub Scollega(unita As Unita)
         If LibraryMELVARIA.SocketUnita IsNot Nothing Then LibraryMELVARIA.SocketUnita.Close()
         LibraryMELVARIA.SocketUnita = Nothing

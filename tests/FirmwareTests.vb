@@ -21,19 +21,21 @@ Public Class FirmwareTests
         Return dati
     End Function
 
+    ''' <summary>The texts of the message boxes that Avvia showed, in order.</summary>
+    Private mostrati As List(Of String)
+
     ''' <summary>
-    ''' Chooses the target and the file in the window and presses Avvia, as the user does. With no
-    ''' translations loaded, LeggiFirmware's "Firmware pronto" message fails before it opens, once
-    ''' its work is done.
+    ''' Chooses the target and the file (this image unless another is given) in the window and
+    ''' presses Avvia, as the user does, closing the messages it shows.
     ''' </summary>
-    Private Function Aggiorna(unita As Unita, destinazione As Integer) As FirmwareUpdater
-        MELVARIA.My.MyProject.Forms.Main.int_trad = Nothing
+    Private Function Aggiorna(unita As Unita, destinazione As Integer, Optional firmware As String = Nothing) As FirmwareUpdater
+        MELVARIA.My.MyProject.Forms.Main.int_trad = New GR_muidbinterface.Interfaccia_dbTraduzioni
         Collega(unita)
         Dim finestra As FirmwareUpdater = MELVARIA.My.MyProject.Forms.FirmwareUpdater
         finestra.Show()
         finestra.CBDestinazione.SelectedIndex = destinazione
-        finestra.TBFile.Text = file
-        finestra.BAvvia.PerformClick()
+        finestra.TBFile.Text = If(firmware, file)
+        mostrati = Messaggi(Sub() finestra.BAvvia.PerformClick())
         Return finestra
     End Function
 
@@ -83,6 +85,7 @@ Public Class FirmwareTests
                 Assert.False(unita.NelBootloader.Contains(0))
                 Assert.Equal("768", finestra.TBBTotali.Text)
                 Assert.Equal(finestra.TBBTotali.Text, finestra.TBBInviati.Text)
+                Assert.Equal({"Firmware pronto per essere caricato!!!", "Aggiornamento firmware completato"}, mostrati)
             Finally
                 Scollega(unita)
             End Try
@@ -133,6 +136,21 @@ Public Class FirmwareTests
             Try
                 Assert.Equal({"F91 1", "F91 2", "F91 2", "F91 2", "F91 2", "F91 2", "F91 2"}, unita.Blocchi(2))
                 Assert.True(unita.NelBootloader.Contains(2))
+                Assert.Equal("Aggiornamento firmware non riuscito", mostrati.Last())
+            Finally
+                Scollega(unita)
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SenzaUnFileLeggibileNonSiMandaNulla()
+        Dim unita As Unita = NuovaUnita()
+        Using finestra As FirmwareUpdater = Aggiorna(unita, 0, "")
+            Try
+                Assert.Empty(unita.Blocchi)
+                Assert.False(unita.NelBootloader.Contains(0))
+                Assert.Equal({"Impossibile leggere il file del firmware: "}, mostrati)
             Finally
                 Scollega(unita)
             End Try
