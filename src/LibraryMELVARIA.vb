@@ -214,7 +214,8 @@ Module LibraryMELVARIA
     End Sub
 
     Public Sub SSpnUrti(ByVal griglia As DataGridView, ByVal pol As DataGridViewComboBoxColumn, ByVal sel As DataGridViewComboBoxColumn)
-        ScriviTabella(griglia, "SPN_URTI")
+        ' Nothing marks the rows of the crash table (its grid has no CellValidating), so all go.
+        ScriviTabella(griglia, "SPN_URTI", 0, 1, True)
     End Sub
 
     Public Sub spnADL(ByVal griglia As DataGridView, ByVal pol As DataGridViewComboBoxColumn, ByVal sel As DataGridViewComboBoxColumn)
