@@ -23,6 +23,8 @@ Partial Public Class Setting
             TBWRKRitardoON.Text = TIMER_WRK_ON
             TBQONRitardoOFF.Text = TIMER_QON_OFF
             TBQONRitardoON.Text = TIMER_QON_ON
+            ' The save writes the hour/revolution source back from this box.
+            CBSelezioneOreGiri.SelectedIndex = CInt(MELVARIASourceOreGiri)
 
             TBWRKSogliaComparatore.Text = SourceSogliaWKE
             CBWRKSourceComparatore.SelectedIndex = SourceComparatore

@@ -161,6 +161,7 @@ Public Class SettingTests
         Imposta(unita, "07", "compSPNTypeWRK", "4")
         Imposta(unita, "07", "compSPNSourceWRK", "7")
         Imposta(unita, "07", "CONTATORE_AUX_SEL", "4")
+        Imposta(unita, "07", "MELVARIASourceOreGiri", "2")
         ConSetting(unita, Sub(finestra)
                               finestra.BLogOut.PerformClick()
                               Assert.True(finestra.GBGestioneETS.Visible)
@@ -182,6 +183,8 @@ Public Class SettingTests
                               Assert.Equal("33", Letto(unita, "07", "MDTLOGOUT"))
                               Assert.Equal("4", Letto(unita, "07", "CONTATORE_AUX_SEL"))
                               Assert.Equal("1", Letto(unita, "07", "compSPNEnaWRK"))
+                              ' The counters panel, never opened, leaves the hour/revolution source as it was.
+                              Assert.Equal("2", Letto(unita, "07", "MELVARIASourceOreGiri"))
                               Assert.Equal("45", finestra.TBWRKRitardoON.Text)
                           End Sub)
     End Sub
