@@ -62,6 +62,8 @@ Public Class GestioneRegistri
                 memlog = memlog & risp
                 contatore += 1
                 LSDCampi.Text = contatore
+                ' Stop is taken here.
+                Application.DoEvents()
             End While
             MNG_LOG(memlog)
             If StopLookingforSD = False Then
@@ -271,6 +273,7 @@ Public Class GestioneRegistri
                         memlog = memlog & risp
                         contatore += 1
                         LSDCampi.Text = contatore
+                        Application.DoEvents()
 
                     End While
                     MNG_LOG(memlog)
@@ -480,6 +483,7 @@ Public Class GestioneRegistri
                     memlog = memlog & sr.ReadLine() & "#"
                     contatore += 1
                     LSDCampi.Text = contatore
+                    Application.DoEvents()
                 End While
                 MNG_LOG(memlog)
 

@@ -72,6 +72,8 @@ Partial Public Class Setting
                     Else
                         PBSD.Value = ind * 500 * 6
                     End If
+                    ' Stop (BStop, BStopPG) is taken here.
+                    Application.DoEvents()
                 Loop
                 RTBSDCheckD.AppendText(vbNewLine)
                 RTBSDCheckD.AppendText(vbNewLine)

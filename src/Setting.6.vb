@@ -312,6 +312,13 @@ Partial Public Class Setting
         SaveOnExpFile = False
         IO.File.WriteAllText(percorso, IntestazioneEsportazione(), System.Text.Encoding.ASCII)
         filexponame = percorso
+        ' The SPN and users sections handle clicks while they read: the panel stays behind the
+        ' progress box, and the window disabled, until the export ends.
+        LavoraSuPannello(GBMDTParametri, AddressOf EsportaSezioni)
+    End Sub
+
+    ''' <summary>The ticked sections of EsportaParametri, each read and written to filexponame.</summary>
+    Private Sub EsportaSezioni()
         If CBEspAPN.Checked Then
             Esporta(AddressOf MDTRApn, AddressOf MDTWApn)
             If Not CBEspPinCode.Checked Then TogliRighe("APNPin")
@@ -365,7 +372,6 @@ Partial Public Class Setting
             End Using
         End If
         EsportaSPN()
-        Main.Timer.Start()
     End Sub
 
     ''' <summary>
@@ -416,8 +422,8 @@ Partial Public Class Setting
 
     ''' <summary>
     ''' One section of the export: leggi with export mode off loads its values, scrivi with it on
-    ''' writes their lines to filexponame. Main's Timer, which the panels' handlers start again,
-    ''' waits until the export ends.
+    ''' writes their lines to filexponame. Main's Timer and the window's commands, which the panels'
+    ''' handlers start and enable again, wait until the export ends.
     ''' </summary>
     Private Sub Esporta(ByVal leggi As Action, ByVal scrivi As Action)
         Try
@@ -430,6 +436,7 @@ Partial Public Class Setting
         End Try
         SaveOnExpFile = False
         Main.Timer.Stop()
+        DisableAll()
     End Sub
 
     ''' <summary>

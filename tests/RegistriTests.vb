@@ -59,20 +59,17 @@ Public Class RegistriTests
                                registri.BLeggiLOGReg.PerformClick()
                                Assert.Equal({"20240305_0800.txt"}, registri.LBAFSD.Items.Cast(Of String)())
 
-                               ' Stop pressed while the last piece comes (a CAN link's pause lets it
-                               ' through) spares the end-of-file message.
+                               ' Stop, taken while the file comes, spares the end-of-file message.
                                registri.LBAFSD.SelectedIndex = 0
-                               LavoraCan = True
                                registri.BeginInvoke(Sub() registri.BStop.PerformClick())
-                               GetType(ListBox).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                                   Invoke(registri.LBAFSD, New Object() {New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)})
+                               Assert.Empty(Messaggi(Sub() GetType(ListBox).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                   Invoke(registri.LBAFSD, New Object() {New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)})))
                                Assert.Equal({"mario", "mario"}, Colonna(registri.DGWALL, 0))
                                Assert.Equal(New Date(2024, 3, 5, 15, 30, 0), registri.DGWALL.Rows(0).Cells(3).Value)
                                Assert.Equal({"45.502057", "9.20576"}, {registri.DGWALL.Rows(0).Cells(4).Value, registri.DGWALL.Rows(0).Cells(5).Value})
                                Assert.Equal({Drawing.Color.LightGreen, Drawing.Color.Red}, registri.DGWALL.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.DefaultCellStyle.BackColor))
                            End Using
                        Finally
-                           LavoraCan = False
                            Scollega(unita)
                            IO.Directory.Delete(unita.CartellaSD, True)
                        End Try

@@ -87,7 +87,12 @@ Public Class SettingMemoriaTests
                               Dim file As String = FileTemporaneo()
                               finestra.CBEspCraPan.Checked = False
                               finestra.CBEspPinCode.Checked = False
-                              finestra.EsportaParametri(file)
+                              finestra.BMDCParametri.PerformClick()
+                              ' A second click while the sections are read starts nothing.
+                              finestra.BeginInvoke(New MethodInvoker(Sub() finestra.BGenerafileconf.PerformClick()))
+                              Assert.Empty(Messaggi(Sub() finestra.EsportaParametri(file)))
+                              Assert.Equal(file, filexponame)
+                              Assert.True(finestra.GBMDTParametri.Visible And finestra.BMDCParametri.Enabled)
                               Dim righe() As String = IO.File.ReadAllLines(file)
                               Assert.Contains("Versione Firmware:MELVARIA 219A 00001234 Versione Bootloader: 1.02", righe(0))
                               Assert.Contains("W07 " & indirizzi.getAddressOf("MDTWKE") & " 5", righe)
@@ -147,6 +152,25 @@ Public Class SettingMemoriaTests
                               Assert.Equal(0, finestra.DGWDIRSD.Rows.Count)
                               Assert.Empty(IO.Directory.GetFileSystemEntries(unita.CartellaSD))
                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LoStopFermaLaLetturaDiUnFileDellaSD()
+        Dim unita As Unita = NuovaUnita()
+        unita.CartellaSD = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        IO.Directory.CreateDirectory(unita.CartellaSD)
+        IO.File.WriteAllLines(IO.Path.Combine(unita.CartellaSD, "lungo.txt"), Enumerable.Range(1, 600).Select(Function(i) "record " & i))
+        ConSetting(unita, Sub(finestra)
+                              finestra.BGestioneSD.PerformClick()
+                              finestra.DGWDIRSD.CurrentCell = finestra.DGWDIRSD.Rows(0).Cells(0)
+                              ' Stop waits in the queue that the read's loop empties after each piece.
+                              finestra.BeginInvoke(New MethodInvoker(Sub() finestra.BStop.PerformClick()))
+                              Dim evento As Reflection.MethodInfo = GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                              Assert.Empty(Messaggi(Sub() evento.Invoke(finestra.DGWDIRSD, New Object() {New DataGridViewCellEventArgs(0, 0)})))
+                              Assert.Contains("record 1", finestra.RTBSDCheckD.Lines)
+                              Assert.DoesNotContain("record 600", finestra.RTBSDCheckD.Lines)
+                          End Sub)
+        IO.Directory.Delete(unita.CartellaSD, True)
     End Sub
 
     <Fact>
