@@ -39,6 +39,8 @@ Public Class GestioneRegistri
                 Exit Sub
             End If
             StopLookingforSD = False
+            ' As in Setting's SD panel: the list lets the mouse go, so that Stop takes the first click.
+            LBAFSD.Capture = False
             Dim risp As String = ""
             Dim memlog As String = ""
             Dim contatore As Integer = 0

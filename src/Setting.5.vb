@@ -13,6 +13,9 @@ Partial Public Class Setting
             ' Cleared first so that a Stop pressed during an earlier read does not end this one at
             ' once.
             StopLookingforSD = False
+            ' Mono raises the double click before the grid lets the mouse go: released here, so
+            ' that the first click on Stop reaches it.
+            DGWDIRSD.Capture = False
             Dim Pezzo As String = ""
             Dim Letto As String = ""
             Dim ind As Integer = 0
