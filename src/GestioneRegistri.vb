@@ -39,7 +39,8 @@ Public Class GestioneRegistri
                 Exit Sub
             End If
             StopLookingforSD = False
-            ' As in Setting's SD panel: the list lets the mouse go, so that Stop takes the first click.
+            ' Mono raises the double click before the list lets the mouse go: released here, so that
+            ' the first click on Stop reaches it.
             LBAFSD.Capture = False
             Dim risp As String = ""
             Dim memlog As String = ""
