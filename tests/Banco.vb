@@ -43,6 +43,12 @@ Module Banco
         Return testi
     End Function
 
+    ''' <summary>Raises the grid's CellDoubleClick on a cell of that row.</summary>
+    Sub DoppioClic(griglia As DataGridView, riga As Integer)
+        Dim evento As Reflection.MethodInfo = GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        evento.Invoke(griglia, New Object() {New DataGridViewCellEventArgs(0, riga)})
+    End Sub
+
     Sub Scollega(unita As Unita)
         If LibraryMELVARIA.SocketUnita IsNot Nothing Then LibraryMELVARIA.SocketUnita.Close()
         LibraryMELVARIA.SocketUnita = Nothing

@@ -70,10 +70,4 @@ Public Class RemotoTests
             End Try
         End Using
     End Sub
-
-    ''' <summary>Raises the grid's CellDoubleClick on a cell of that row.</summary>
-    Private Sub DoppioClic(griglia As DataGridView, riga As Integer)
-        Dim evento As Reflection.MethodInfo = GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        evento.Invoke(griglia, New Object() {New DataGridViewCellEventArgs(0, riga)})
-    End Sub
 End Class

@@ -165,8 +165,7 @@ Public Class SettingMemoriaTests
                               finestra.DGWDIRSD.CurrentCell = finestra.DGWDIRSD.Rows(0).Cells(0)
                               ' Stop waits in the queue that the read's loop empties after each piece.
                               finestra.BeginInvoke(New MethodInvoker(Sub() finestra.BStop.PerformClick()))
-                              Dim evento As Reflection.MethodInfo = GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                              Assert.Empty(Messaggi(Sub() evento.Invoke(finestra.DGWDIRSD, New Object() {New DataGridViewCellEventArgs(0, 0)})))
+                              Assert.Empty(Messaggi(Sub() DoppioClic(finestra.DGWDIRSD, 0)))
                               Assert.Contains("record 1", finestra.RTBSDCheckD.Lines)
                               Assert.DoesNotContain("record 600", finestra.RTBSDCheckD.Lines)
                           End Sub)
