@@ -202,7 +202,7 @@ Public Class ADL
                     AggiornaLog(ex)
                     ' A record that fails to parse is replaced by an empty area of the same
                     ' capacity, so the list index still equals the device slot.
-                    aree.Add(New AreaDiLavoro(maxPoint))
+                    aree.Add(New AreaDiLavoro(maxPoint) With {.Punti = New ADL_Point() {}, .WeekActive = New Boolean(6) {}})
                 End Try
             Next
         Catch ex As Exception

@@ -60,7 +60,8 @@ Public Class SettingAreeTests
         Dim unita As Unita = NuovaUnita()
         ' The first area (address 70000, byte 112 of page 273) starts on 31 February: ADL.vb puts
         ' an empty area in its place.
-        unita.Scrivi(0, "06", "273", (New String("0"c, 224) & "00000000" & "1F021800").PadRight(512, "0"c))
+        Dim rotta As String = (New String("0"c, 224) & "00000000" & "1F021800").PadRight(512, "0"c)
+        unita.Scrivi(0, "06", "273", rotta)
         SettingTests.ConSetting(unita, Sub(finestra)
                               finestra.BAdl.PerformClick()
                               Assert.Equal(22, finestra.DataGridViewADL.Rows.Count)
@@ -71,6 +72,12 @@ Public Class SettingAreeTests
                               Assert.NotNull(letta.aree(0).conf)
                               Assert.Equal(New Date(2000, 1, 1), letta.aree(0).DataStart)
                               Assert.Empty(letta.aree(0).Punti)
+
+                              ' Written back as it is read, as the export does, it is written empty too.
+                              unita.Scrivi(0, "06", "273", rotta)
+                              letta.loadParametri()
+                              letta.saveParametri()
+                              Assert.NotEqual(rotta, unita.Leggi(0, "06", "273"))
                           End Sub)
     End Sub
 
