@@ -95,9 +95,9 @@ Public Class CrashPanic
         End Get
         Set(value As String())
             ' Exactly three recipients are kept. Extra entries are dropped, and a shorter array is
-            ' replaced by three empty strings, losing the numbers it held. Example: two numbers
-            ' in, three blanks out. savePanic reads positions 0 to 2, so the array must not hold
-            ' fewer.
+            ' padded with empty strings, keeping the numbers it held. Example: two numbers
+            ' in, the same two numbers and one blank out. savePanic reads positions 0 to 2, so the
+            ' array must not hold fewer.
             If value.Length > PANIC_SMS_USEDNUMBERS_COUNT Then
                 Dim temp As New List(Of String)
                 For a As Integer = 0 To PANIC_SMS_USEDNUMBERS_COUNT - 1
@@ -105,7 +105,11 @@ Public Class CrashPanic
                 Next
                 value = temp.ToArray
             ElseIf value.Length < PANIC_SMS_USEDNUMBERS_COUNT Then
-                value = {"", "", ""}
+                Dim temp As New List(Of String)(value)
+                While temp.Count < PANIC_SMS_USEDNUMBERS_COUNT
+                    temp.Add("")
+                End While
+                value = temp.ToArray
             End If
             _panicSMSDestinatari = value
         End Set
