@@ -31,8 +31,8 @@ Module FunzioniVarie
             End If
             cont += 1
         Next
-        ' A value that is not found also returns 0, the same as a match at the first position.
-        Return 0
+        ' A value that is not found returns -1.
+        Return -1
     End Function
     Function HexToStr(ByVal Str As String)
         If Str.Length Mod 2 <> 0 Then Str = "0" + Str
