@@ -5,6 +5,7 @@ Module LibraryMDC
     ''' otherwise each command is relayed to node NODEMDC.
     ''' </summary>
     Public Sub MDCRContatori()
+        Dim diretto As Boolean = Main.ModalitaMDC Or Main.ONLYMDC
         Try
             SettingMDC.PB.Value = 0
             ' The maximum equals the number of increments in each branch, so the bar ends exactly
@@ -18,7 +19,7 @@ Module LibraryMDC
                 GiriT = RDW_Command("R05", 0, "", False, False, "")
                 SettingMDC.PB.Value += 1
                 ' CDbl throws on a non-numeric reply. The remaining counters are then left unread,
-                ' and the exception is only logged.
+                ' and the exception is logged.
                 GiriT = Math.Round(CDbl(GiriT), 0)
                 KgiriT = RDW_Command("R04", 4, "", False, False, "")
                 SettingMDC.PB.Value += 1
@@ -46,13 +47,13 @@ Module LibraryMDC
                 GiriT = Math.Round(CDbl(GiriT), 0)
                 KgiriT = RDW_Command("R0R " & CStr(NODEMDC) & "$R04", 4, "", False, False, "")
                 SettingMDC.PB.Value += 1
-                ' The extra step keeps the progress bar on the same ten steps as the direct
-                ' branch.
+                MgiriT = RDW_Command("R0R " & CStr(NODEMDC) & "$R04", 8, "", False, False, "")
                 SettingMDC.PB.Value += 1
                 GiriF = RDW_Command("R0R " & CStr(NODEMDC) & "$R04", 12, "", False, False, "")
                 SettingMDC.PB.Value += 1
                 KgiriF = RDW_Command("R0R " & CStr(NODEMDC) & "$R04", 16, "", False, False, "")
                 SettingMDC.PB.Value += 1
+                MgiriF = RDW_Command("R0R " & CStr(NODEMDC) & "$R04", 20, "", False, False, "")
                 SettingMDC.PB.Value += 1
                 MinutiT = RDW_Command("R0R " & CStr(NODEMDC) & "$R04", 24, "", False, False, "")
                 SettingMDC.PB.Value += 1
@@ -65,6 +66,7 @@ Module LibraryMDC
             End If
         Catch ex As Exception
             AggiornaLog(ex)
+            If diretto Then Main.ModalitaMDC = True
         End Try
     End Sub
 
@@ -72,6 +74,7 @@ Module LibraryMDC
     ''' Writes the counters, then sends L02 once after the last write.
     ''' </summary>
     Public Sub MDCWContatori()
+        Dim diretto As Boolean = Main.ModalitaMDC Or Main.ONLYMDC
         Try
             SettingMDC.PB.Value = 0
             ' Six increments in each branch match this maximum.
@@ -81,9 +84,11 @@ Module LibraryMDC
                 Main.ModalitaMDC = False
                 KgiriT = RDW_Command("W04", 4, KgiriT, False, False, "")
                 SettingMDC.PB.Value += 1
+                MgiriT = RDW_Command("W04", 8, MgiriT, False, False, "")
                 SettingMDC.PB.Value += 1
                 KgiriF = RDW_Command("W04", 16, KgiriF, False, False, "")
                 SettingMDC.PB.Value += 1
+                MgiriF = RDW_Command("W04", 20, MgiriF, False, False, "")
                 SettingMDC.PB.Value += 1
                 OreT = RDW_Command("W04", 28, OreT, False, False, "")
                 SettingMDC.PB.Value += 1
@@ -112,6 +117,7 @@ Module LibraryMDC
             End If
         Catch ex As Exception
             AggiornaLog(ex)
+            If diretto Then Main.ModalitaMDC = True
         End Try
     End Sub
 
@@ -119,6 +125,7 @@ Module LibraryMDC
     ''' Reads five input settings at four-byte offsets from 44 to 60.
     ''' </summary>
     Public Sub MDCRIO()
+        Dim diretto As Boolean = Main.ModalitaMDC Or Main.ONLYMDC
         Try
             SettingMDC.PB.Value = 0
             SettingMDC.PB.Maximum = 5
@@ -150,6 +157,7 @@ Module LibraryMDC
             End If
         Catch ex As Exception
             AggiornaLog(ex)
+            If diretto Then Main.ModalitaMDC = True
         End Try
     End Sub
 
@@ -157,6 +165,7 @@ Module LibraryMDC
     ''' Writes the same five settings at the same offsets, then sends L02.
     ''' </summary>
     Public Sub MDCWRIO()
+        Dim diretto As Boolean = Main.ModalitaMDC Or Main.ONLYMDC
         Try
             SettingMDC.PB.Value = 0
             SettingMDC.PB.Maximum = 5
@@ -193,6 +202,7 @@ Module LibraryMDC
             End If
         Catch ex As Exception
             AggiornaLog(ex)
+            If diretto Then Main.ModalitaMDC = True
         End Try
     End Sub
 
@@ -200,6 +210,7 @@ Module LibraryMDC
     ''' Reads nine channel gains. Gain i sits at 8 + 4*i, so offsets run from 8 to 40.
     ''' </summary>
     Public Sub MDCRIOGain()
+        Dim diretto As Boolean = Main.ModalitaMDC Or Main.ONLYMDC
         Try
             SettingMDC.PB.Value = 0
             SettingMDC.PB.Maximum = 9
@@ -220,6 +231,7 @@ Module LibraryMDC
             End If
         Catch ex As Exception
             AggiornaLog(ex)
+            If diretto Then Main.ModalitaMDC = True
         End Try
     End Sub
 
@@ -227,6 +239,7 @@ Module LibraryMDC
     ''' Writes the nine gains back at the same offsets, then sends L02.
     ''' </summary>
     Public Sub MDCWRIOGain()
+        Dim diretto As Boolean = Main.ModalitaMDC Or Main.ONLYMDC
         Try
             SettingMDC.PB.Value = 0
             SettingMDC.PB.Maximum = 9
@@ -251,6 +264,7 @@ Module LibraryMDC
             End If
         Catch ex As Exception
             AggiornaLog(ex)
+            If diretto Then Main.ModalitaMDC = True
         End Try
     End Sub
 
@@ -259,14 +273,14 @@ Module LibraryMDC
     ''' when it is out of range, so CanGen always holds values the setup screen can show.
     ''' </summary>
     Public Sub MDCRCanGen()
+        ' The previous mode is saved and restored here. The mode after the call therefore
+        ' matches the mode before it, while the counter and I/O routines always leave it True
+        ' in the direct branch.
+        Dim ModalitaMDCSave = Main.ModalitaMDC
         Try
             SettingMDC.PB.Value = 0
             Dim pre As String = ""
 
-            ' The previous mode is saved and restored here. The mode after the call therefore
-            ' matches the mode before it, while the counter and I/O routines always leave it True
-            ' in the direct branch.
-            Dim ModalitaMDCSave = Main.ModalitaMDC
             If Main.ModalitaMDC Or Main.ONLYMDC Then
                 Main.ModalitaMDC = False
             Else
@@ -320,6 +334,7 @@ Module LibraryMDC
             Main.ModalitaMDC = ModalitaMDCSave
         Catch ex As Exception
             AggiornaLog(ex)
+            Main.ModalitaMDC = ModalitaMDCSave
         End Try
     End Sub
 
@@ -327,11 +342,11 @@ Module LibraryMDC
     ''' Writes the ten CAN slots at the same offsets that MDCRCanGen reads, then sends L02.
     ''' </summary>
     Public Sub MDCWCanGen()
+        Dim ModalitaMDCSave = Main.ModalitaMDC
         Try
             SettingMDC.PB.Value = 0
             Dim pre As String = ""
 
-            Dim ModalitaMDCSave = Main.ModalitaMDC
             If Main.ModalitaMDC Or Main.ONLYMDC Then
                 Main.ModalitaMDC = False
             Else
@@ -358,6 +373,7 @@ Module LibraryMDC
             Main.ModalitaMDC = ModalitaMDCSave
         Catch ex As Exception
             AggiornaLog(ex)
+            Main.ModalitaMDC = ModalitaMDCSave
         End Try
     End Sub
 
@@ -365,6 +381,7 @@ Module LibraryMDC
     ''' Reads the device clock as date and time words, and the value stored at offset 64.
     ''' </summary>
     Public Sub MDCRRTC()
+        Dim diretto As Boolean = Main.ModalitaMDC Or Main.ONLYMDC
         Try
             SettingMDC.PB.Value = 0
             SettingMDC.PB.Maximum = 2
@@ -420,6 +437,7 @@ Module LibraryMDC
             If MDCRTCOraDaMELVARIA > 1 Then MDCRTCOraDaMELVARIA = 0
         Catch ex As Exception
             AggiornaLog(ex)
+            If diretto Then Main.ModalitaMDC = True
         End Try
     End Sub
 
@@ -428,6 +446,7 @@ Module LibraryMDC
     ''' from the PC clock. Both paths end with L02.
     ''' </summary>
     Public Sub MDCWRTC(Optional ByVal SaveMELVARIA As Boolean = False)
+        Dim diretto As Boolean = Main.ModalitaMDC Or Main.ONLYMDC
         Try
             SettingMDC.PB.Value = 0
             SettingMDC.PB.Maximum = 2
@@ -463,6 +482,7 @@ Module LibraryMDC
             End If
         Catch ex As Exception
             AggiornaLog(ex)
+            If diretto Then Main.ModalitaMDC = True
         End Try
     End Sub
 

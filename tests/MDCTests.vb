@@ -45,6 +45,9 @@ Public Class MDCTests
             Assert.Equal("12", mdc.TBMDCTMGiri.Text)
             Assert.Equal("77", mdc.TBMDCTOre.Text)
             Assert.True(MELVARIA.My.MyProject.Forms.Main.ModalitaMDC)
+            MgiriT = 3
+            MDCWContatori()
+            Assert.Equal("3", unita.Leggi(0, "04", "8"))
         Finally
             Chiudi(unita)
         End Try
