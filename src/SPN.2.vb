@@ -134,6 +134,9 @@ Partial Public Class SPN
 
         Catch ex As Exception
             AggiornaLog(ex)
+            Main.Timer.Start()
+            EnableAll()
+            GBPB.Visible = False
         End Try
 
         ' Runs whether or not the load threw.
@@ -190,6 +193,9 @@ Partial Public Class SPN
             GBSPNConfAI.Visible = True
         Catch ex As Exception
             AggiornaLog(ex)
+            Main.Timer.Start()
+            EnableAll()
+            GBPB.Visible = False
         End Try
         performaLayouts()
     End Sub
@@ -213,6 +219,9 @@ Partial Public Class SPN
             GBSPNConfDI.Visible = True
         Catch ex As Exception
             AggiornaLog(ex)
+            Main.Timer.Start()
+            EnableAll()
+            GBPB.Visible = False
         End Try
         performaLayouts()
     End Sub
@@ -223,6 +232,7 @@ Partial Public Class SPN
     ''' panel, so each block hides its group during the read and shows it again afterwards.
     ''' </summary>
     Private Sub BSPNAggiorna_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BSPNAggiorna.Click
+        Dim gbInLettura As System.Windows.Forms.Control = Nothing
         Try
             GBPB.Visible = True
             PBSPN.Value = 0
@@ -231,6 +241,7 @@ Partial Public Class SPN
             ' Each block restores only its own group, so a later block never sees a group that an
             ' earlier block made visible.
             If GBSPNMDC.Visible Then
+                gbInLettura = GBSPNMDC
                 GBSPNMDC.Visible = False
                 Me.DGWMDCSPN.Rows.Clear()
                 SpnMDCMDT(DGWMDCSPN, SPN_MDC_POL, SPN_MDC_SEL)
@@ -238,6 +249,7 @@ Partial Public Class SPN
                 GBSPNMDC.Visible = True
             End If
             If GBSPNCAN1.Visible Then
+                gbInLettura = GBSPNCAN1
                 GBSPNCAN1.Visible = False
                 Me.DGWCANSPN1.Rows.Clear()
                 SpnCan1(DGWCANSPN1, SPN_CAN1_POL, SPN_CAN1_SEL)
@@ -249,6 +261,7 @@ Partial Public Class SPN
                 GBSPNCAN1.Visible = True
             End If
             If GBSPNCAN2.Visible Then
+                gbInLettura = GBSPNCAN2
                 GBSPNCAN2.Visible = False
                 Me.DGWCANSPN2.Rows.Clear()
                 SpnCan2(DGWCANSPN2, SPN_CAN2_POL, SPN_CAN2_SEL)
@@ -258,6 +271,7 @@ Partial Public Class SPN
                 GBSPNCAN2.Visible = True
             End If
             If GBSetupAIMDT.Visible Then
+                gbInLettura = GBSetupAIMDT
                 GBSetupAIMDT.Visible = False
                 Me.DGWSetupAIMDT.Rows.Clear()
                 SpnAIMDT(DGWSetupAIMDT, STSetupAIMDT01, STSetupAIMDT06)
@@ -265,6 +279,7 @@ Partial Public Class SPN
                 GBSetupAIMDT.Visible = True
             End If
             If GBSPNConfAI.Visible Then
+                gbInLettura = GBSPNConfAI
                 GBSPNConfAI.Visible = False
                 Me.DGWSPNConfAI.Rows.Clear()
                 SpnAI(DGWSPNConfAI, SRC_AI, AI_SPN_MDC)
@@ -272,6 +287,7 @@ Partial Public Class SPN
                 GBSPNConfAI.Visible = True
             End If
             If GBSPNConfDI.Visible Then
+                gbInLettura = GBSPNConfDI
                 GBSPNConfDI.Visible = False
                 Me.DGWSPNConfDI.Rows.Clear()
                 SpnDI(DGWSPNConfDI, SRC_DI, POL_DI_MDC, DI_SPN_MDC)
@@ -280,6 +296,7 @@ Partial Public Class SPN
             End If
 
             If GBSPNSetupMELVARIA.Visible Then
+                gbInLettura = GBSPNSetupMELVARIA
                 GBSPNSetupMELVARIA.Visible = False
                 Me.DGWSPNSetupMELVARIA.Rows.Clear()
                 SpnSetupMELVARIA(DGWSPNSetupMELVARIA, DGWSetupMDTSPNPuntato)
@@ -288,6 +305,7 @@ Partial Public Class SPN
             End If
 
             If GBSetupSegnaliMDC.Visible Then
+                gbInLettura = GBSetupSegnaliMDC
                 GBSetupSegnaliMDC.Visible = False
                 Me.DGWSSMDC.Rows.Clear()
                 SpnSetupMDC(DGWSSMDC, DGWSSMDC_ST2)
@@ -303,6 +321,7 @@ Partial Public Class SPN
                     MsgBox(Main.int_trad.Get_String_From_Tag("TAG240", "Il firmware corrente non supporta gli SPN urti"))
                     GoTo fine
                 End If
+                gbInLettura = GBSPNSpeciali
                 GBSPNSpeciali.Visible = False
                 Me.DGWSPNSpeciali.Rows.Clear()
                 SpnUrti(DGWSPNSpeciali, DGWSPNSPol, DGWSPNSSel)
@@ -310,6 +329,7 @@ Partial Public Class SPN
                 GBSPNSpeciali.Visible = True
             End If
             If GBRS232.Visible Then
+                gbInLettura = GBRS232
                 GBRS232.Visible = False
                 DGWRS232.Rows.Clear()
                 SpnRS232(Me.DGWRS232, DGWRS232POL, DGWRS232SL)
@@ -320,6 +340,7 @@ Partial Public Class SPN
             End If
 
             If GBSPNADL.Visible Then
+                gbInLettura = GBSPNADL
                 GBSPNADL.Visible = False
                 Me.DGWSPNADL.Rows.Clear()
                 spnADL(DGWSPNADL, SPN_ADL_POL, SPN_ADL_SEL)
@@ -338,6 +359,8 @@ Partial Public Class SPN
         Catch ex As Exception
 
             AggiornaLog(ex)
+            If gbInLettura IsNot Nothing Then gbInLettura.Visible = True
+            GBPB.Visible = False
 
         End Try
 ' Reached on every path: a normal finish, a caught exception, or the unsupported-firmware jump.
