@@ -189,8 +189,7 @@ Partial Public Class SPN
             DisableAll()
             Main.Timer.Stop()
             SpnSetupMELVARIA(DGWSPNSetupMELVARIA, DGWSetupMDTSPNPuntato)
-            ' Inside the Try, so an exception from SpnSetupMELVARIA skips the timer restart, EnableAll
-            ' and the panel display.
+            ' Inside the Try, so an exception from SpnSetupMELVARIA skips the panel display.
             Main.Timer.Start()
             EnableAll()
             GBPB.Visible = False
@@ -199,6 +198,9 @@ Partial Public Class SPN
             GBSPNSetupMELVARIA.Visible = True
         Catch ex As Exception
             AggiornaLog(ex)
+            Main.Timer.Start()
+            EnableAll()
+            GBPB.Visible = False
         End Try
         performaLayouts()
     End Sub
@@ -246,8 +248,7 @@ Partial Public Class SPN
             DisableAll()
 
             Main.Timer.Stop()
-            ' Inside the Try, so an exception here leaves the timer stopped and the controls
-            ' disabled.
+            ' Inside the Try, so an exception here skips the panel display.
             LibraryMELVARIA.SpnUrti(DGWSPNSpeciali, DGWSPNSPol, DGWSPNSSel)
             Main.Timer.Start()
             EnableAll()
@@ -257,6 +258,9 @@ Partial Public Class SPN
             GBSPNSpeciali.Visible = True
         Catch ex As Exception
             AggiornaLog(ex)
+            Main.Timer.Start()
+            EnableAll()
+            GBPB.Visible = False
         End Try
         performaLayouts()
     End Sub
