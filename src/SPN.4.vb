@@ -4,7 +4,7 @@ Partial Public Class SPN
     Inherits System.Windows.Forms.Form
 
     Private Sub BResetCampi_Click(sender As System.Object, e As System.EventArgs) Handles BResetCampi.Click
-        ' An exception in any block ends in the empty Catch with no message. The grids after it
+        ' An exception in any block ends in the Catch, which logs it. The grids after it
         ' keep their values and ClearModSPN is not called. Per-row lookups such as
         ' STSetupAIMDT06.Items(i) need at least as many combo items as the grid has rows.
         Try
@@ -226,6 +226,7 @@ Partial Public Class SPN
             LibraryMELVARIA.ClearModSPN(False)
             ''''''''''''''''''''''FinisceMDC
         Catch ex As Exception
+            AggiornaLog(ex)
         End Try
     End Sub
 
@@ -237,7 +238,7 @@ Partial Public Class SPN
             PBSPN.Value = 0
             DisableAll()
             ' The timer stays stopped while the library fills the grid. If the load throws, the
-            ' Catch only logs, so Timer.Start and EnableAll are skipped. performaLayouts still
+            ' Catch logs it and also runs Timer.Start and EnableAll. performaLayouts still
             ' runs because it sits outside the Try.
             Main.Timer.Stop()
             LibraryMELVARIA.SpnSetupMDC(DGWSSMDC, DGWSSMDC_ST2)
@@ -249,6 +250,9 @@ Partial Public Class SPN
             GBSetupSegnaliMDC.Visible = True
         Catch ex As Exception
             AggiornaLog(ex)
+            Main.Timer.Start()
+            EnableAll()
+            GBPB.Visible = False
         End Try
         performaLayouts()
     End Sub
@@ -267,8 +271,7 @@ Partial Public Class SPN
             GBPB.Visible = True
             PBSPN.Value = 0
             DisableAll()
-            ' Same stop, load and restart sequence as the MDC setup page. An exception from
-            ' SpnAIMDT likewise skips the restart and EnableAll.
+            ' Same stop, load and restart sequence as the MDC setup page.
             Main.Timer.Stop()
             LibraryMELVARIA.SpnAIMDT(DGWSetupAIMDT, STSetupAIMDT01, STSetupAIMDT06)
             Main.Timer.Start()
@@ -280,6 +283,9 @@ Partial Public Class SPN
 
         Catch ex As Exception
             AggiornaLog(ex)
+            Main.Timer.Start()
+            EnableAll()
+            GBPB.Visible = False
         End Try
         performaLayouts()
     End Sub
@@ -368,9 +374,8 @@ Partial Public Class SPN
                     Return 39
                 Case 65 To 66
                     Return 40
-                ' Select Case takes the first matching clause, so position 69 falls in this range
-                ' and returns 41; only position 70 reaches the next clause and returns 42.
-                Case 67 To 69
+                ' Positions 67 and 68 return 41; positions 69 and 70 return 42.
+                Case 67 To 68
                     Return 41
                 Case 69 To 70
                     Return 42
@@ -532,6 +537,9 @@ Partial Public Class SPN
             GBOBDViewer.Visible = True
         Catch ex As Exception
             AggiornaLog(ex)
+            Main.Timer.Start()
+            EnableAll()
+            GBPB.Visible = False
         End Try
         performaLayouts()
     End Sub
