@@ -92,12 +92,12 @@ Partial Public Class Setting
                 ' The end-of-file message is shown only when the read was not stopped.
                 If Not StopLookingforSD Then MsgBox(Main.int_trad.Get_String_From_Tag("ST87", "Fine file"))
             End If
-            PBSD.Value = 0
-            Main.Timer.Start()
         Catch ex As Exception
             AggiornaLog(ex)
         End Try
         ' Outside the Try, so controls are re-enabled even after an error.
+        PBSD.Value = 0
+        Main.Timer.Start()
         EnableAll()
     End Sub
     Private Sub BLeggiSD_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BLeggiSD.Click
@@ -107,7 +107,6 @@ Partial Public Class Setting
             DisableAll()
             Main.Timer.Stop()
             Pezzetti = Split(RDW_Command("O61", TBRoot.Text, "", False, False, "~EOF~"), "|")
-            Main.Timer.Start()
             DGWDIRSD.Rows.Clear()
             For Each Pezzo In Pezzetti
                 Pezzi = Split(Pezzo, "~")
@@ -118,6 +117,7 @@ Partial Public Class Setting
         Catch ex As Exception
             AggiornaLog(ex)
         End Try
+        Main.Timer.Start()
         EnableAll()
     End Sub
     Private Sub BStop_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BStop.Click
@@ -196,6 +196,9 @@ Partial Public Class Setting
             Me.TBRMSensibilita.Text = RMSensibilita
         Catch ex As Exception
             AggiornaLog(ex)
+            EnableAll()
+            Me.GBPB.Visible = False
+            Main.Timer.Start()
         End Try
     End Sub
     ''' <summary>
