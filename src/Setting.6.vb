@@ -6,17 +6,20 @@ Partial Public Class Setting
             HideAll()
             DisableAll()
             ' The main timer is paused while the unit is read and restarted only after the read
-            ' returns and the controls are enabled again.
+            ' ends and the controls are enabled again.
             Main.Timer.Stop()
             GBGestioneETS.Visible = False
             GBPB.Visible = True
             ' This call loads every global used below, so all control filling has to come after
             ' it.
-            RGestAttivazioneProfili()
-            EnableAll()
-            GBPB.Visible = False
-            GBGestioneETS.Visible = True
-            Main.Timer.Start()
+            Try
+                RGestAttivazioneProfili()
+            Finally
+                EnableAll()
+                GBPB.Visible = False
+                GBGestioneETS.Visible = True
+                Main.Timer.Start()
+            End Try
 
             'ETS WRK
             TBWRKRitardoOFF.Text = TIMER_WRK_OFF
@@ -60,6 +63,9 @@ Partial Public Class Setting
                 LOGOUTSourceComparatore = 0
             End If
             CBLogOutSourceComparatore.SelectedIndex = LOGOUTSourceComparatore
+            If LOGOUTSourceSPNComparatore > CBLogOutSPN.Items.Count - 1 Then
+                LOGOUTSourceSPNComparatore = 0
+            End If
             CBLogOutSPN.SelectedIndex = LOGOUTSourceSPNComparatore
             CBLogOutPolarit.SelectedIndex = LOGOUTPolComparat
             DGWStatiLogOut.Rows.Clear()
