@@ -156,9 +156,9 @@ Partial Public Class Setting
             TBLogOutRitardoOFF.Text = TIMER_LOGOUT_OFF
 
             ' se l'elemento è superiore al valore della combo di un elemento azzero al 1° valore
-            If (WRK_ABS_SEL > CBWRKAbs.Items.Count) Then WRK_ABS_SEL = 0
-            If (QON_ABS_SEL > CBQONAbs.Items.Count) Then QON_ABS_SEL = 0
-            If (LOGOUT_ABS_SEL > CBLogOutAbs.Items.Count) Then LOGOUT_ABS_SEL = 0
+            If (WRK_ABS_SEL >= CBWRKAbs.Items.Count) Then WRK_ABS_SEL = 0
+            If (QON_ABS_SEL >= CBQONAbs.Items.Count) Then QON_ABS_SEL = 0
+            If (LOGOUT_ABS_SEL >= CBLogOutAbs.Items.Count) Then LOGOUT_ABS_SEL = 0
 
             CBWRKAbs.SelectedIndex = CInt(WRK_ABS_SEL)
             CBQONAbs.SelectedIndex = CInt(QON_ABS_SEL)
