@@ -267,10 +267,10 @@ Partial Public Class Setting
             Dim Rawstring = getSkebbyHMIString()
             freeLength = freeLength - Rawstring.Length
         End If
-        ' In HMI format the wrapped string already contains the text, and the sender's text is
-        ' subtracted on top of it. For example, with "hello" and ID "7" typed in the text box, 180
-        ' - 17 - 5 = 158.
-        freeLength = freeLength - sender.Text.Length
+        ' In HMI format the wrapped string already contains the text, so the sender's text is
+        ' not subtracted again. For example, with "hello" and ID "7" typed in the text box, 180
+        ' - 17 = 163.
+        If Not CheckBoxSkebbyHMIFormat.Checked Then freeLength = freeLength - sender.Text.Length
         LabelSkebbyCharLeft.Text = freeLength
         ' The panel turns red when the HMI message ID is empty or non-numeric.
         checkMSG = CheckBoxSkebbyHMIFormat.Checked AndAlso (TextBoxSkebbyHMIMsgID.Text.Length = 0 OrElse Not IsNumeric(TextBoxSkebbyHMIMsgID.Text))
@@ -371,7 +371,7 @@ Partial Public Class Setting
             'UID veicolo | Capacita | WebId Veicolo
             For Each rw As DataGridViewRow In DataGridViewCarburanteVeicoli.Rows
                 If rw.IsNewRow Then Continue For
-                ListVeicoli.Add(New Carburante.veicoloCarburante With {.UID = Convert.ToUInt64(rw.Cells(ColumnCarburanteVeicoloUID.Index).Value, 16), .MaxFuel = Convert.ToUInt32(rw.Cells(ColumnCarburanteVeicoloMaxLitri.Index).FormattedValue, 10), .WebID = Convert.ToUInt32(rw.Cells(ColumnCarburanteVeicoloWebId.Index).FormattedValue, 16)})
+                ListVeicoli.Add(New Carburante.veicoloCarburante With {.UID = Convert.ToUInt64(rw.Cells(ColumnCarburanteVeicoloUID.Index).FormattedValue, 16), .MaxFuel = Convert.ToUInt32(rw.Cells(ColumnCarburanteVeicoloMaxLitri.Index).FormattedValue, 10), .WebID = Convert.ToUInt32(rw.Cells(ColumnCarburanteVeicoloWebId.Index).FormattedValue, 16)})
             Next
             ' If a vehicle row throws, Operatori has already been replaced in memory, but nothing
             ' has been saved.

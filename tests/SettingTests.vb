@@ -288,6 +288,11 @@ Public Class SettingTests
                               Assert.Equal("0x10", veicoli.Rows(0).Cells(finestra.ColumnCarburanteVeicoloUID.Index).Value)
                               Assert.Equal(60UI, veicoli.Rows(0).Cells(finestra.ColumnCarburanteVeicoloMaxLitri.Index).Value)
                               Assert.Equal("0x3", veicoli.Rows(0).Cells(finestra.ColumnCarburanteVeicoloWebId.Index).Value)
+
+                              ' A decimal UID is saved as the grid shows it.
+                              veicoli.Rows(0).Cells(finestra.ColumnCarburanteVeicoloUID.Index).Value = "16"
+                              finestra.ButtonCarburanteScrivi.PerformClick()
+                              Assert.Equal("0x10", veicoli.Rows(0).Cells(finestra.ColumnCarburanteVeicoloUID.Index).Value)
                           End Sub)
     End Sub
 
