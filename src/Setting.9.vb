@@ -33,6 +33,8 @@ Partial Public Class Setting
         Catch ex As Exception
             ' Any error in the sequence is logged here instead of reaching the user.
             AggiornaLog(ex)
+            Main.Timer.Start()
+            EnableAll()
         End Try
     End Sub
 
@@ -272,8 +274,9 @@ Partial Public Class Setting
                 ' The tooltip is anchored at the centre of the button. The Double halves are
                 ' converted to Integer offsets.
                 TooltipDisabledFunction.Show(tTip, CurrentControl, CurrentControl.Width / 2, CurrentControl.Height / 2)
+                isTooltipShown = True
 
-            Else
+            ElseIf Not CurrentControl Is BTNSettingsCounter Then
                 ' Moving off the button hides the tooltip and clears the flag.
                 TooltipDisabledFunction.Hide(BTNSettingsCounter)
                 isTooltipShown = False
