@@ -1159,7 +1159,7 @@ Partial Public Class Setting
         '
         'SFDEsporta
         '
-        Me.SFDEsporta.InitialDirectory = "Application.StartupPath"
+        Me.SFDEsporta.InitialDirectory = Application.StartupPath
         '
         'BMDTSetupRTC
         '
