@@ -301,8 +301,8 @@ Public Class GestioneRegistri
             If Not IO.Directory.Exists(Application.StartupPath & "\Esportazioni") Then
                 IO.Directory.CreateDirectory(Application.StartupPath & "\Esportazioni")
             End If
-            ' The name uses unpadded date parts, e.g. 5 March 2024 9:07:04 gives Esp202435974.txt.
-            Dim filename As String = Application.StartupPath & "\Esportazioni" & "\Esp" & Now.Year & Now.Month & Now.Day & Now.Hour & Now.Minute & Now.Second & ".txt"
+            ' The name uses two-digit date parts, e.g. 5 March 2024 9:07:04 gives Esp20240305090704.txt.
+            Dim filename As String = Application.StartupPath & "\Esportazioni" & "\Esp" & Now.ToString("yyyyMMddHHmmss") & ".txt"
             Dim MyFile As IO.FileStream
             MyFile = IO.File.Create(filename)
             MyFile.Close()

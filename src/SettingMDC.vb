@@ -398,6 +398,7 @@ Public Class SettingMDC
             OFDImporta.Filter = "cnf (*.cnf)|*.cnf"
             If OFDImporta.ShowDialog = Windows.Forms.DialogResult.OK Then
 
+                Main.Timer.Stop()
                 Dim line As String
                 Dim line2 As String
                 Using sr As System.IO.StreamReader = New System.IO.StreamReader(OFDImporta.FileName)
@@ -436,15 +437,17 @@ Public Class SettingMDC
 
                 'salva bootloader operation
                 RDW_Command("L02")
+                Main.Timer.Start()
 
                 MsgBox(Main.int_trad.Get_String_From_Tag("ST98", "Importazione completata"))
 
             Else
-                BImportaSuMDC.Enabled = False
+                BImportaSuMDC.Enabled = True
             End If
 
         Catch ex As Exception
             AggiornaLog(ex)
+            Main.Timer.Start()
         End Try
 
     End Sub
@@ -466,11 +469,10 @@ Public Class SettingMDC
             End If
 
             'imposta il nome del file
-            filexponame = Application.StartupPath & "\Parametri\Esportazione_MDC_" & Now.Hour & Now.Minute & Now.Second & ".cnf"
+            filexponame = Application.StartupPath & "\Parametri\Esportazione_MDC_" & Now.ToString("HHmmss") & ".cnf"
 
-            ' The name uses hour, minute and second without padding, so 09:05:07 gives
-            ' "Esportazione_MDC_957.cnf". File.Create overwrites a file of the same name.
-            fs = System.IO.File.Create(filexponame)
+            ' The name uses hour, minute and second with two digits each, so 09:05:07 gives
+            ' "Esportazione_MDC_090507.cnf". File.Create overwrites a file of the same name.
 
             blVer = RDW_Command("R99")
 
@@ -478,6 +480,8 @@ Public Class SettingMDC
             Versione = Versione.Replace("MDTA1", "PridaRel")
 
             revisione = Main.int_trad.Get_String_From_Tag("ST230", "Versione Software") & ": " & Main.softwareVer & " build " & Me.GetType().Assembly.GetName().Version.Revision.ToString & " " & Main.int_trad.Get_String_From_Tag("ST231", "Versione Firmware") & ":" & Replace(Versione, "|", " ") & " " & Main.int_trad.Get_String_From_Tag("ST232", "Versione Bootloader") & ": " & blVer & vbCrLf & vbCrLf
+
+            fs = System.IO.File.Create(filexponame)
 
             ' Encoding.ASCII turns every non-ASCII character of the translated header into "?".
             Dim info() As Byte = System.Text.Encoding.ASCII.GetBytes(revisione)
@@ -495,17 +499,19 @@ Public Class SettingMDC
             Call MDCRIOGain()
             Call MDCRRTC()
             SaveOnExpFile = True
+            Try
+                Call MDCWCanGen()
+                Call MDCWContatori()
 
-            Call MDCWCanGen()
-            Call MDCWContatori()
+                Call MDCWRIO()
 
-            Call MDCWRIO()
-
-            Call MDCWRIOGain()
-            Call MDCWRTC(False)
-            ' The flag is cleared so that later write buttons run with it off.
-            SaveOnExpFile = False
-            Main.Timer.Start()
+                Call MDCWRIOGain()
+                Call MDCWRTC(False)
+            Finally
+                ' The flag is cleared so that later write buttons run with it off.
+                SaveOnExpFile = False
+                Main.Timer.Start()
+            End Try
 
 
             MsgBox(Main.int_trad.Get_String_From_Tag("ST100", "Esportazione completata"))
@@ -1009,10 +1015,12 @@ Public Class SettingMDC
             End If
 
             Dim newstr As String
-            ' The reply needs at least three "|"-separated fields.
-            newstr = splitted(2)
-            ' Only the digits of the second field are kept, so "V1.2.3" becomes "123".
-            VERSIONECONNESSAMDC = System.Text.RegularExpressions.Regex.Replace(splitted(1), "[^\d]", "")
+            ' These fields are read only when the reply has at least three "|"-separated fields.
+            If splitted.Length >= 3 Then
+                newstr = splitted(2)
+                ' Only the digits of the second field are kept, so "V1.2.3" becomes "123".
+                VERSIONECONNESSAMDC = System.Text.RegularExpressions.Regex.Replace(splitted(1), "[^\d]", "")
+            End If
 
             'ottiene la versione del bootloader
             blVer = RDW_Command(subnode & "R99")
