@@ -6,7 +6,7 @@ Public Class ADL
     Private Const ADL_END As Integer = &H12B38
     Private Const ADL_SIZE As Integer = 300
 
-    Public Const ADL_COUTN As Integer = 22
+    Public Const ADL_COUNT As Integer = 22
     Public aree As New List(Of AreaDiLavoro)
     Public Class AreaDiLavoro
         Private _ppunti() As ADL_Point
@@ -190,7 +190,7 @@ Public Class ADL
             ' while values up to 127 stay unchanged.
             ADLNoFixValue = Convert.ToSByte(Convert.ToString(AdlF, 2), 2)
             ' --- Load all the ADL
-            For i As Integer = 0 To 21
+            For i As Integer = 0 To ADL_COUNT - 1
                 ' Capacity depends on the slot: areas 0-9 hold 10 points, 10-13 hold 20, and 14-21
                 ' hold 30.
                 Dim maxPoint As Integer = 10
@@ -224,7 +224,7 @@ Public Class ADL
 
             ' Areas must be in slot order; when every record encodes, this gives 22 × 600 hex
             ' characters.
-            For i As Integer = 0 To 21
+            For i As Integer = 0 To ADL_COUNT - 1
                 ss &= getHex_fromADL(aree(i))
             Next
             savePages(ADL_START, ADL_END, ss)

@@ -69,7 +69,7 @@ Module LibraryMELVARIA
         SPN_MDTMDC = NomiSPN("SPNMDTMDC", Codici("MM", 60) & "~" & Codici("CM", 50))
         SPN_CAN = NomiSPN("SPNCAN", Codici("CO", 50))
         SPN_RS232 = NomiSPN("SPNRS232", Codici("RS", 20))
-        SPN_ADL = NomiSPN("SPNADL", Codici("AD", 22))
+        SPN_ADL = NomiSPN("SPNADL", Codici("AD", ADL.ADL_COUNT))
         SPNURTI_NAMES = NomiSPN("SPNURTI", Codici("B", 8, "0"))
     End Sub
 #End Region

@@ -142,7 +142,7 @@ Public Class RegistriTests
                            Using mappa As Locator = MELVARIA.My.MyProject.Forms.Locator
                                mappa.Show()
                                mappa.ButtonLoadADL.PerformClick()
-                               Assert.Equal(ADL.ADL_COUTN, mappa.CheckedListBoxADL2Show.Items.Count)
+                               Assert.Equal(ADL.ADL_COUNT, mappa.CheckedListBoxADL2Show.Items.Count)
                                Assert.Equal(getADLTypes(), mappa.CheckedListBoxADL2Show.Items.Cast(Of String)())
                                Assert.True(mappa.Enabled)
                            End Using
