@@ -290,18 +290,18 @@ Module LibraryMDC
             SettingMDC.PB.Style = ProgressBarStyle.Continuous
             SettingMDC.PB.Maximum = 10
 
-            Dim SelTemp3details As Integer = 2000
+            Dim InizioSlot As Integer = 2000
 
             ' Slot i starts at 2000 + 50*i, so slot 9 starts at 2450. Its fields sit at offsets 0,
             ' 4, 5, 6, 7, 11 and 15 from that start.
             For i As Integer = 0 To 9
-                Dim CWord0 As String = RDW_Command(pre & "R08", SelTemp3details + (50 * i) + 0, "", False, False, "")
-                Dim CWord1 As String = RDW_Command(pre & "R07", SelTemp3details + (50 * i) + 4, "", False, False, "")
-                Dim CWord2 As String = RDW_Command(pre & "R07", SelTemp3details + (50 * i) + 5, "", False, False, "")
-                Dim CWord3 As String = RDW_Command(pre & "R07", SelTemp3details + (50 * i) + 6, "", False, False, "")
-                Dim CWord4 As String = RDW_Command(pre & "R09", SelTemp3details + (50 * i) + 7, "", False, False, "")
-                Dim CWord5 As String = RDW_Command(pre & "R0A", SelTemp3details + (50 * i) + 11, "", False, False, "")
-                Dim CWord6 As String = RDW_Command(pre & "R08", SelTemp3details + (50 * i) + 15, "", False, False, "")
+                Dim CWord0 As String = RDW_Command(pre & "R08", InizioSlot + (50 * i) + 0, "", False, False, "")
+                Dim CWord1 As String = RDW_Command(pre & "R07", InizioSlot + (50 * i) + 4, "", False, False, "")
+                Dim CWord2 As String = RDW_Command(pre & "R07", InizioSlot + (50 * i) + 5, "", False, False, "")
+                Dim CWord3 As String = RDW_Command(pre & "R07", InizioSlot + (50 * i) + 6, "", False, False, "")
+                Dim CWord4 As String = RDW_Command(pre & "R09", InizioSlot + (50 * i) + 7, "", False, False, "")
+                Dim CWord5 As String = RDW_Command(pre & "R0A", InizioSlot + (50 * i) + 11, "", False, False, "")
+                Dim CWord6 As String = RDW_Command(pre & "R08", InizioSlot + (50 * i) + 15, "", False, False, "")
 
                 ' A non-numeric reply becomes 0. The mask keeps the low 29 bits, the width of an
                 ' extended CAN identifier, so FFFFFFFF (hex) is stored as 1FFFFFFF.
@@ -354,17 +354,17 @@ Module LibraryMDC
             End If
             SettingMDC.PB.Style = ProgressBarStyle.Continuous
             SettingMDC.PB.Maximum = 10
-            Dim SelTemp3details As Integer = 2000
+            Dim InizioSlot As Integer = 2000
             For i As Integer = 0 To 9
                 ' The value read back from the write is converted to hex again, keeping CanGen(i,
                 ' 0) in the same form that MDCRCanGen produces.
-                CanGen(i, 0) = Hex(RDW_Command(pre & "W08", SelTemp3details + (50 * i) + 0, CStr(Convert.ToInt32(CanGen(i, 0), 16)), False, False, ""))
-                CanGen(i, 1) = RDW_Command(pre & "W07", SelTemp3details + (50 * i) + 4, CanGen(i, 1), False, False, "")
-                CanGen(i, 2) = RDW_Command(pre & "W07", SelTemp3details + (50 * i) + 5, CanGen(i, 2), False, False, "")
-                CanGen(i, 3) = RDW_Command(pre & "W07", SelTemp3details + (50 * i) + 6, CanGen(i, 3), False, False, "")
-                CanGen(i, 4) = RDW_Command(pre & "W09", SelTemp3details + (50 * i) + 7, CanGen(i, 4), False, False, "")
-                CanGen(i, 5) = RDW_Command(pre & "W0A", SelTemp3details + (50 * i) + 11, CanGen(i, 5), False, False, "")
-                CanGen(i, 6) = RDW_Command(pre & "W08", SelTemp3details + (50 * i) + 15, CanGen(i, 6), False, False, "")
+                CanGen(i, 0) = Hex(RDW_Command(pre & "W08", InizioSlot + (50 * i) + 0, CStr(Convert.ToInt32(CanGen(i, 0), 16)), False, False, ""))
+                CanGen(i, 1) = RDW_Command(pre & "W07", InizioSlot + (50 * i) + 4, CanGen(i, 1), False, False, "")
+                CanGen(i, 2) = RDW_Command(pre & "W07", InizioSlot + (50 * i) + 5, CanGen(i, 2), False, False, "")
+                CanGen(i, 3) = RDW_Command(pre & "W07", InizioSlot + (50 * i) + 6, CanGen(i, 3), False, False, "")
+                CanGen(i, 4) = RDW_Command(pre & "W09", InizioSlot + (50 * i) + 7, CanGen(i, 4), False, False, "")
+                CanGen(i, 5) = RDW_Command(pre & "W0A", InizioSlot + (50 * i) + 11, CanGen(i, 5), False, False, "")
+                CanGen(i, 6) = RDW_Command(pre & "W08", InizioSlot + (50 * i) + 15, CanGen(i, 6), False, False, "")
                 SettingMDC.PB.Value += 1
             Next
 
