@@ -835,34 +835,31 @@ Partial Public Class Setting
 
     ''' <summary>
     ''' The grid's row of area i: ID, description, the active and check flags, times, dates and the
-    ''' week days from Monday. An area that did not parse (no conf, days or points) shows empty.
+    ''' week days from Monday.
     ''' </summary>
     Private Function RigaArea(ByVal i As Integer) As Object()
         Dim area As ADL.AreaDiLavoro = ADL.aree(i)
-        Dim conf As ADL.ADLCONF = If(area.conf, New ADL.ADLCONF)
-        Dim giorni() As Boolean = If(area.WeekActive, New Boolean(6) {})
+        Dim conf As ADL.ADLCONF = area.conf
         Dim testi As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
         Dim riga() As Object = {conf.ID, DescrizioneArea(i), conf.ADLActive, conf.TIMECheck, conf.DATACheck, conf.WEEKCheck,
                                 area.TimeStart.ToString("HH:mm", testi), area.TimeStop.ToString("HH:mm", testi),
                                 area.DataStart.ToString("dd/MM/yyyy", testi), area.DataStop.ToString("dd/MM/yyyy", testi)}
-        Return riga.Concat(giorni.Cast(Of Object)).ToArray()
+        Return riga.Concat(area.WeekActive.Cast(Of Object)).ToArray()
     End Function
 
     Private Function DescrizioneArea(ByVal i As Integer) As String
-        Dim punti() As ADL.ADL_Point = ADL.aree(i).Punti
-        Return SPN_ADL(i) & " - " & If(punti Is Nothing, 0, punti.Length) & " punti"
+        Return SPN_ADL(i) & " - " & ADL.aree(i).Punti.Length & " punti"
     End Function
 
     ''' <summary>
-    ''' The row's flags, times (checkTimeFormat), dates (checkDateFormat) and days into area; an
-    ''' area that did not parse gets them, and no points, so that it is written as an empty one.
+    ''' The row's flags, times (checkTimeFormat), dates (checkDateFormat) and days into area.
     ''' </summary>
     Private Sub CopiaRigaInArea(ByVal cella As DataGridViewCellCollection, ByVal area As ADL.AreaDiLavoro)
         Dim testi As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
         area.conf = New ADL.ADLCONF With {.ID = Val(cella(0).Value), .ADLActive = CBool(cella(2).Value), .TIMECheck = CBool(cella(3).Value),
                                           .DATACheck = CBool(cella(4).Value), .WEEKCheck = CBool(cella(5).Value)}
-        ' Setting the points counts them in the new conf.
-        area.Punti = If(area.Punti, {})
+        ' Setting the points again counts them in the new conf.
+        area.Punti = area.Punti
         area.TimeStart = Date.ParseExact(checkTimeFormat(cella(6).Value), "HH:mm", testi)
         area.TimeStop = Date.ParseExact(checkTimeFormat(cella(7).Value), "HH:mm", testi)
         Dim date_() As Date = {New Date(2000, 1, 1), New Date(2000, 1, 1)}
@@ -885,7 +882,7 @@ Partial Public Class Setting
         If sender Is ButtonNewADL Then area = ADL.getADL_fromHex(New String("0"c, 600), 0)
         Mappa = New MappaADL(labelADLStatus)
         WBAdl.ObjectForScripting = Mappa
-        If area.Punti IsNot Nothing Then Mappa.Punti.AddRange(area.Punti)
+        Mappa.Punti.AddRange(area.Punti)
         MostraSpnADL(CheckBoxADLSPNSetStatus1, ComboBoxADLSPN_TYPE1, ComboBoxADLSPN_SRC1, CheckBoxADLSPN_Elab1, area.SPN1TYPE, area.SPN1NUM, area.ELABSPN1)
         MostraSpnADL(CheckBoxADLSPNSetStatus2, ComboBoxADLSPN_TYPE2, ComboBoxADLSPN_SRC2, CheckBoxADLSPN_Elab2, area.SPN2TYPE, area.SPN2NUM, area.ELABSPN2)
         If WBAdl.Document IsNot Nothing Then
