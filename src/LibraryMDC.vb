@@ -14,7 +14,7 @@ Module LibraryMDC
 
             ' In the direct branch the mode flag is cleared while the commands run and set back to
             ' True at the end.
-            If Main.ModalitaMDC Or Main.ONLYMDC Then
+            If diretto Then
                 Main.ModalitaMDC = False
                 GiriT = RDW_Command("R05", 0, "", False, False, "")
                 SettingMDC.PB.Value += 1
@@ -80,7 +80,7 @@ Module LibraryMDC
             ' Six increments in each branch match this maximum.
             SettingMDC.PB.Maximum = 6
 
-            If Main.ModalitaMDC Or Main.ONLYMDC Then
+            If diretto Then
                 Main.ModalitaMDC = False
                 KgiriT = RDW_Command("W04", 4, KgiriT, False, False, "")
                 SettingMDC.PB.Value += 1
@@ -130,7 +130,7 @@ Module LibraryMDC
             SettingMDC.PB.Value = 0
             SettingMDC.PB.Maximum = 5
 
-            If Main.ModalitaMDC Or Main.ONLYMDC Then
+            If diretto Then
                 Main.ModalitaMDC = False
                 StartGiriMotore = RDW_Command("R08", 44, "", False, False, "")
                 SettingMDC.PB.Value += 1
@@ -170,7 +170,7 @@ Module LibraryMDC
             SettingMDC.PB.Value = 0
             SettingMDC.PB.Maximum = 5
 
-            If Main.ModalitaMDC Or Main.ONLYMDC Then
+            If diretto Then
                 Main.ModalitaMDC = False
                 StartGiriMotore = RDW_Command("W08", 44, StartGiriMotore, False, False, "")
                 SettingMDC.PB.Value += 1
@@ -215,7 +215,7 @@ Module LibraryMDC
             SettingMDC.PB.Value = 0
             SettingMDC.PB.Maximum = 9
 
-            If Main.ModalitaMDC Or Main.ONLYMDC Then
+            If diretto Then
                 Main.ModalitaMDC = False
                 ' Gain must have at least nine elements, 0 to 8.
                 For i As Integer = 0 To 8
@@ -244,7 +244,7 @@ Module LibraryMDC
             SettingMDC.PB.Value = 0
             SettingMDC.PB.Maximum = 9
 
-            If Main.ModalitaMDC Or Main.ONLYMDC Then
+            If diretto Then
                 Main.ModalitaMDC = False
                 For i As Integer = 0 To 8
                     Gain(i) = RDW_Command("W09", 8 + i * 4, Gain(i), False, True, "")
@@ -388,7 +388,7 @@ Module LibraryMDC
             Dim T() As String
             Dim d0, d1, d2 As String
 
-            If Main.ModalitaMDC Or Main.ONLYMDC Then
+            If diretto Then
                 Main.ModalitaMDC = False
                 ' The reply is split on "|" and needs at least two fields. A shorter reply or a
                 ' non-numeric field throws, and the exception is only logged.
@@ -451,7 +451,7 @@ Module LibraryMDC
             SettingMDC.PB.Value = 0
             SettingMDC.PB.Maximum = 2
 
-            If Main.ModalitaMDC Or Main.ONLYMDC Then
+            If diretto Then
                 Main.ModalitaMDC = False
                 If SaveMELVARIA Then
                     MDCRTCOraDaMELVARIA = RDW_Command("W07", 64, MDCRTCOraDaMELVARIA, False, False, "")
