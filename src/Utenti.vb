@@ -576,6 +576,9 @@ Public Class Utenti
       EnableAll()
     Catch ex As Exception
       AggiornaLog(ex)
+      GBPB.Enabled = True
+      Main.Timer.Start()
+      EnableAll()
     End Try
 
   End Sub
@@ -627,6 +630,7 @@ Public Class Utenti
     CaricaProfilo()
     Main.Timer.Start()
     EnableAll()
+    CBTIMECHECK.Visible = True
     GBProfilo.Text = Main.int_trad.Get_String_From_Tag("ST107", "Profilo") & " " & PROFILOSEL
   End Sub
 
@@ -637,6 +641,7 @@ Public Class Utenti
     CaricaProfilo()
     Main.Timer.Start()
     EnableAll()
+    CBTIMECHECK.Visible = True
     GBProfilo.Text = Main.int_trad.Get_String_From_Tag("ST107", "Profilo") & " " & PROFILOSEL
   End Sub
 
@@ -647,6 +652,7 @@ Public Class Utenti
     CaricaProfilo()
     Main.Timer.Start()
     EnableAll()
+    CBTIMECHECK.Visible = True
     GBProfilo.Text = Main.int_trad.Get_String_From_Tag("ST107", "Profilo") & " " & PROFILOSEL
   End Sub
 
@@ -657,6 +663,7 @@ Public Class Utenti
     CaricaProfilo()
     Main.Timer.Start()
     EnableAll()
+    CBTIMECHECK.Visible = True
     GBProfilo.Text = Main.int_trad.Get_String_From_Tag("ST107", "Profilo") & " " & PROFILOSEL
   End Sub
 
@@ -667,6 +674,7 @@ Public Class Utenti
     CaricaProfilo()
     Main.Timer.Start()
     EnableAll()
+    CBTIMECHECK.Visible = True
     GBProfilo.Text = Main.int_trad.Get_String_From_Tag("ST107", "Profilo") & " " & PROFILOSEL
   End Sub
 
@@ -677,6 +685,7 @@ Public Class Utenti
     CaricaProfilo()
     Main.Timer.Start()
     EnableAll()
+    CBTIMECHECK.Visible = True
     GBProfilo.Text = Main.int_trad.Get_String_From_Tag("ST107", "Profilo") & " " & PROFILOSEL
   End Sub
 
@@ -687,6 +696,7 @@ Public Class Utenti
     CaricaProfilo()
     Main.Timer.Start()
     EnableAll()
+    CBTIMECHECK.Visible = True
     GBProfilo.Text = Main.int_trad.Get_String_From_Tag("ST107", "Profilo") & " " & PROFILOSEL
   End Sub
 
@@ -699,6 +709,7 @@ Public Class Utenti
     Main.Timer.Start()
     GBProfili.Visible = True
     EnableAll()
+    CBTIMECHECK.Visible = False
     GBProfilo.Text = Main.int_trad.Get_String_From_Tag("ST108", "Default")
   End Sub
 

@@ -119,6 +119,30 @@ Public Class UtentiTests
                          End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Elimina Utente, answered Yes, drops the chosen user and saves the rest; on the empty new row
+    ''' it removes nothing and gives the buttons back.
+    ''' </summary>
+    <Fact>
+    Public Sub EliminaUtenteTogliLaRigaESalvaIRimasti()
+        Dim unita As Unita = NuovaUnita()
+        ConUtenti(unita, Sub(finestra)
+                             finestra.BGestioneUtenti.PerformClick()
+                             Dim griglia As DataGridView = finestra.DGWGestioneUtenti
+                             griglia.Rows.Add("11111111")
+                             griglia.Rows.Add("1A2B3C4D")
+                             griglia.CurrentCell = griglia.Rows(0).Cells(0)
+                             Messaggi(Sub() finestra.BEliminaUtente.PerformClick())
+                             Assert.Equal("1", unita.Leggi(0, "08", "39004"))
+                             Assert.Equal("4D3C2B1A", unita.Leggi(0, "06", "512").Substring(0, 8))
+
+                             griglia.CurrentCell = griglia.Rows(griglia.NewRowIndex).Cells(0)
+                             Messaggi(Sub() finestra.BEliminaUtente.PerformClick())
+                             Assert.Equal(2, griglia.Rows.Count)
+                             Assert.True(finestra.BSalva.Enabled)
+                         End Sub)
+    End Sub
+
     <Fact>
     Public Sub IlProfiloSiLeggeDallUnita()
         Dim unita As Unita = NuovaUnita()
@@ -131,6 +155,9 @@ Public Class UtentiTests
                              Assert.Equal({"OUT2", True}, Celle(riga, 0, 2))
                              Assert.Equal({False, False, False, False, True, False, False, False, False, False, False, True}, Celle(riga, 2, 12))
                              Assert.True(finestra.CBTIMECHECK.Checked)
+                             Assert.True(finestra.CBTIMECHECK.Visible)
+                             finestra.BProfili.PerformClick()
+                             Assert.False(finestra.CBTIMECHECK.Visible)
                          End Sub)
     End Sub
 
