@@ -405,7 +405,7 @@ Public Class GestioneRegistri
                 If lista(8) = "0-0" Or lista(8) = "0-0-00000000" Then
                     lista(8) = Main.int_trad.Get_String_From_Tag("ST92", "Non presente-Non presente") & "-00000000"
                 ElseIf lista(8) = "RS1" Then
-                    lista(8) = Main.int_trad.Get_String_From_Tag("ST72", "Dato non presente-Dato non presente")
+                    lista(8) = Main.int_trad.Get_String_From_Tag("ST72", "Dato non presente-Dato non presente") & "-00000000"
                 End If
                 Dim network() As String = Split(lista(8), "-")
                 Dim indirizzo As Integer = 0
@@ -465,9 +465,7 @@ Public Class GestioneRegistri
 
     Private Sub BApriDaFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BApriDaFile.Click
         Try
-            OFD.ShowDialog()
-
-            If OFD.FileName = "" Then
+            If OFD.ShowDialog() <> DialogResult.OK Then
                 Exit Sub
             End If
             StopLookingforSD = False

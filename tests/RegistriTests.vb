@@ -91,18 +91,35 @@ Public Class RegistriTests
 
     ''' <summary>
     ''' The lines of a file from disk ("Apri da file" joins them with "#"): a "B1=" prefix is
-    ''' dropped, "C1=" lines skipped, south and west are negative, "0-0" stands for no user, and a
-    ''' line that does not decode becomes an error row.
+    ''' dropped, "C1=" lines skipped, south and west are negative, "0-0" stands for no user, "RS1"
+    ''' for no data, and a line that does not decode becomes an error row. Cancelling the next
+    ''' "Apri da file" leaves the rows as they are.
     ''' </summary>
     <Fact>
     Public Sub UnFileDaDiscoSiDecodificaRigaPerRiga()
         Dim sud As String = Registro("").Replace("A1=", "B1=").Replace("4530.1234,N", "3352.2000,S").Replace("00912.3456,E", "15112.6000,W").Replace("AB12-Mario-CD34", "0-0")
-        ConRegistri({sud, "C1=ignota|1", "A1=rotta|1|2"},
+        ConRegistri({sud, "C1=ignota|1", Registro("").Replace("AB12-Mario-CD34", "RS1"), "A1=rotta|1|2"},
                     Sub(registri)
-                        Assert.Equal({"mario", "Errore"}, Colonna(registri.DGWALL, 0))
+                        Assert.Equal({"mario", "mario", "Errore"}, Colonna(registri.DGWALL, 0))
                         Dim riga As DataGridViewRow = registri.DGWALL.Rows(0)
                         Assert.Equal({"-33.87", "-151.21"}, {riga.Cells(4).Value, riga.Cells(5).Value})
                         Assert.Equal({"Non presente", "Non presente", "00000000"}, {riga.Cells(9).Value, riga.Cells(8).Value, riga.Cells(10).Value})
+                        riga = registri.DGWALL.Rows(1)
+                        Assert.Equal({"Dato non presente", "Dato non presente", "00000000"}, {riga.Cells(9).Value, riga.Cells(8).Value, riga.Cells(10).Value})
+
+                        registri.OFD.FileName = IO.Path.GetTempFileName()
+                        IO.File.WriteAllLines(registri.OFD.FileName, {Registro("MM01;0;1")})
+                        Using orologio As New Timer With {.Interval = 50}
+                            AddHandler orologio.Tick, Sub()
+                                                          For Each dialogo As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "DialogForm" And f.Visible).ToList()
+                                                              dialogo.CancelButton.PerformClick()
+                                                          Next
+                                                      End Sub
+                            orologio.Start()
+                            Messaggi(Sub() registri.BApriDaFile.PerformClick())
+                        End Using
+                        IO.File.Delete(registri.OFD.FileName)
+                        Assert.Equal({"mario", "mario", "Errore"}, Colonna(registri.DGWALL, 0))
                     End Sub)
     End Sub
 
