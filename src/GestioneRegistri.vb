@@ -183,6 +183,8 @@ Public Class GestioneRegistri
             Locator.Show()
             Locator.Focus()
             Locator.WBMap.Navigate(Application.StartupPath & "\TLL\msdps.html")
+            ' Pause so the page, which loads after Navigate returns, can take script calls.
+            Wait(1000)
             Dim i0 As String = DGWALL.CurrentRow.Cells(4).Value
             Dim i1 As String = DGWALL.CurrentRow.Cells(5).Value
             Dim js(2) As String

@@ -974,6 +974,8 @@ Partial Public Class Main
             Locator.Show()
             Locator.Focus()
             Locator.WBMap.Navigate(Application.StartupPath & "\TLL\msdps.html")
+            ' Pause so the page, which loads after Navigate returns, can take script calls.
+            Wait(1000)
             Locator.WBMap.Document.InvokeScript("AddDirect", New Object() {TBLat.Text, TBLon.Text})
         Catch ex As Exception
             AggiornaLog(ex)
